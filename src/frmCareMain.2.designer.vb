@@ -1,0 +1,57 @@
+Partial Class frmCareMain
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents lbSubject As DevComponents.DotNetBar.LabelX
+    Friend WithEvents PanelEx4 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents sprList As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprList_대기 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents PanelEx5 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents cmbSection As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents dtiYmd As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents LabelX12 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents btnExit As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnEtc As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnBase As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnBatch As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnTongjang As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnGB As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnCancel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnBatchList As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnBatchCareList As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnPbAdd As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnPatientBase As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnInitial As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnSearch As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnManager As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnManagement As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnVender As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents pnl2 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents pnl1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents txtSuname As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtChart As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtBaseChamgo As DevComponents.DotNetBar.Controls.RichTextBoxEx
+    Friend WithEvents txtIbYmd As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX43 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents btnPSunap As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents txtCareRest As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtAdvanceKumak As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtBscode As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtSexNai As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtItChamgo As DevComponents.DotNetBar.Controls.RichTextBoxEx
+    Friend WithEvents LabelX27 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents btnSunapPrt As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents LabelX6 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents btnSunap As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents dtiSnYmd As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents LabelX8 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX9 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX5 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX3 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents chkBank As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkAdvanceMinusCare As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents txtBankKumak As DevComponents.DotNetBar.Controls.TextBoxX
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmCareMain
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents LabelX26 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtPerson As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX25 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents dtiBankDate As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents LabelX24 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX23 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents cmbBank As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents txtEtcKumak3 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX39 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtEtcKumak0 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtEtcKumak1 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtEtcKumak2 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX40 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX41 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX42 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtDaiperKumak3 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX35 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtDaiperKumak0 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtDaiperKumak1 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtDaiperKumak2 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX36 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX37 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX38 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtCareKumak3 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX34 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtCareKumak0 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtCareKumak1 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtCareKumak2 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX33 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX29 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX28 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents sprBatch_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprBatch As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents ctms As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 환자내역 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnOneGaesan As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnExceptGaesan As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents cmbVender As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents Label1 As Label
+    Friend WithEvents btnPaymnetVender As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents chkUnkonwn As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents btnform As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnAdvenceList As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnExcel As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents 청구서내역 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lbLogOut As DevComponents.DotNetBar.LabelX
+End Class
