@@ -1,10 +1,10 @@
 Imports System.Windows.Forms
 Imports MySql.Data.MySqlClient
-Imports pelnodexDrawPrint.modDraw
-Imports pelnodexDrawPrint.modPrint
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComSpread.modComSpread
-Imports pelnodexControls.ctlText
+Imports cspDrawPrint.modDraw
+Imports cspDrawPrint.modPrint
+Imports cspModCommon.modCommon
+Imports cspModComSpread.modComSpread
+Imports cspControls.ctlText
 Imports DevComponents.DotNetBar
 
 Public Class clsCareConnection
@@ -52,7 +52,7 @@ Public Class clsCareConnection
             ' Errors are logged, not rethrown, so a failed query returns an empty table.
             da.Fill(dTable)
         Catch ex As Exception
-            pelnodexModCommon.modCommon.ErrLog2(ex.Message & "/ Query => " & SQuery, True)
+            cspModCommon.modCommon.ErrLog2(ex.Message & "/ Query => " & SQuery, True)
         End Try
 
         Return dTable
@@ -70,7 +70,7 @@ Public Class clsCareConnection
             ' Failures are only logged, and the caller cannot tell the command failed.
             cmd.ExecuteNonQuery()
         Catch ex As Exception
-            pelnodexModCommon.modCommon.ErrLog2(ex.Message & "/ Query => " & SQuery, True)
+            cspModCommon.modCommon.ErrLog2(ex.Message & "/ Query => " & SQuery, True)
         End Try
     End Sub
 

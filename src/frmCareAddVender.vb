@@ -194,7 +194,7 @@ Public Class frmCareAddVender
                 ' A 10-digit business number is shown as 3-2-5, e.g. 1234567890 becomes
                 ' 123-45-67890. Any other length is shown as stored.
                 If vSaup.Length = 10 Then
-                    .Cells(i, .Columns("사업자").Index).Value = Left(vSaup, 3) & "-" & Mid(vSaup, 4, 2) & "-" & Mid(vSaup, 6)
+                    .Cells(i, .Columns("사업자").Index).Value = Strings.Left(vSaup, 3) & "-" & Mid(vSaup, 4, 2) & "-" & Mid(vSaup, 6)
                 Else
                     .Cells(i, .Columns("사업자").Index).Value = vSaup
                 End If
@@ -489,7 +489,7 @@ Public Class frmCareAddVender
             End If
         ElseIf Len(Trim(sender.text)) > 4 Then
             Msg("거래처 코드의 값은 4글자까지 입력 가능합니다.")
-            sender.text = Left(sender.text, 4)
+            sender.text = Strings.Left(sender.text, 4)
             sender.Select(4, 0)
         End If
     End Sub

@@ -1,8 +1,8 @@
 Imports galriVan.modCareList
-Imports pelnodexModCommon
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComSpread.modComSpread
-Imports pelnodexVarSetup.clsVarSetup
+Imports cspModCommon
+Imports cspModCommon.modCommon
+Imports cspModComSpread.modComSpread
+Imports cspVarSetup.clsVarSetup
 
 Public Class frmCareAdvanceList
     Private PusrR As userRecord

@@ -74,7 +74,7 @@ Public Class frmCareBatchCalculate
                 Exit Sub
             Else
                 SetActiveCell_RClick(sprList, e)
-                If IsBlockedSpread(sprList, 0) Then
+                If IsBlocked_Spread(sprList, 0) Then
                     계산내역수정.Visible = False
                 Else
                     With sprList.Sheets(0)

@@ -1,7 +1,7 @@
 Imports FarPoint.Win.Spread
 Imports MySql.Data.MySqlClient
-Imports pelnodexVarSetup
-Imports pelnodexModCommon.modCommon
+Imports cspVarSetup
+Imports cspModCommon.modCommon
 Imports galriVan.modCareList
 Imports galriVan.modCareMain
 

@@ -1,8 +1,8 @@
 Imports System.Data
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
-Imports pelnodexModCommon
-Imports pelnodexModComSpread
+Imports cspModCommon
+Imports cspModComSpread
 
 ''' <summary>
 ''' This screen lists admissions on the left (sprList) and initial unpaid-balance records from
@@ -10,7 +10,7 @@ Imports pelnodexModComSpread
 ''' </summary>
 Public Class frmCareBatchInitial
     '전역변수 모음
-    Friend pUsrR As pelnodexVarSetup.clsVarSetup.userRecord
+    Friend pUsrR As cspVarSetup.clsVarSetup.userRecord
 
     ''' <summary>
     ''' Button clicks are ignored until Load has finished filling both grids.
@@ -27,7 +27,7 @@ Public Class frmCareBatchInitial
     ''' The designer leaves one placeholder row in each grid, so both are emptied here. LoadVenCombo
     ''' sets SelectedIndex, which already runs initialList through SelectedIndexChanged.
     ''' </summary>
-    Sub New(ByVal UsrR As pelnodexVarSetup.clsVarSetup.userRecord)
+    Sub New(ByVal UsrR As cspVarSetup.clsVarSetup.userRecord)
 
         InitializeComponent()
         pUsrR = UsrR
@@ -214,7 +214,7 @@ Public Class frmCareBatchInitial
                 ibR.bsCode = Trim(DtRow("it_bscode") & "")
                 ibR.Sex = Trim(DtRow("it_sex") & "")
                 ' Only the first three characters of AgeCalculate's result are kept as the age.
-                ibR.Age = Val(Left(AgeCalculate(YMD, Trim(DtRow("it_birthday") & "")), 3))
+                ibR.Age = Val(Strings.Left(AgeCalculate(YMD, Trim(DtRow("it_birthday") & "")), 3))
                 ' This runs one query per admission row. Charts that already have an active
                 ' initial record turn blue, and oneChartAdd refuses them.
                 ibR.oCheck = batchInitialExist(ibR.Chart)
@@ -283,7 +283,7 @@ Public Class frmCareBatchInitial
 
     Private Sub initialList()
         ' Combo items read "code | name", so the first four characters are the vendor code.
-        Dim Vender As String = Left(Trim(cmbVender.Text), 4)
+        Dim Vender As String = Strings.Left(Trim(cmbVender.Text), 4)
         Dim UnknownChk As Boolean = chkUnkonwn.Checked
         Dim SqlStr As String
         Dim DtTable As DataTable
@@ -394,7 +394,7 @@ Public Class frmCareBatchInitial
         Dim snbR As snbRecord
         Dim notInsert As Boolean
         Dim Save As Boolean = False
-        Dim ReVender As String = Left(Trim(cmbVender.Text), 4)
+        Dim ReVender As String = Strings.Left(Trim(cmbVender.Text), 4)
 
 
         With sprInitial.Sheets(0)
@@ -692,7 +692,7 @@ Public Class frmCareBatchInitial
 
                     ' Adding needs one real vendor. 0000 (all) and 9999 (unregistered) are
                     ' refused.
-                    If Left(Trim(cmbVender.Text), 4) = "" Or Left(Trim(cmbVender.Text), 4) = "0000" Or Left(Trim(cmbVender.Text), 4) = "9999" Then
+                    If Strings.Left(Trim(cmbVender.Text), 4) = "" Or Strings.Left(Trim(cmbVender.Text), 4) = "0000" Or Strings.Left(Trim(cmbVender.Text), 4) = "9999" Then
                         Msg("거래처를 선태해야 초기 미납금을등록 하실 수 있습니다.", MessageBoxButtons.OK, 1, "")
                         Exit Sub
                     End If
@@ -720,14 +720,14 @@ Public Class frmCareBatchInitial
                     snbR.Ymd = YMD
                     ' The month is the first six characters of the end date, e.g. 20180731 gives
                     ' 201807.
-                    snbR.Ym = Left(snbR.Lymd, 6)
+                    snbR.Ym = Strings.Left(snbR.Lymd, 6)
                     ' The day count includes both ends. Example: 20180701 to 20180731 gives 31.
                     snbR.Ilsu = DateDiff("d", Format(Val(snbR.Fymd), "0000-00-00"), Format(Val(snbR.Lymd), "0000-00-00")) + 1
                     ' Closing day and payment day are fixed at 31 and 10 for every added row.
                     snbR.calDay = "31"
                     snbR.snDay = "10"
 
-                    snbR.Vender = Left(Trim(cmbVender.Text), 4)
+                    snbR.Vender = Strings.Left(Trim(cmbVender.Text), 4)
 
                     Call initialSpreadAdd(snbR)
 
@@ -832,7 +832,7 @@ Public Class frmCareBatchInitial
     ''' </summary>
     Private Sub sprInitial_Change(sender As Object, e As ChangeEventArgs) Handles sprInitial.Change
         Dim reVender As String
-        Dim Vender As String = Left(Trim(cmbVender.Text), 4)
+        Dim Vender As String = Strings.Left(Trim(cmbVender.Text), 4)
 
         If Vender = "" Or Vender = "0000" Or Vender = "9999" Then
             Msg("거래처를 선택해야 수정 할 수 있습니다.", MessageBoxButtons.OK, 1, "")

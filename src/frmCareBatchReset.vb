@@ -1,5 +1,5 @@
 Imports cspModCommon.modCommon
-Imports cspModComSpread.modSpread
+Imports cspModComSpread.modComSpread
 
 Public Class frmCareBatchReset
 

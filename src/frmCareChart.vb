@@ -1128,7 +1128,7 @@ Public Class frmCareChart
 
         sSql = " SELECT snbl_auto FROM snbatchlist "
         sSql += " WHERE snbl_snauto = " & GbAuto
-        sSql += " AND LEFT(snbl_snymd, 4) = '" & SqlEscape(Left(SnYmd, 4)) & "' "
+        sSql += " AND LEFT(snbl_snymd, 4) = '" & SqlEscape(Strings.Left(SnYmd, 4)) & "' "
         sSql += " AND snbl_section = '1' "
         sSql += " AND snbl_snauto <> 0 "
         sSql += " ORDER BY snbl_snauto "

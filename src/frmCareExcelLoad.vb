@@ -1,10 +1,10 @@
-Imports pelnodexModCommon
+Imports cspModCommon
 
 Public Class frmCareExcelLoad
     Dim FormLoadChk As Boolean = False
-    Dim PusrR As pelnodexVarSetup.clsVarSetup.userRecord
+    Dim PusrR As cspVarSetup.clsVarSetup.userRecord
 
-    Sub New(ByVal usrR As pelnodexVarSetup.clsVarSetup.userRecord)
+    Sub New(ByVal usrR As cspVarSetup.clsVarSetup.userRecord)
 
         ' 이 호출은 디자이너에 필요합니다.
         InitializeComponent()
@@ -14,7 +14,7 @@ Public Class frmCareExcelLoad
         dtpYmd.Value = DateTime.Now
         sprExcel.Sheets(0).RowCount = 0
         sprField.Sheets(0).RowCount = 0
-        Call pelnodexModComSpread.modComSpread.SpreadSetCursor(Me)
+        Call cspModComSpread.modComSpread.SpreadSetCursor(Me)
         Call LoadVenCombo()
     End Sub
 

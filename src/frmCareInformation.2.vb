@@ -3,9 +3,9 @@ Imports FarPoint.Win.Spread.Model
 Imports FarPoint.Win.Spread.CellType
 Imports DevComponents.DotNetBar
 Imports DevComponents.Editors
-Imports pelnodexModCommon
-Imports pelnodexModComSpread
-Imports pelnodexVarSetup
+Imports cspModCommon
+Imports cspModComSpread
+Imports cspVarSetup
 
 Partial Public Class frmCareInformation
     Inherits DevComponents.DotNetBar.OfficeForm

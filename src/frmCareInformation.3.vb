@@ -1,4 +1,4 @@
-Imports pelnodexModCommon
+Imports cspModCommon
 
 Partial Public Class frmCareInformation
     Inherits DevComponents.DotNetBar.OfficeForm
@@ -463,5 +463,22 @@ Partial Public Class frmCareInformation
         wStr &= " AND sinfo_ibymd = '" & SqlLiteral(ibR.Ibymd) & "' "
         Call My_EXECUTE(myCon, wStr, "care")
 
+    End Sub
+    ''' <summary>
+    ''' 이전입원수납: loads the latest agreement of an earlier admission of the active sprList row into
+    ''' the form, as baseInfoLoad offers; the row must be the admission already loaded (sprChart).
+    ''' </summary>
+    Private Sub 이전입원수납_Click(sender As Object, e As EventArgs) Handles 이전입원수납.Click
+        Dim ibR As modCareList.ibwonRecord = GetIbwonStruct_FromSpread(sprList.Sheets(0), sprList.Sheets(0).ActiveRowIndex)
+        Dim siR As New modCareList.snBaseInfoRecord(True)
+        If ibR.itAuto = 0 Then Exit Sub
+        If SprChartOne_GetStruct(0).itAuto <> ibR.itAuto Then
+            Msg("해당 입원내역을 먼저 불러오세요.", MessageBoxButtons.OK, 1, "") : Exit Sub
+        End If
+        If PrevBaseInfoLoad(ibR, siR) = False Then
+            Msg("이전 입원정보가 없습니다.", MessageBoxButtons.OK, 1, "") : Exit Sub
+        End If
+        siR.Ymd = ibR.Ibymd
+        MainDataLoad(siR)
     End Sub
 End Class

@@ -16,7 +16,7 @@ Partial Public Class frmCareInformation
         Dim ymd As DateTime = dtpYmd.Value
         Dim SignKeep As String
 
-        Dim Kind As String = Left(Trim(cmbKind.Text), 1)
+        Dim Kind As String = Strings.Left(Trim(cmbKind.Text), 1)
 
         If Change = False Then
             Msg("환자의 거래처 정보가 사용자의 거래처와 맞지 않습니다." & vbCrLf & "환자의 거래처 정보를 변경해주세요.")
@@ -25,7 +25,7 @@ Partial Public Class frmCareInformation
 
         Info.Kind = Kind
 
-        Info.snDay = Format(Val(Left(cmbSnDay.Text, 2)), "00")
+        Info.snDay = Format(Val(Strings.Left(cmbSnDay.Text, 2)), "00")
         If Val(Info.snDay) < 1 Or Val(Info.snDay) > 31 Then
             Msg("수납일자를 선택하세요.!!")
             Return False
@@ -83,7 +83,7 @@ Partial Public Class frmCareInformation
             End If
         End If
 
-        Info.Vender = Left(Trim(cmbVender.Text), 4)
+        Info.Vender = Strings.Left(Trim(cmbVender.Text), 4)
 
         If Info.Vender = "" Or Info.Vender = "0000" Then
             Msg("기본정보 등록시 거래처는 반드시 입력해야 합니다.")
@@ -94,14 +94,14 @@ Partial Public Class frmCareInformation
             If Msg("거래처의 정보가 미등록입니다. 미등록 코드로 저장하시겠습니까?", MessageBoxButtons.YesNo) = DialogResult.No Then Return False
         End If
 
-        Info.calMethod = Trim(Left(cmbCalMethod.Text, 1))
+        Info.calMethod = Trim(Strings.Left(cmbCalMethod.Text, 1))
 
         Select Case Info.calMethod
             Case "0"
 
             Case "2"
 
-                Info.calDay = Left(cmbCalDay.Text, 2)
+                Info.calDay = Strings.Left(cmbCalDay.Text, 2)
 
                 If IsNumeric(Info.calDay) And (Val(Info.calDay) < 1 Or Val(Info.calDay) > 31) Then
                     Msg(" 특정일자인경우 마감일자를 선택하세요.!!")
@@ -315,7 +315,7 @@ Partial Public Class frmCareInformation
 
         If FormLoadChk = False Then Exit Sub
 
-        Dim Ch As String = Trim(Left(cmbCalMethod.Text, 1))
+        Dim Ch As String = Trim(Strings.Left(cmbCalMethod.Text, 1))
 
         If Ch = "2" Then
             cmbCalDay.Enabled = True
@@ -385,7 +385,7 @@ Partial Public Class frmCareInformation
 
     Private Sub cmbKind_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbKind.SelectedIndexChanged
 
-        Dim Kind As String = Left(Trim(sender.text), 1)
+        Dim Kind As String = Strings.Left(Trim(sender.text), 1)
 
         If Kind = "1" Then
             grpCare0.Enabled = True

@@ -1,15 +1,15 @@
-Imports pelnodexControls.SelectButton
-Imports pelnodexModComSpread.ComSpread
+Imports cspControls.SelectButton
+Imports cspModComSpread.ComSpread
 
-Imports pelnodexVarSetup.clsVarSetup
-Imports pelnodexModCommon.CommonModule
-Imports pelnodexModComSpread
-Imports pelnodexVarSetup
+Imports cspVarSetup.clsVarSetup
+Imports cspModCommon.CommonModule
+Imports cspModComSpread
+Imports cspVarSetup
 Imports DevComponents.DotNetBar
 Imports System.Data.OleDb
 Imports DevComponents.Editors.DateTimeAdv
-Imports pelnodexDrawPrint.DrawPrint
-Imports pelnodexDrawPrint
+Imports cspDrawPrint.DrawPrint
+Imports cspDrawPrint
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmCareInformation

@@ -2,15 +2,85 @@ Imports DevComponents.DotNetBar
 Imports DevComponents.DotNetBar.Controls
 Imports FarPoint.Win.Spread
 Imports MySql.Data.MySqlClient
-Imports pelnodexModCommon
-Imports pelnodexModComSpread
-Imports pelnodexVarSetup
+Imports cspModCommon
+Imports cspModComSpread
+Imports cspVarSetup
 
 Partial Public Class frmCareMain
     Inherits OfficeForm
 
 #Region "기타"
 
+#End Region
+
+#Region "서식"
+    ''' <summary>
+    ''' The document forms live in the 서식 folder beside the exe; it is made when missing.
+    ''' </summary>
+    Private Function FormFolder() As String
+        Dim Dir As String = IO.Path.Combine(Application.StartupPath, "서식")
+        If IO.Directory.Exists(Dir) = False Then IO.Directory.CreateDirectory(Dir)
+        Return Dir
+    End Function
+
+    ''' <summary>
+    ''' 서식등록: copies a document the user picks into the 서식 folder.
+    ''' </summary>
+    Private Sub SaveFormList()
+        Dim Dest As String
+        Using Dialog As New OpenFileDialog
+            Dialog.Title = "서식등록"
+            Dialog.Filter = "모든 파일 (*.*)|*.*"
+            If Dialog.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+            Dest = IO.Path.Combine(FormFolder(), IO.Path.GetFileName(Dialog.FileName))
+            If IO.File.Exists(Dest) Then
+                If Msg("같은 이름의 서식이 있습니다. 바꾸시겠습니까?", MessageBoxButtons.YesNo, 1, "") = DialogResult.No Then Exit Sub
+            End If
+            Try
+                IO.File.Copy(Dialog.FileName, Dest, True)
+            Catch ex As Exception
+                Msg("서식을 등록하지 못했습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "")
+                Exit Sub
+            End Try
+        End Using
+        Popup("서식이 등록되었습니다", Me, 2000)
+    End Sub
+
+    ''' <summary>
+    ''' 서식리스트: lists the documents of the 서식 folder in a small dialog and opens the one
+    ''' chosen (double-click or 열기) with its associated program.
+    ''' </summary>
+    Private Sub LoadForm()
+        Dim Dir As String = FormFolder()
+        Dim Files() As String = IO.Directory.GetFiles(Dir)
+        If Files.Length = 0 Then
+            Msg("등록된 서식이 없습니다.", MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End If
+        Array.Sort(Files)
+
+        Dim f As New OfficeForm With {.Text = "서식리스트", .ClientSize = New System.Drawing.Size(360, 400), .MinimizeBox = False,
+                                      .MaximizeBox = False, .StartPosition = FormStartPosition.CenterParent}
+        Dim lst As New ListBox With {.Dock = DockStyle.Fill, .IntegralHeight = False}
+        Dim btnOpen As New ButtonX With {.Text = "열기", .Dock = DockStyle.Bottom, .Height = 40}
+        For Each F1 As String In Files
+            lst.Items.Add(IO.Path.GetFileName(F1))
+        Next
+        lst.SelectedIndex = 0
+        AddHandler lst.DoubleClick, Sub() f.DialogResult = DialogResult.OK
+        AddHandler btnOpen.Click, Sub() f.DialogResult = DialogResult.OK
+        f.Controls.Add(lst)
+        f.Controls.Add(btnOpen)
+
+        If f.ShowDialog(Me) = DialogResult.OK AndAlso lst.SelectedIndex >= 0 Then
+            Try
+                Process.Start(New ProcessStartInfo(IO.Path.Combine(Dir, lst.SelectedItem.ToString)) With {.UseShellExecute = True})
+            Catch ex As Exception
+                Msg("서식을 열 수 없습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "")
+            End Try
+        End If
+        f.Dispose()
+    End Sub
 #End Region
 
 #Region "DATABASE 처리"

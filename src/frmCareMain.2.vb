@@ -39,7 +39,7 @@ Partial Public Class frmCareMain
         For i As Integer = 0 To 2
             ' The same 0 to 999999999999 bounds are applied to each of the three amount-box sets,
             ' indexes 0 to 2.
-            TxtCashEvent(0, 999999999999D, Me(i), txtDaiperKumak(i), txtEtcKumak(i))
+            TxtCashEvent(0, 999999999999D, txtCareKumak(i), txtDaiperKumak(i), txtEtcKumak(i))
         Next
 
         _currentUser = mUsrR

@@ -1,7 +1,7 @@
 Imports DevComponents.DotNetBar
 Imports FarPoint.Win.Spread
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComSpread.modComSpread
+Imports cspModCommon.modCommon
+Imports cspModComSpread.modComSpread
 Imports MySql.Data.MySqlClient
 
 Partial Public Class frmCareMain

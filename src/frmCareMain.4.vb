@@ -21,7 +21,7 @@ Partial Public Class frmCareMain
 
         sYmd = Format$(dtiYmd.Value, "yyyyMMdd")
 
-        ibwonSection = Trim$(Left$(cmbSection.Text, 1))
+        ibwonSection = Trim$(Strings.Left(cmbSection.Text, 1))
 
         ' Only the first character of the section combo is used. Anything outside 1 to 5,
         ' including an empty combo, becomes "0" and falls to the Case Else filter below, which
@@ -30,7 +30,7 @@ Partial Public Class frmCareMain
 
         ' The first four characters of the vendor combo become VenCode. snBatchReadFromItCare also
         ' filters on VenCode, so an empty code stops here before any list is built.
-        VenCode = Left$(Trim$(cmbVender.Text), 4)
+        VenCode = Strings.Left(Trim$(cmbVender.Text), 4)
 
         If VenCode = "" Then
             Msg("거래처의 정보가 정확하지 않습니다.", MessageBoxButtons.OK, 1, "")
@@ -94,8 +94,8 @@ Partial Public Class frmCareMain
 
             ' This is the month that contains the selected day. DaysInMonth gives the true last
             ' day, so February ends on 29 in a leap year and on 28 otherwise.
-            sYmd1 = Left$(sYmd, 6) & "01"
-            sYmd2 = Left$(sYmd, 6) & System.DateTime.DaysInMonth(CInt(Val(Left$(sYmd, 4))), CInt(Val(Mid$(sYmd, 5, 2))))
+            sYmd1 = Strings.Left(sYmd, 6) & "01"
+            sYmd2 = Strings.Left(sYmd, 6) & System.DateTime.DaysInMonth(CInt(Val(Strings.Left(sYmd, 4))), CInt(Val(Mid$(sYmd, 5, 2))))
 
 
             w1 = " SELECT it_teymd, snb_itauto AS itauto, snb_carecheck AS snbcheck, snb_saup AS saup, snb_weibgu AS weibgu, snb_chart AS chart, snb_yuhyung AS yuhyung, snb_jinchal AS jinchal, snb_ibymd AS ibymd, snb_suname AS suname, snb_sex AS sex, snb_age AS age, snb_bscode AS bscode, snb_jongbl AS jongbl FROM cs2002.it, care.snbatch "
@@ -188,7 +188,7 @@ Partial Public Class frmCareMain
                     w3R.Sex = Trim$(dR("it_sex") & "")
                     ' Age is the numeric value of the first three characters of AgeCalculate's
                     ' result.
-                    w3R.Age = Val(Left$(AgeCalculate(sYmd, Trim$(dR("it_birthday") & "")), 3))
+                    w3R.Age = Val(Strings.Left(AgeCalculate(sYmd, Trim$(dR("it_birthday") & "")), 3))
                     w3R.Jongbl = Trim$(dR("Jongbl") & "")
                     w3R.bsCode = Trim$(dR("bsCode") & "")
                 Case Else
@@ -305,7 +305,7 @@ Partial Public Class frmCareMain
 
         ' The four indexed entry slots of each group are cleared.
         For k = 0 To 3
-            Me(k).Text = ""
+            txtCareKumak(k).Text = ""
             txtDaiperKumak(k).Text = ""
             txtEtcKumak(k).Text = ""
         Next
@@ -372,7 +372,7 @@ Partial Public Class frmCareMain
         Dim x As Integer
 
         ' This value is not limited to 1 to 5 here. Only "4" changes the query.
-        ibwonSection = Left$(Trim$(cmbSection.Text), 1)
+        ibwonSection = Strings.Left(Trim$(cmbSection.Text), 1)
 
         w1 = " SELECT * FROM snbatch "
 

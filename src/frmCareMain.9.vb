@@ -6,7 +6,6 @@ Imports cspModCommon
 Partial Public Class frmCareMain
     Inherits DevComponents.DotNetBar.OfficeForm
 
-    Private Declare Function GetAsyncKeyState Lib "user32" (ByVal vkey As Integer) As Short
 
 #Region "공통 함수 "
     ''' <summary>
@@ -150,7 +149,7 @@ Partial Public Class frmCareMain
             ' boxes untouched.
             Select Case Suffix
                 Case "간병비"
-                    CType(Me(3), System.Windows.Forms.TextBox).Text = dcKumak
+                    CType(txtCareKumak(3), System.Windows.Forms.TextBox).Text = dcKumak
                 Case "기저귀"
                     CType(Me.txtDaiperKumak(3), System.Windows.Forms.TextBox).Text = dcKumak
                 Case "기타"
@@ -267,7 +266,7 @@ Partial Public Class frmCareMain
     ''' </summary>
     Private Sub LoadVenCombo()
 
-        Dim savVen As String = Left(Trim(cmbVender.Text), 4)
+        Dim savVen As String = Strings.Left(Trim(cmbVender.Text), 4)
         Dim savVenName As String = cmbVender.Text
         cmbVender.Items.Clear()
 

@@ -174,7 +174,7 @@ Public Class frmCarePassChange
     ''' </summary>
     ''' <param name="uPass"></param>
     ''' <returns></returns>
-    Friend Function passwordValidate(ByRef uPass As String) As Boolean
+    Friend Shared Function passwordValidate(ByRef uPass As String) As Boolean
         If Len(uPass) < 8 Then
             passwordValidate = False
             Exit Function

@@ -323,4 +323,22 @@ Partial Public Class frmCarePaymentList
 
     End Sub
 
+    ''' <summary>
+    ''' Draws the dotted blue dividers of the column groups (the right border the designer gives the
+    ''' group-ending columns) on the last row, the one being filled.
+    ''' </summary>
+    Private Sub ApplyBorders()
+        With sprList.Sheets(0)
+            If .RowCount = 0 Then Exit Sub
+            Dim Cols As New List(Of String) From {"병실", "부보호자연락처", "기타(약정)", "기본정보참고사항"}
+            For i As Integer = 1 To 12
+                Cols.Add("미납금액(케어)" & i)
+            Next
+            For Each ColTag As String In Cols
+                Dim Col As Integer = .Columns(ColTag).Index
+                BorderSet(sprList.Sheets(0), .RowCount - 1, Col, .RowCount - 1, Col, New FarPoint.Win.ComplexBorderSide(FarPoint.Win.ComplexBorderSideStyle.Dotted, Color.Blue), False, False, True, False)
+            Next
+        End With
+    End Sub
+
 End Class

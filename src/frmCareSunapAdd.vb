@@ -1,5 +1,5 @@
 Imports DevComponents.DotNetBar
-Imports pelnodexModCommon.modCommon
+Imports cspModCommon.modCommon
 
 Public Class frmCareSunapAdd
     Friend snblR As modCareList.snblRecord
@@ -122,7 +122,7 @@ Public Class frmCareSunapAdd
         oRest = oTemp - (Cash + Card + Hal)
         ' A zero result is accepted, so a payment may settle the balance exactly.
         If oRest < 0 Then
-            Call pelnodexModCommon.modCommon.Msg("수납금액이 미납금액보다 더 큽니다.!!", MessageBoxButtons.OK, 1, "")
+            Call cspModCommon.modCommon.Msg("수납금액이 미납금액보다 더 큽니다.!!", MessageBoxButtons.OK, 1, "")
             Return False
         Else
             txtReset.Text = oRest

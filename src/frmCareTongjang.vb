@@ -1,7 +1,7 @@
-Imports pelnodexDrawPrint.modDrawPrint
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComSpread
-Imports pelnodexVarSetup.clsVarSetup
+Imports cspDrawPrint.modDrawPrint
+Imports cspModCommon.modCommon
+Imports cspModComSpread
+Imports cspVarSetup.clsVarSetup
 Imports FarPoint.Win.Spread
 
 Public Class frmCareTongjang
@@ -88,7 +88,7 @@ Public Class frmCareTongjang
 
         ' The first 8 characters are taken as the chart number, so text built by the constructor
         ' as "number(name)" still filters on the number alone.
-        Dim stChart As String = Trim(Left(txtChart.Text, 8))
+        Dim stChart As String = Trim(Strings.Left(txtChart.Text, 8))
         Dim mSymd As String = Format(dtiSymd.Value, "yyyyMMdd")
         Dim mEymd As String = Format(dtiEymd.Value, "yyyyMMdd")
 
@@ -103,7 +103,7 @@ Public Class frmCareTongjang
 
         ' Combo items read "code | name", so the first 4 characters are the code; "0000" means no
         ' partner filter.
-        Dim Ven As String = Left(Trim(cmbVender.Text), 4)
+        Dim Ven As String = Strings.Left(Trim(cmbVender.Text), 4)
         Dim Unk As Boolean = chkUnkonwn.Checked
 
         sprList.Sheets(0).RowCount = 0
@@ -179,7 +179,7 @@ Public Class frmCareTongjang
 
             If i = 0 Then
                 strYmd = Trim(dRow("tj_ymd") & "")
-                strMon = Left(Trim(dRow("tj_ymd") & ""), 6)
+                strMon = Strings.Left(Trim(dRow("tj_ymd") & ""), 6)
             End If
 
             If strYmd <> Trim(dRow("tj_ymd") & "") And i > 0 Then
@@ -191,10 +191,10 @@ Public Class frmCareTongjang
 
             ' Checked after the day test so that, when a month ends, its month total sits below
             ' that day's total.
-            If strMon <> Left(Trim(dRow("tj_ymd") & ""), 6) Then
+            If strMon <> Strings.Left(Trim(dRow("tj_ymd") & ""), 6) Then
                 sprListSheet.AddRows(i, 1)
                 MonKumak(i, strMon)
-                strMon = Left(Trim(dRow("tj_ymd") & ""), 6)
+                strMon = Strings.Left(Trim(dRow("tj_ymd") & ""), 6)
                 i += 1
             End If
 
@@ -301,10 +301,10 @@ Public Class frmCareTongjang
         Dim stSymd As String = Replace(dtiSymd.Text, "-", "")
         Dim stEymd As String = Replace(dtiEymd.Text, "-", "")
 
-        Dim stVen As String = Left(Trim(cmbVender.Text), 4)
+        Dim stVen As String = Strings.Left(Trim(cmbVender.Text), 4)
         Dim Unk As Boolean = chkUnkonwn.Checked
 
-        Dim stChart As String = Left(Trim(txtChart.Text), 8)
+        Dim stChart As String = Strings.Left(Trim(txtChart.Text), 8)
 
         tSql = " SELECT IFNULL(SUM(tj_inkumak),0) as 'cal' FROM tongjangcare "
         tSql += " WHERE tj_ymd BETWEEN '" + SqlText(stSymd) + "' AND '" + SqlText(stEymd) + "' "

@@ -480,7 +480,7 @@ Public Class frmCareUser
         ' The password rule is checked only while NewID is True, which is set by userClear and
         ' cleared by userRead.
         If NewID = True Then
-            If passwordValidate(userR.Pass) = False Then
+            If frmCarePassChange.passwordValidate(userR.Pass) = False Then
                 MsgBox("입력하신 비밀번호가 보안에 취약합니다.!!" & vbCrLf &
                        "개인 정보보호법 제92조(안전조치)에 의거 안전한 비밀번호로 설정해 주시기 바랍니다.!!" & vbCrLf & vbCrLf &
                        " - 9자리 이하인 경우 영문자, 특수문자, 숫자 조합" & vbCrLf &

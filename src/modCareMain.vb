@@ -9,7 +9,7 @@ Module modCareMain
     Friend Rights As RightCheck
     Friend TableList() As String = {"member", "memberlog", "loginlog", "br", "snbatch", "snbatchlog", "snbatchmoney",
                                     "snbaseinfo", "snbaseinfolog", "tongjangcare", "tongjangcarelog", "vender", "venderlog",
-                                    "caresunap", "caresunaplog", "snbatchlist", "sbmoney", "bohoja"}
+                                    "caresunap", "caresunaplog", "snbatchlist", "sbmoney", "bohojalist"}
     Public Sub Main()
         Dim bProcessFlag As Boolean = False
         Dim S() As String = System.Environment.GetCommandLineArgs
@@ -36,7 +36,7 @@ Module modCareMain
     Private Function FirstLoad(ProName As String) As Boolean
         COMNAME = My.Computer.Name
         COMIP = ComputerIPSeek(COMNAME)
-        If myConnection(svCon, "203.0.113.10", "3108", "root", "YOUR_DB_PASSWORD") = False Then Return False
+        If myConnection(svCon, My.Settings.UpdateServer, My.Settings.UpdatePort, My.Settings.UpdateUser, My.Settings.UpdatePassword) = False Then Return False
         If UpdateFileCheck() Then
             Msg("프로그램이 업데이트 되었습니다." & vbCrLf & "업데이트 적용을 위해 프로그램을 재시작 해주세요")
             DBCloseServer()

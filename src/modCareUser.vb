@@ -1,0 +1,3 @@
+Module modCareUser
+    Friend MUserID As String
+End Module

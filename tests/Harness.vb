@@ -1,0 +1,124 @@
+' Test helpers: the settings and database the program starts on, and a driver that plays the
+' user at the program's windows and message boxes.
+Imports System.Reflection
+Imports MySql.Data.MySqlClient
+
+Public Module Harness
+    Public Const SitePassword As String = "ADMIN1234"
+    Public Messages As New List(Of String)
+    Public Answers As New Queue(Of DialogResult)
+    Private started As Boolean
+
+    Public Class UiStep
+        Public Matches As Func(Of Form, Boolean)
+        Public Act As Action(Of Form)
+    End Class
+
+    ' A step taken when the topmost open window is a T.
+    Public Function Upon(Of T As Form)(act As Action(Of T)) As UiStep
+        Return New UiStep With {.Matches = Function(f) TypeOf f Is T, .Act = Sub(f) act(DirectCast(f, T))}
+    End Function
+
+    ' Writes EvraVo.ini beside the program's libraries (as start.sh does beside the exe), then runs
+    ' the start of Sub Main: settings, connection, care database and tables.
+    Public Sub StartDb(Optional fresh As Boolean = False)
+        If Not fresh AndAlso started AndAlso myCon IsNot Nothing AndAlso myCon.State = ConnectionState.Open Then Return
+        Dim dir = IO.Path.GetDirectoryName(GetType(modCommon).Assembly.Location)
+        IO.File.WriteAllLines(IO.Path.Combine(dir, "EvraVo.ini"), {"Server=127.0.0.1", "Port=3306", "UserID=evravo",
+            "DbPassword=evravo", "DBDir=cs2002", "UserDir=127.0.0.1", "SitePassword=" & SitePassword, "DBEtc=",
+            "Setup118=", "Setup199=", "SangHo=테스트요양병원"}, Text.Encoding.UTF8)
+        Assert.True(DbConLoad(True))
+        For Each name In {"DBCreate", "TableNumCreate", "SaveConversion"}
+            GetType(modCareMain).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
+        Next
+        started = True
+    End Sub
+
+    ' The rest of Sub Main (which takes the test host's arguments for its program name): the
+    ' update check and login, then the main window, each as in a new process.
+    Public Function StartProgram(ParamArray steps() As UiStep) As Boolean
+        StartDb()
+        modCareLogin.userR = New cspVarSetup.clsVarSetup.userRecord
+        modCareLogin.LogoutChk = False
+        Rights = New RightCheck
+        Dim loaded As Boolean
+        Drive(Sub()
+                  loaded = CBool(Invoke(GetType(modCareMain), "FirstLoad", "케어수납"))
+                  If loaded Then Invoke(GetType(modCareMain), "ProgramRun", "케어수납")
+              End Sub, steps)
+        Return loaded
+    End Function
+
+    ' Logs in at the login window.
+    Public Function Login(id As String, password As String) As UiStep
+        Return Upon(Of frmCareLogin)(Sub(f)
+                                         f.txtUserID.Text = id
+                                         f.txtPassword.Text = password
+                                         f.btnOk.PerformClick()
+                                     End Sub)
+    End Function
+
+    Public Function Sql(query As String, Optional db As String = "care") As DataTable
+        Return My_SELECT(myCon, query, db)
+    End Function
+
+    Public Sub Exec(query As String, Optional db As String = "care")
+        Using cmd As New MySqlCommand(query, myCon)
+            If myCon.Database <> db Then myCon.ChangeDatabase(db)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ' Runs action; meanwhile a timer on the same thread answers each message box from Answers (OK
+    ' when empty), recording its text in Messages, and takes each step in turn when the topmost
+    ' window fits it. After the time limit every open window is closed.
+    Public Sub Drive(action As Action, ParamArray steps() As UiStep)
+        Dim n As Integer = 0
+        Dim clock = Stopwatch.StartNew()
+        Dim t As New Timer With {.Interval = 60}
+        AddHandler t.Tick,
+            Sub()
+                Dim forms = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToList()
+                For Each f In forms
+                    If f.GetType().Name = "MessageBoxForm" AndAlso f.DialogResult = DialogResult.None Then
+                        Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                        Messages.Add(CStr(fi?.GetValue(f)))
+                        f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+                        Return
+                    End If
+                Next
+                If clock.Elapsed.TotalSeconds > 60 Then
+                    Messages.Add("TIMEOUT at step " & n)
+                    For Each f In forms : f.Close() : Next
+                ElseIf n < steps.Length AndAlso forms.Count > 0 AndAlso steps(n).Matches(forms.Last()) Then
+                    n += 1
+                    steps(n - 1).Act(forms.Last())
+                End If
+            End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Assert.DoesNotContain("TIMEOUT at step " & n, Messages)
+        Assert.Equal(steps.Length, n)
+    End Sub
+
+    ' Raises an event of a control (e.g. an FpSpread's CellClick) as a user's action would.
+    Public Sub Raise(target As Object, eventName As String, e As EventArgs)
+        Dim fi = target.GetType().GetField(eventName & "Event", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim d = CType(fi.GetValue(target), [Delegate])
+        d?.DynamicInvoke(target, e)
+    End Sub
+
+    Public Function Field(target As Object, name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static).GetValue(target)
+    End Function
+
+    Public Function Invoke(target As Object, name As String, ParamArray args() As Object) As Object
+        Dim t = If(TypeOf target Is Type, CType(target, Type), target.GetType())
+        Return t.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static).Invoke(If(TypeOf target Is Type, Nothing, target), args)
+    End Function
+End Module
