@@ -16,13 +16,16 @@ mysql -uroot -e "CREATE USER IF NOT EXISTS '$DBUSER'@'localhost' IDENTIFIED BY '
   SET GLOBAL sql_mode = '';"
 mysql -uroot < stubs/host/cs2002.sql
 mysql -uroot < stubs/host/cpm.sql
+SANGHO=${EVRAVO_SANGHO:-요양병원}
+# The host program keeps the hospital's name in its setup table; the main window's title reads it.
+mysql -uroot cs2002 -e "INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', '001', '$SANGHO')"
 if command -v lpadmin >/dev/null; then
   pgrep -x cupsd >/dev/null || service cups start >/dev/null 2>&1 || true
   lpstat -d 2>/dev/null | grep -q PDF || { lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd && lpadmin -d PDF; } || true
 fi
 run() { if [ -n "$DISPLAY" ]; then "$@"; else xvfb-run -a -s "-screen 0 1600x1000x24" "$@"; fi; }
 if [ "$1" = "--test" ]; then
-  run dotnet test galriVan.sln
+  DOTNET_CLI_UI_LANGUAGE=en run dotnet test galriVan.sln
   exit
 fi
 BIN=src/bin/Debug/net48
@@ -38,7 +41,7 @@ SitePassword=${EVRAVO_SITE_PASSWORD:-ADMIN1234}
 DBEtc=
 Setup118=
 Setup199=
-SangHo=${EVRAVO_SANGHO:-요양병원}
+SangHo=$SANGHO
 INI
 sed -i -e 's#<value>203.0.113.10</value>#<value>127.0.0.1</value>#' -e 's#<value>3108</value>#<value>3306</value>#' \
   -e 's#<value>root</value>#<value>'$DBUSER'</value>#' -e 's#<value>YOUR_DB_PASSWORD</value>#<value>'$DBPASS'</value>#' $BIN/EvraVo.exe.config

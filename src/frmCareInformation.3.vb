@@ -472,9 +472,6 @@ Partial Public Class frmCareInformation
         Dim ibR As modCareList.ibwonRecord = GetIbwonStruct_FromSpread(sprList.Sheets(0), sprList.Sheets(0).ActiveRowIndex)
         Dim siR As New modCareList.snBaseInfoRecord(True)
         If ibR.itAuto = 0 Then Exit Sub
-        If SprChartOne_GetStruct(0).itAuto <> ibR.itAuto Then
-            Msg("해당 입원내역을 먼저 불러오세요.", MessageBoxButtons.OK, 1, "") : Exit Sub
-        End If
         If PrevBaseInfoLoad(ibR, siR) = False Then
             Msg("이전 입원정보가 없습니다.", MessageBoxButtons.OK, 1, "") : Exit Sub
         End If

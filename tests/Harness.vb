@@ -8,6 +8,8 @@ Public Module Harness
     Public Messages As New List(Of String)
     Public Answers As New Queue(Of DialogResult)
     Private started As Boolean
+    ' The MariaDB port; EVRAVO_DB_PORT lets a second server on this machine serve a second checkout.
+    Public ReadOnly DbPort As String = If(Environment.GetEnvironmentVariable("EVRAVO_DB_PORT"), "3306")
 
     Public Class UiStep
         Public Matches As Func(Of Form, Boolean)
@@ -24,14 +26,21 @@ Public Module Harness
     Public Sub StartDb(Optional fresh As Boolean = False)
         If Not fresh AndAlso started AndAlso myCon IsNot Nothing AndAlso myCon.State = ConnectionState.Open Then Return
         Dim dir = IO.Path.GetDirectoryName(GetType(modCommon).Assembly.Location)
-        IO.File.WriteAllLines(IO.Path.Combine(dir, "EvraVo.ini"), {"Server=127.0.0.1", "Port=3306", "UserID=evravo",
+        IO.File.WriteAllLines(IO.Path.Combine(dir, "EvraVo.ini"), {"Server=127.0.0.1", "Port=" & DbPort, "UserID=evravo",
             "DbPassword=evravo", "DBDir=cs2002", "UserDir=127.0.0.1", "SitePassword=" & SitePassword, "DBEtc=",
             "Setup118=", "Setup199=", "SangHo=테스트요양병원"}, Text.Encoding.UTF8)
         Assert.True(DbConLoad(True))
+        started = True
+        ' The update server on this machine, as start.sh writes it into EvraVo.exe.config (Mono
+        ' reads settings from the test host's own config).
+        With galriVan.My.MySettings.Default
+            .Item("UpdateServer") = "127.0.0.1" : .Item("UpdatePort") = DbPort
+            .Item("UpdateUser") = "evravo" : .Item("UpdatePassword") = "evravo"
+        End With
+        Exec("INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES ('00', '001', '테스트요양병원')", "cs2002")
         For Each name In {"DBCreate", "TableNumCreate", "SaveConversion"}
             GetType(modCareMain).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, Nothing)
         Next
-        started = True
     End Sub
 
     ' The rest of Sub Main (which takes the test host's arguments for its program name): the
@@ -59,10 +68,12 @@ Public Module Harness
     End Function
 
     Public Function Sql(query As String, Optional db As String = "care") As DataTable
+        StartDb()
         Return My_SELECT(myCon, query, db)
     End Function
 
     Public Sub Exec(query As String, Optional db As String = "care")
+        StartDb()
         Using cmd As New MySqlCommand(query, myCon)
             If myCon.Database <> db Then myCon.ChangeDatabase(db)
             cmd.ExecuteNonQuery()
@@ -74,11 +85,12 @@ Public Module Harness
     ' window fits it. After the time limit every open window is closed.
     Public Sub Drive(action As Action, ParamArray steps() As UiStep)
         Dim n As Integer = 0
+        Messages.Clear()
         Dim clock = Stopwatch.StartNew()
         Dim t As New Timer With {.Interval = 60}
         AddHandler t.Tick,
             Sub()
-                Dim forms = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToList()
+                Dim forms = Application.OpenForms.Cast(Of Form)().Where(Function(f) Not f.IsDisposed AndAlso f.Visible).ToList()
                 For Each f In forms
                     If f.GetType().Name = "MessageBoxForm" AndAlso f.DialogResult = DialogResult.None Then
                         Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
@@ -92,7 +104,15 @@ Public Module Harness
                     For Each f In forms : f.Close() : Next
                 ElseIf n < steps.Length AndAlso forms.Count > 0 AndAlso steps(n).Matches(forms.Last()) Then
                     n += 1
-                    steps(n - 1).Act(forms.Last())
+                    ' Posted, so that a window the step opens doesn't hold up this timer.
+                    Dim s = steps(n - 1), top = forms.Last()
+                    top.BeginInvoke(Sub()
+                                        Try
+                                            s.Act(top)
+                                        Catch ex As Exception
+                                            Messages.Add("STEP " & n & " FAILED: " & ex.ToString())
+                                        End Try
+                                    End Sub)
                 End If
             End Sub
         t.Start()
@@ -102,15 +122,18 @@ Public Module Harness
             t.Stop()
             t.Dispose()
         End Try
-        Assert.DoesNotContain("TIMEOUT at step " & n, Messages)
-        Assert.Equal(steps.Length, n)
+        Assert.DoesNotContain(Messages, Function(m) m.StartsWith("TIMEOUT") OrElse m.StartsWith("STEP "))
+        Assert.True(steps.Length = n, "steps taken: " & n & "; messages: " & String.Join(" | ", Messages))
     End Sub
 
     ' Raises an event of a control (e.g. an FpSpread's CellClick) as a user's action would.
     Public Sub Raise(target As Object, eventName As String, e As EventArgs)
         Dim fi = target.GetType().GetField(eventName & "Event", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Dim d = CType(fi.GetValue(target), [Delegate])
-        d?.DynamicInvoke(target, e)
+        If fi Is Nothing Then
+            Invoke(target, "On" & eventName, e)
+        Else
+            CType(fi.GetValue(target), [Delegate])?.DynamicInvoke(target, e)
+        End If
     End Sub
 
     Public Function Field(target As Object, name As String) As Object

@@ -35,7 +35,7 @@ Public Class StartTests
     <Fact>
     Public Sub MemberLogsInAndIsLockedAfterFiveWrongPasswords()
         AddMember("nurse1", "Care!2345")
-        Messages.Clear()
+        Exec("DELETE FROM loginlog")
         Dim steps As New List(Of UiStep)
         For i = 1 To 5 : steps.Add(Login("nurse1", "wrong" & i)) : Next
         steps.Add(Upon(Of frmCareLogin)(Sub(f) f.btnCancel.PerformClick()))
@@ -57,7 +57,6 @@ Public Class StartTests
     <Fact>
     Public Sub PasswordChangeFromLoginLink()
         AddMember("nurse2", "Care!2345")
-        Messages.Clear()
         Assert.False(StartProgram(
             Upon(Of frmCareLogin)(Sub(f)
                                       f.txtUserID.Text = "nurse2"
@@ -90,7 +89,6 @@ Public Class StartTests
             cmd.Parameters.AddWithValue("@f", packed.ToArray())
             cmd.ExecuteNonQuery()
         End Using
-        Messages.Clear()
         Try
             Assert.False(StartProgram())
         Finally

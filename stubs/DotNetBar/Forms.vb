@@ -5,6 +5,17 @@ Namespace DevComponents.DotNetBar
     Public Class OfficeForm
         Inherits Form
         Public Property EnableGlass As Boolean = True
+        Private _closing As Boolean
+
+        ' Forms dispose themselves while shown modally (Me.Dispose() in a button's handler). Under
+        ' Mono that leaves the owner window disabled; closing first ends the dialog as Windows does.
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso Modal AndAlso Visible AndAlso Not _closing Then
+                _closing = True
+                Close()
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     ''' <summary>A Label; TextAlignment sets the horizontal place of the text, vertically centred.</summary>

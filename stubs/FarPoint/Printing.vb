@@ -119,6 +119,7 @@ Namespace FarPoint.Win.Spread
             If info.Orientation = PrintOrientation.Portrait Then Document.DefaultPageSettings.Landscape = False
             AddHandler Document.BeginPrint, Sub(s, e) pageNo = 0
             AddHandler Document.PrintPage, AddressOf PrintPage
+            AddHandler Document.QueryPageSettings, Sub(s, e) e.PageSettings.Landscape = Document.DefaultPageSettings.Landscape
         End Sub
 
         Private Function RowHeaderShown() As Boolean
@@ -203,11 +204,13 @@ Namespace FarPoint.Win.Spread
             Return lines
         End Function
 
-        Private Shared Function LineHeight(g As Graphics, line As HeaderLine, fallback As Font) As Single
-            Dim h As Single = fallback.GetHeight(g)
+        ' The page is drawn on a bitmap in screen pixels (96 per inch) and the bitmap is laid on
+        ' the paper: Mono's printer graphics place and clip text badly.
+        Private Shared Function LineHeight(line As HeaderLine, fallback As Font) As Single
+            Dim h As Single = fallback.GetHeight(96)
             For Each p In line.Parts
                 For Each r In p
-                    h = Math.Max(h, r.Font.GetHeight(g))
+                    h = Math.Max(h, r.Font.GetHeight(96))
                 Next
             Next
             Return h
@@ -221,24 +224,25 @@ Namespace FarPoint.Win.Spread
             Return w
         End Function
 
+        ''' <summary>Lays out (and draws when asked) the header; returns the height it takes.</summary>
         Private Function DrawHeader(g As Graphics, area As RectangleF, page As Integer, pageCount As Integer, draw As Boolean) As Single
             If String.IsNullOrEmpty(info.Header) Then Return 0
             Dim y As Single = area.Top
             For Each line As HeaderLine In ParseHeader(info.Header, page, pageCount)
-                Dim h As Single = LineHeight(g, line, baseFont)
+                Dim h As Single = LineHeight(line, baseFont)
                 If draw Then
                     For p As Integer = 0 To 2
                         Dim w As Single = PartWidth(g, line.Parts(p))
                         Dim x As Single = If(p = 0, area.Left, If(p = 1, area.Left + (area.Width - w) / 2, area.Right - w))
                         For Each r In line.Parts(p)
-                            g.DrawString(r.Text, r.Font, Brushes.Black, x, y + h - r.Font.GetHeight(g), StringFormat.GenericTypographic)
+                            g.DrawString(r.Text, r.Font, Brushes.Black, x, y + h - r.Font.GetHeight(96), StringFormat.GenericTypographic)
                             x += g.MeasureString(r.Text, r.Font, PointF.Empty, StringFormat.GenericTypographic).Width
                         Next
                     Next
                 End If
                 y += h
             Next
-            Return y - area.Top + 4
+            Return y - area.Top + 6
         End Function
 
         ' ---- pages ----
@@ -254,22 +258,20 @@ Namespace FarPoint.Win.Spread
             Return total
         End Function
 
-        Private Sub Paginate(g As Graphics, area As RectangleF, headerSpace As Single)
+        Private Sub Paginate(pageW As Single, pageH As Single)
             pages.Clear()
             Dim rhW, chH As Integer
             Dim total As Integer = GridWidths(rhW, chH)
-            Const px As Single = 100.0F / 96.0F
-            scale = px
-            If info.UseSmartPrint AndAlso total * px > area.Width Then
+            scale = 1.0F
+            If info.UseSmartPrint AndAlso total > pageW Then
                 Dim minFactor As Single = 0.3F
                 For Each rule In info.SmartPrintRules
                     If TypeOf rule Is ScaleRule Then minFactor = Math.Min(DirectCast(rule, ScaleRule).StartFactor, DirectCast(rule, ScaleRule).EndFactor)
                 Next
-                scale = px * Math.Max(minFactor, area.Width / (total * px))
+                scale = Math.Max(minFactor, pageW / total)
             End If
-            Dim pageW As Single = area.Width / scale - rhW
-            Dim pageH As Single = (area.Height - headerSpace) / scale - chH
-            ' column bands
+            Dim bandW As Single = pageW / scale - rhW
+            Dim bandH As Single = pageH / scale - chH
             Dim bands As New List(Of Integer())
             Dim c0 As Integer = 0
             While c0 < sheet.ColumnCount
@@ -277,7 +279,7 @@ Namespace FarPoint.Win.Spread
                 Dim c1 As Integer = c0
                 While c1 < sheet.ColumnCount
                     Dim cw As Single = If(sheet.ColumnList(c1).Visible, sheet.ColumnList(c1).Width, 0)
-                    If w + cw > pageW AndAlso c1 > c0 Then Exit While
+                    If w + cw > bandW AndAlso c1 > c0 Then Exit While
                     w += cw
                     c1 += 1
                 End While
@@ -292,7 +294,7 @@ Namespace FarPoint.Win.Spread
                 Dim r1 As Integer = r0
                 While r1 < sheet.RowCount
                     Dim rh As Single = If(sheet.RowList(r1).Visible, sheet.RowList(r1).Height, 0)
-                    If h + rh > pageH AndAlso r1 > r0 Then Exit While
+                    If h + rh > bandH AndAlso r1 > r0 Then Exit While
                     h += rh
                     r1 += 1
                 End While
@@ -310,32 +312,45 @@ Namespace FarPoint.Win.Spread
         Private Sub PrintPage(sender As Object, e As Printing.PrintPageEventArgs)
             Dim g As Graphics = e.Graphics
             Dim pb As Rectangle = e.PageBounds
+            ' Mono reports portrait bounds for a landscape page
+            If e.PageSettings.Landscape AndAlso pb.Width < pb.Height Then pb = New Rectangle(pb.X, pb.Y, pb.Height, pb.Width)
             Dim area As New RectangleF(pb.Left + info.Margin.Left, pb.Top + info.Margin.Top, pb.Width - info.Margin.Left - info.Margin.Right, pb.Height - info.Margin.Top - info.Margin.Bottom)
             If Not Document.OriginAtMargins Then area.Offset(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY)
-            Dim headerSpace As Single = DrawHeader(g, area, 1, 1, False)
-            If pageNo = 0 Then Paginate(g, area, headerSpace)
-            Dim pg As Integer() = pages(pageNo)
-            DrawHeader(g, area, pageNo + 1, pages.Count, True)
-            Dim rhW, chH As Integer
-            GridWidths(rhW, chH)
-            Dim w As Integer = rhW, h As Integer = chH
-            For c As Integer = pg(2) To pg(3)
-                If sheet.ColumnList(c).Visible Then w += CInt(sheet.ColumnList(c).Width)
-            Next
-            For r As Integer = pg(0) To pg(1)
-                If sheet.RowList(r).Visible Then h += CInt(sheet.RowList(r).Height)
-            Next
-            Dim x As Single = area.Left
-            If info.Centering = Centering.Horizontal OrElse info.Centering = Centering.Both Then x += Math.Max(0, (area.Width - w * scale) / 2)
-            Dim state = g.Save()
-            g.TranslateTransform(x, area.Top + headerSpace)
-            g.ScaleTransform(scale, scale)
-            Dim p As New GridPainter() With {.Sheet = sheet, .Bounds = New Rectangle(0, 0, w, h), .TopRow = pg(0), .LeftCol = pg(2), .Frozen = 0,
-                .ShowRowHeader = RowHeaderShown(), .ShowColumnHeader = ColumnHeaderShown(), .ShowGrid = info.ShowGrid, .ForPrint = True, .NoColor = Not info.ShowColor, .BaseFont = baseFont}
-            p.Compute()
-            If pg(1) >= pg(0) OrElse p.HeaderH > 0 Then p.Paint(g)
-            If info.ShowBorder Then g.DrawRectangle(Pens.Black, 0, 0, w - 1, h - 1)
-            g.Restore(state)
+            ' page in screen pixels, drawn k times finer
+            Const k As Integer = 3
+            Dim pw As Integer = Math.Max(1, CInt(area.Width * 0.96F))
+            Dim ph As Integer = Math.Max(1, CInt(area.Height * 0.96F))
+            Using bmp As New Bitmap(pw * k, ph * k)
+                Using bg As Graphics = Graphics.FromImage(bmp)
+                    bg.Clear(Color.White)
+                    bg.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAliasGridFit
+                    bg.ScaleTransform(k, k)
+                    Dim pageArea As New RectangleF(0, 0, pw, ph)
+                    Dim headerSpace As Single = DrawHeader(bg, pageArea, 1, 1, False)
+                    If pageNo = 0 Then Paginate(pw, ph - headerSpace)
+                    Dim pg As Integer() = pages(pageNo)
+                    DrawHeader(bg, pageArea, pageNo + 1, pages.Count, True)
+                    Dim rhW, chH As Integer
+                    GridWidths(rhW, chH)
+                    Dim w As Integer = rhW, h As Integer = chH
+                    For c As Integer = pg(2) To pg(3)
+                        If sheet.ColumnList(c).Visible Then w += CInt(sheet.ColumnList(c).Width)
+                    Next
+                    For r As Integer = pg(0) To pg(1)
+                        If sheet.RowList(r).Visible Then h += CInt(sheet.RowList(r).Height)
+                    Next
+                    Dim x As Single = 0
+                    If info.Centering = Centering.Horizontal OrElse info.Centering = Centering.Both Then x = Math.Max(0, (pw - w * scale) / 2)
+                    bg.TranslateTransform(x, headerSpace)
+                    bg.ScaleTransform(scale, scale)
+                    Dim p As New GridPainter() With {.Sheet = sheet, .Bounds = New Rectangle(0, 0, w, h), .TopRow = pg(0), .LeftCol = pg(2), .Frozen = 0,
+                        .ShowRowHeader = RowHeaderShown(), .ShowColumnHeader = ColumnHeaderShown(), .ShowGrid = info.ShowGrid, .ForPrint = True, .NoColor = Not info.ShowColor, .BaseFont = baseFont}
+                    p.Compute()
+                    p.Paint(bg)
+                    If info.ShowBorder Then bg.DrawRectangle(Pens.Black, 0, 0, w - 1, h - 1)
+                End Using
+                g.DrawImage(bmp, area)
+            End Using
             pageNo += 1
             e.HasMorePages = pageNo < pages.Count
         End Sub

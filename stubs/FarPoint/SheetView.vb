@@ -52,7 +52,7 @@ Namespace FarPoint.Win.Spread
         Inherits CellArea
         Public Overrides Function GetData(row As Integer, column As Integer, create As Boolean) As CellData
             If row < 0 OrElse row >= Sheet.RowList.Count OrElse column < 0 Then
-                If create Then Throw New ArgumentOutOfRangeException("row")
+                If create Then Return New CellData() ' outside the sheet: the write is dropped
                 Return Nothing
             End If
             Dim d As CellData = Nothing
@@ -75,7 +75,7 @@ Namespace FarPoint.Win.Spread
         Inherits CellArea
         Public Overrides Function GetData(row As Integer, column As Integer, create As Boolean) As CellData
             If column < 0 OrElse column >= Sheet.ColumnList.Count Then
-                If create Then Throw New ArgumentOutOfRangeException("column")
+                If create Then Return New CellData() ' outside the sheet: the write is dropped
                 Return Nothing
             End If
             Dim d As CellData = Nothing
@@ -110,7 +110,7 @@ Namespace FarPoint.Win.Spread
         Inherits CellArea
         Public Overrides Function GetData(row As Integer, column As Integer, create As Boolean) As CellData
             If row < 0 OrElse row >= Sheet.RowList.Count Then
-                If create Then Throw New ArgumentOutOfRangeException("row")
+                If create Then Return New CellData() ' outside the sheet: the write is dropped
                 Return Nothing
             End If
             Dim d As CellData = Nothing
