@@ -66,6 +66,7 @@ Namespace cspModCommon
                 cs &= "PORT=" & v("Port") & ";"
                 cs &= "UID=" & v("UserID") & ";"
                 cs &= "PWD=" & v("DbPassword") & ";"
+                cs &= "CHARSET=utf8;"
                 cs &= "ALLOW USER VARIABLES=TRUE;"
                 myCon = New MySqlConnection(cs)
                 myCon.Open()
