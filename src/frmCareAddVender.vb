@@ -293,9 +293,10 @@ Public Class frmCareAddVender
 
         ' Any answer except No goes ahead with the delete.
         If Msg("삭제 하시겠습니까?", MessageBoxButtons.YesNo) <> DialogResult.No Then
-            Call My_EXECUTE(myCon, SQL, "care")
-
+            ' Logged before the delete, as LogVender reads the row back.
             Call LogVender(Trim(txtCode.Text), "D")
+
+            Call My_EXECUTE(myCon, SQL, "care")
 
             Call VenderClear()
             Call VenderObjClear()

@@ -56,7 +56,7 @@ Public Class frmCareUser
     ''' True means the next save inserts a new account; False means it updates the one read by
     ''' userRead.
     ''' </summary>
-    Private NewID As Boolean
+    Private NewID As Boolean = True
     ''' <summary>
     ''' LogSave writes whatever this holds. It is set only when usrReadFromID finds a record, so it
     ''' holds the last account read, not the values just saved.

@@ -1,4 +1,5 @@
 ' Issue 10: the lists under 기타 and the vendor and user screens under 관리, opened from the main window.
+Imports System.Drawing
 Imports FarPoint.Win.Spread
 
 <Collection("program")>
@@ -21,7 +22,7 @@ Public Class ListTests
 
     ' A step that closes the save dialog of 엑셀 (Mono shows it as a form of its own).
     Private Shared Function CancelFileDialog() As UiStep
-        Return New UiStep With {.Matches = Function(f) f.GetType().Name.Contains("FileDialog"), .Act = Sub(f) f.Close()}
+        Return New UiStep With {.Matches = Function(f) f.GetType().FullName = "System.Windows.Forms.CommonDialog+DialogForm", .Act = Sub(f) f.Close()}
     End Function
 
     <Fact>
@@ -52,5 +53,108 @@ Public Class ListTests
                                  End Sub))
         Assert.Contains("은행명이 없습니다..", Messages)
         Assert.Equal(0, Sql("SELECT * FROM br").Rows.Count)
+    End Sub
+    <Fact>
+    Public Sub VendorAddChangeDeleteWithImagesAndRefusedCodes()
+        StartDb()
+        Exec("DELETE FROM vender WHERE vender_auto IN ('0012')")
+        Exec("DELETE FROM venderlog")
+        FromMain(Function(m) m.btnVender,
+            Upon(Of frmCareAddVender)(Sub(f)
+                                          Assert.True(f.CompanyInfoPanel.Enabled)
+                                          For Each code In {"0000", "9999", "12"}
+                                              f.txtCode.Text = code
+                                              Raise(f.txtCode, "Leave", EventArgs.Empty)
+                                          Next
+                                          Assert.Equal("0012", f.txtCode.Text)
+                                          f.txtVender.Text = "행복요양" : f.txtCeo.Text = "김대표" : f.txtSaup.Text = "123-45-67890"
+                                          f.StampPictureBox.Image = New Bitmap(8, 8)
+                                          f.pbox2.Image = New Bitmap(16, 8)
+                                          f.btnSave.PerformClick()
+                                          f.txtCode.Text = "12"
+                                          Raise(f.txtCode, "Leave", EventArgs.Empty)
+                                          f.btnSave.PerformClick()
+                                          Dim row = Enumerable.Range(0, f.sprVender.Sheets(0).RowCount).First(Function(r) f.sprVender.Sheets(0).Cells(r, 0).Text = "0012")
+                                          Raise(f.sprVender, "CellDoubleClick", Click(row))
+                                          Assert.Equal("행복요양", f.txtVender.Text)
+                                          Assert.NotNull(f.StampPictureBox.Image)
+                                          f.txtCeo.Text = "이대표"
+                                          f.btnSave.PerformClick()
+                                          Assert.Equal("이대표", Sql("SELECT vender_ceo FROM vender WHERE vender_auto = '0012'").Rows(0)(0))
+                                          Dim img = CType(Sql("SELECT vender_sign2 FROM vender WHERE vender_auto = '0012'").Rows(0)(0), Byte())
+                                          Assert.Equal(16, New Bitmap(New IO.MemoryStream(img)).Width)
+                                          Raise(f.sprVender, "CellDoubleClick", Click(row))
+                                          Answers.Enqueue(DialogResult.Yes)
+                                          f.btnDelete.PerformClick()
+                                          f.btnExit.PerformClick()
+                                      End Sub))
+        Assert.Contains(Messages, Function(m) m.StartsWith("0000 코드는 사용 할 수 없는"))
+        Assert.Contains(Messages, Function(m) m.StartsWith("9999 코드는 사용 할 수 없는"))
+        Assert.Contains(Messages, Function(m) m.StartsWith("존재하는 코드입니다."))
+        Assert.Equal(0, Sql("SELECT * FROM vender WHERE vender_auto = '0012'").Rows.Count)
+        Assert.Equal({"A", "U", "D"}, Sql("SELECT vl_type FROM venderlog ORDER BY vl_auto").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub UserAddChangeResetDeleteAndLogs()
+        StartDb()
+        Exec("DELETE FROM member WHERE user_id = 'clerk1'")
+        Exec("REPLACE vender SET vender_auto = '0021', vender_nm = '서울지점', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
+        Dim stamp = Format(Now, "yyyyMMddHHmmss")
+        For Each log In {"loginlog ll", "snbaseinfolog sbil", "caresunaplog cl", "tongjangcarelog tl"}
+            Exec("DELETE FROM " & log.Split(" "c)(0) & " WHERE " & log.Split(" "c)(1) & "_user = 'clerk1'")
+        Next
+        Exec("INSERT INTO loginlog (ll_date, ll_user, ll_username, ll_status) VALUES ('" & stamp & "', 'clerk1', '직원1', '0')")
+        Exec("INSERT INTO snbaseinfolog (sbil_date, sbil_user) VALUES ('" & stamp & "', 'clerk1')")
+        Exec("INSERT INTO caresunaplog (cl_date, cl_user) VALUES ('" & stamp & "', 'clerk1')")
+        Exec("INSERT INTO tongjangcarelog (tl_date, tl_user) VALUES ('" & stamp & "', 'clerk1')")
+        Dim found(3) As Integer
+        FromMain(Function(m) m.btnManagement,
+            Upon(Of frmCareUser)(Sub(f)
+                                     f.txtUser.Text = "clerk1" : f.txtName.Text = "직원1" : f.txtPass.Text = "abc12"
+                                     f.btnSave.PerformClick()
+                                     f.txtPass.Text = "Care!2345"
+                                     f.cmbVender.SelectedItem = "0021 | 서울지점"
+                                     f.chk1.Checked = True
+                                     f.dtpJungji.Text = "2030-12-31"
+                                     f.btnSave.PerformClick()
+                                     Dim sh = f.sprUserList1.ActiveSheet
+                                     Dim row = Enumerable.Range(0, sh.RowCount).First(Function(r) sh.Cells(r, 0).Text = "clerk1")
+                                     Assert.Equal("서울지점", sh.Cells(row, sh.Columns("거래처명").Index).Text)
+                                     Raise(f.sprUserList1, "CellDoubleClick", Click(row))
+                                     f.txtName.Text = "직원하나"
+                                     f.btnSave.PerformClick()
+                                     f.btnChange.PerformClick()
+                                 End Sub),
+            Upon(Of frmCarePassChange)(Sub(f)
+                                           f.txtNewPassword.Text = "New!23456"
+                                           f.txtRePassword.Text = "New!23456"
+                                           f.btnChange.PerformClick()
+                                       End Sub),
+            Upon(Of frmCareUser)(Sub(f) f.btnKita.PerformClick()),
+            Upon(Of frmCareLog)(Sub(f)
+                                    Dim sh = f.sprList.Sheets(0)
+                                    sh.SetActiveCell(Enumerable.Range(0, sh.RowCount).First(Function(r) sh.Cells(r, sh.Columns("사용자").Index).Text = "clerk1"), 0)
+                                    Dim sprs = {f.sprLogin, f.sprInformation, f.sprSunap, f.sprTong}
+                                    For i = 0 To 3
+                                        f.tabList.SelectedTabIndex = i
+                                        f.btnSearch.PerformClick()
+                                        found(i) = sprs(i).Sheets(0).RowCount
+                                    Next
+                                    f.btnExcel.PerformClick()
+                                End Sub),
+            CancelFileDialog(),
+            Upon(Of frmCareLog)(Sub(f) f.btnExit.PerformClick()),
+            Upon(Of frmCareUser)(Sub(f)
+                                     f.txtUser.Text = "clerk1"
+                                     Answers.Enqueue(DialogResult.Yes)
+                                     f.btnDelete.PerformClick()
+                                     f.btnExit.PerformClick()
+                                 End Sub))
+        Assert.Contains(Messages, Function(m) m.StartsWith("입력하신 비밀번호가 보안에 취약합니다."))
+        Dim u = Sql("SELECT * FROM member WHERE user_id = 'clerk1'").Rows(0)
+        Assert.Equal(New Object() {"직원하나", "0021", "20301231", "T", "1"}, {u("user_name"), u("user_bu"), u("user_jungji"), u("user_etc1"), u("user_dc")})
+        Assert.Equal(modCareLogin.passwordEncryption("SHA256", "New!23456"), u("user_pass"))
+        Assert.Equal({1, 1, 1, 1}, found)
     End Sub
 End Class
