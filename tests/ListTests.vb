@@ -25,6 +25,10 @@ Public Class ListTests
         Return New UiStep With {.Matches = Function(f) f.GetType().FullName = "System.Windows.Forms.CommonDialog+DialogForm", .Act = Sub(f) f.Close()}
     End Function
 
+    Private Shared Sub AddVendor()
+        Exec("REPLACE vender SET vender_auto = '0021', vender_nm = '서울지점', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
+    End Sub
+
     <Fact>
     Public Sub BankAccountAddChangeDeleteAndMissingField()
         StartDb()
@@ -99,7 +103,7 @@ Public Class ListTests
     Public Sub UserAddChangeResetDeleteAndLogs()
         StartDb()
         Exec("DELETE FROM member WHERE user_id = 'clerk1'")
-        Exec("REPLACE vender SET vender_auto = '0021', vender_nm = '서울지점', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
+        AddVendor()
         Dim stamp = Format(Now, "yyyyMMddHHmmss")
         For Each log In {"loginlog ll", "snbaseinfolog sbil", "caresunaplog cl", "tongjangcarelog tl"}
             Exec("DELETE FROM " & log.Split(" "c)(0) & " WHERE " & log.Split(" "c)(1) & "_user = 'clerk1'")
@@ -156,5 +160,39 @@ Public Class ListTests
         Assert.Equal(New Object() {"직원하나", "0021", "20301231", "T", "1"}, {u("user_name"), u("user_bu"), u("user_jungji"), u("user_etc1"), u("user_dc")})
         Assert.Equal(modCareLogin.passwordEncryption("SHA256", "New!23456"), u("user_pass"))
         Assert.Equal({1, 1, 1, 1}, found)
+    End Sub
+    <Fact>
+    Public Sub PaymentListFillsMonthsAndArrearsForAYear()
+        StartDb()
+        Dim yy = Format(Today, "yyyy")
+        AddVendor()
+        Exec("DELETE FROM snbatch WHERE snb_chart = 'T0000001'")
+        Exec("INSERT INTO snbatch (snb_itauto, snb_chart, snb_suname, snb_ibymd, snb_vender, snb_ym, snb_ymd, snb_fymd, snb_lymd, snb_carecheck, snb_dc, " &
+             "snb_carekumak, snb_daiperkumak, snb_etckumak, snb_carerest, snb_daiperrest, snb_etcrest) VALUES " &
+             "(1, 'T0000001', '김환자', '" & yy & "0301', '0021', '" & yy & "03', '" & yy & "0331', '" & yy & "0301', '" & yy & "0331', '1', '0', 300000, 20000, 0, 100000, 0, 0)")
+        Dim cells As New List(Of String)
+        FromMain(Function(m) m.btnBatchList,
+            Upon(Of frmCarePaymentList)(Sub(f)
+                                            f.cmbVender.SelectedItem = "0021 | 서울지점"
+                                            f.btnSearch.PerformClick()
+                                            Dim sh = f.sprList.Sheets(0)
+                                            Dim row = Enumerable.Range(0, sh.RowCount).First(Function(r) sh.Cells(r, sh.Columns("차트번호").Index).Text = "T0000001")
+                                            For Each c In {"간병비(대상)3", "기저귀(대상)3", "미납금액(케어)3", "간병비(현재미납케어)"}
+                                                cells.Add(sh.Cells(row, sh.Columns(c).Index).Text)
+                                            Next
+                                            f.chkTewonMinap.Checked = True
+                                            f.btnSearch.PerformClick()
+                                            f.chkTewonMinap.Checked = False
+                                            f.btnSearch.PerformClick()
+                                            Answers.Enqueue(DialogResult.Yes)
+                                            f.btnPrint.PerformClick()
+                                            f.btnCancel.PerformClick()
+                                            cells.Add(CStr(sh.RowCount))
+                                            f.btnExcel.PerformClick()
+                                        End Sub),
+            CancelFileDialog(),
+            Upon(Of frmCarePaymentList)(Sub(f) f.btnExit.PerformClick()))
+        Assert.Equal({"300,000", "20,000", "100,000", "100,000", "0"}, cells)
+        Assert.Contains("출력하시겠습니까?", Messages)
     End Sub
 End Class
