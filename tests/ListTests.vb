@@ -195,4 +195,37 @@ Public Class ListTests
         Assert.Equal({"300,000", "20,000", "100,000", "100,000", "0"}, cells)
         Assert.Contains("출력하시겠습니까?", Messages)
     End Sub
+    <Fact>
+    Public Sub CarePaymentListByDatesChartAndVendor()
+        StartDb()
+        AddVendor()
+        Exec("DELETE FROM snbatch WHERE snb_chart = 'T0000002'")
+        Exec("INSERT INTO snbatch (snb_itauto, snb_chart, snb_suname, snb_ibymd, snb_vender, snb_ym, snb_fymd, snb_lymd, snb_carecheck, snb_dc, snb_carekumak) " &
+             "VALUES (2, 'T0000002', '이환자', '20250301', '0021', '202503', '20250301', '20250331', '1', '0', 300000)")
+        Dim auto = Sql("SELECT snb_auto FROM snbatch WHERE snb_chart = 'T0000002'").Rows(0)(0)
+        Exec("DELETE FROM snbatchlist WHERE snbl_snymd = '20250410'")
+        For seq = 1 To 2
+            Exec("INSERT INTO snbatchlist (snbl_snbauto, snbl_section, snbl_seq, snbl_snymd, snbl_dc, snbl_carekumak, snbl_carecashkumak) VALUES (" & auto & ", '1', " & seq & ", '20250410', '0', 300000, " & seq * 100000 & ")")
+        Next
+        Dim dates As New List(Of String)
+        FromMain(Function(m) m.btnBatchCareList,
+            Upon(Of frmCarePaymentCareList)(Sub(f)
+                                                f.StartDatePicker.Value = New Date(2025, 4, 10) : f.EndDatePicker.Value = New Date(2025, 4, 10)
+                                                f.txtChart.Text = "T0000002"
+                                                f.cmbVender.SelectedItem = "0021 | 서울지점"
+                                                For Each overlap In {False, True}
+                                                    f.chkOverLap.Checked = overlap
+                                                    f.btnSearch.PerformClick()
+                                                    Dim sh = f.sprList.Sheets(0)
+                                                    dates.Add(String.Join(",", Enumerable.Range(0, sh.RowCount).Select(Function(r) sh.Cells(r, sh.Columns("수납일자").Index).Text & "/" & sh.Cells(r, sh.Columns("현금금액(간병비)").Index).Text)))
+                                                Next
+                                                Answers.Enqueue(DialogResult.Yes)
+                                                f.btnPrint.PerformClick()
+                                                f.btnExcel.PerformClick()
+                                            End Sub),
+            CancelFileDialog(),
+            Upon(Of frmCarePaymentCareList)(Sub(f) f.btnExit.PerformClick()))
+        Assert.Equal({"2025-04-10/100,000,/200,000", "2025-04-10/100,000,2025-04-10/200,000"}, dates)
+        Assert.Contains("출력하시겠습니까?", Messages)
+    End Sub
 End Class
