@@ -9,11 +9,7 @@ Public Class ListTests
         Dim all As New List(Of UiStep) From {Login("ADMIN", SitePassword), Upon(Of frmCareMain)(Sub(f) menu(f).PerformClick())}
         all.AddRange(steps)
         all.Add(Upon(Of frmCareMain)(Sub(f) f.Close()))
-        Try
-            Assert.True(StartProgram(all.ToArray()))
-        Finally
-            IO.File.WriteAllLines("/tmp/wt10msgs.txt", Messages)
-        End Try
+        Assert.True(StartProgram(all.ToArray()))
     End Sub
 
     Private Shared Function Click(row As Integer, Optional column As Integer = 0) As CellClickEventArgs
@@ -226,6 +222,36 @@ Public Class ListTests
             CancelFileDialog(),
             Upon(Of frmCarePaymentCareList)(Sub(f) f.btnExit.PerformClick()))
         Assert.Equal({"2025-04-10/100,000,/200,000", "2025-04-10/100,000,2025-04-10/200,000"}, dates)
+        Assert.Contains("출력하시겠습니까?", Messages)
+    End Sub
+    <Fact>
+    Public Sub AdvanceListShowsDepositsWithRefundsAndMemos()
+        StartDb()
+        Exec("DELETE FROM it WHERE it_auto = 903", "cs2002")
+        Exec("INSERT INTO it (it_auto, it_chart, it_suname, it_sex, it_ibymd, it_bscode, it_gubun) VALUES (903, '00000903', '박환자', 'M', '20250101', '0101', '1')", "cs2002")
+        Exec("DELETE FROM snbatchmoney WHERE snbm_chart = '00000903'")
+        Exec("INSERT INTO snbatchmoney (snbm_itauto, snbm_chart, snbm_section, snbm_kind, snbm_ymd, snbm_depositkumak, snbm_dc) VALUES (903, '00000903', '0', '2', '20250105', 500000, '0')")
+        Dim inAuto = Sql("SELECT snbm_auto FROM snbatchmoney WHERE snbm_chart = '00000903'").Rows(0)(0)
+        Exec("INSERT INTO snbatchmoney (snbm_itauto, snbm_chart, snbm_section, snbm_kind, snbm_ymd, snbm_depositkumak, snbm_depositrest, snbm_snbmauto, snbm_dc) VALUES (903, '00000903', '1', '2', '20250120', 200000, 300000, " & inAuto & ", '0')")
+        Exec("DELETE FROM sbmoney WHERE sm_snbmauto = " & inAuto)
+        Exec("INSERT INTO sbmoney (sm_snbmauto, sm_memo) VALUES (" & inAuto & ", 'memo 1')")
+        Dim cells As New List(Of String)
+        FromMain(Function(m) m.btnAdvenceList,
+            Upon(Of frmCareAdvanceList)(Sub(f)
+                                            f.dtpSymd.Value = New Date(2025, 1, 1) : f.dtpEymd.Value = New Date(2025, 1, 31)
+                                            f.txtChart.Text = "00000903"
+                                            f.btnSearch.PerformClick()
+                                            Dim sh = f.sprList.Sheets(0)
+                                            For Each c In {"수진자명", "입금일자", "입금금액", "입금비고", "출금일자", "출금금액", "남은금액"}
+                                                cells.Add(sh.Cells(0, sh.Columns(c).Index).Text)
+                                            Next
+                                            Answers.Enqueue(DialogResult.Yes)
+                                            f.btnPrint.PerformClick()
+                                            f.btnExcel.PerformClick()
+                                        End Sub),
+            CancelFileDialog(),
+            Upon(Of frmCareAdvanceList)(Sub(f) f.btnExit.PerformClick()))
+        Assert.Equal({"박환자", "2025-01-05", "500,000", "memo 1", "2025-01-20", "200,000", "300,000"}, cells)
         Assert.Contains("출력하시겠습니까?", Messages)
     End Sub
 End Class
