@@ -168,7 +168,8 @@ Namespace FarPoint.Win.Spread
         Public Property Value As Object
             Get
                 Dim d = First()
-                If d Is Nothing Then
+                ' A header cell whose value was cleared by Column.Label shows (and gives) the label.
+                If d Is Nothing OrElse (d.Value Is Nothing AndAlso Not TypeOf Area Is DataArea) Then
                     If TypeOf Area Is DataArea Then Return Nothing
                     Dim t As String = Area.DefaultText(r1, c1)
                     Return If(t = "", Nothing, t)
