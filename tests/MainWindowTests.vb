@@ -119,4 +119,132 @@ Public Class MainWindowTests
         Assert.Equal("김철수", sortedFirst)
         Assert.Equal("00009001", found)
     End Sub
+    ' Job 2: amounts typed in the 간병비 box spread over the ticked bills (bottom first) and, with
+    ' 선납금액사용 ticked, the deposit is drawn; more than the unpaid total is refused.
+    <Fact>
+    Public Sub PaymentSpreadsOverBillsAndDrawsDeposit()
+        Seed(deposit:=100000)
+        Dim refused As String = "x", ticked As String = "", useDeposit As Boolean
+        Assert.True(StartProgram(Login("ADMIN", SitePassword),
+            Upon(Of frmCareMain)(Sub(f)
+                                     PickPatient(f)
+                                     useDeposit = f.chkAdvanceMinusCare.Checked
+                                     f.txtCareKumak0.Text = "999,999"
+                                     Leave(f.txtCareKumak0)
+                                     refused = f.txtCareKumak0.Text
+                                     f.txtCareKumak0.Text = "350,000"
+                                     Leave(f.txtCareKumak0)
+                                     Dim b = f.sprBatch.Sheets(0)
+                                     ticked = String.Join(",", Enumerable.Range(0, b.RowCount).Select(Function(r) CStr(b.Cells(r, 0).Value) & "/" & Cell(b, r, "현금(간병비)") & "/" & Cell(b, r, "수납차액(간병비)")))
+                                     f.btnSunap.PerformClick()
+                                     f.Close()
+                                 End Sub)))
+        Assert.Contains("간병비금액이 간병비미납금액보다 더 큽니다.!!", Messages)
+        Assert.Equal("", refused)
+        Assert.True(useDeposit)
+        Assert.Equal("True/50,000/150,000,True/300,000/0", ticked)
+        Assert.Equal(350000.0, CDbl(Sql("SELECT cs_inkumak FROM caresunap WHERE cs_chart = '00009001'").Rows(0)(0)))
+        Assert.Equal(1, Sql("SELECT * FROM caresunaplog").Rows.Count)
+        Assert.Equal("0,1|150000,1", String.Join("|", Sql("SELECT snb_carerest, snb_carecheck FROM snbatch WHERE snb_carecheck <> '2' AND snb_chart = '00009001' ORDER BY snb_fymd").Rows.Cast(Of DataRow).Select(Function(r) r(0) & "," & r(1))))
+        Assert.Equal("350000,100000", String.Join(",", Sql("SELECT SUM(snbl_carecashkumak), SUM(snbl_depositkumak) FROM snbatchlist").Rows(0).ItemArray))
+        Assert.Equal(2, Sql("SELECT * FROM snbatchlog").Rows.Count)
+        Assert.Equal("0,1", String.Join(",", Sql("SELECT snbm_depositrest, (SELECT COUNT(*) FROM snbatchmoney WHERE snbm_section = '1') FROM snbatchmoney WHERE snbm_section = '0'").Rows(0).ItemArray))
+    End Sub
+
+    ' Job 3: an amount entered per bill (double-click, frmCareSunapAdd), paid by bank transfer, and
+    ' 출력 prints the receipt on the default printer.
+    <Fact>
+    Public Sub PerBillPaymentByTransferPrintsReceipt()
+        Seed()
+        Exec("INSERT INTO br (br_code, br_myung, br_username, br_toyak) VALUES ('0000001', '국민은행', '요양원', '123-456-789')")
+        Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before = If(IO.Directory.Exists(pdfDir), IO.Directory.GetFiles(pdfDir).Length, 0)
+        Assert.True(StartProgram(Login("ADMIN", SitePassword),
+            Upon(Of frmCareMain)(Sub(f)
+                                     PickPatient(f)
+                                     f.sprBatch.Sheets(0).SetActiveCell(1, 1)
+                                     Raise(f.sprBatch, "CellDoubleClick", Click(1))
+                                     f.chkBank.Checked = True
+                                     Harness.Invoke(f.cmbBank, "OnEnter", EventArgs.Empty)
+                                     f.cmbBank.SelectedIndex = 0
+                                     f.txtPerson.Text = "박보호"
+                                     f.txtBankKumak.Text = "50,000"
+                                     f.btnSunapPrt.PerformClick()
+                                     f.Close()
+                                 End Sub),
+            Upon(Of frmCareSunapAdd)(Sub(d)
+                                         d.txtCash1.Text = "50,000"
+                                         Leave(d.txtCash1)
+                                         d.btnSave.PerformClick()
+                                     End Sub)))
+        Assert.Equal(50000.0, CDbl(Sql("SELECT cs_intongjang FROM caresunap").Rows(0)(0)))
+        Assert.Equal("1,50000,박보호", String.Join(",", Sql("SELECT tj_gubun, tj_inkumak, tj_inname FROM tongjangcare").Rows(0).ItemArray))
+        Assert.Equal("300000,0", String.Join(",", Sql("SELECT snb_carerest, snb_daiperrest FROM snbatch WHERE snb_fymd = '" & Ib8 & "' AND snb_chart = '00009001'").Rows(0).ItemArray))
+        Dim clock = Stopwatch.StartNew()
+        While clock.Elapsed.TotalSeconds < 20 AndAlso If(IO.Directory.Exists(pdfDir), IO.Directory.GetFiles(pdfDir).Length, 0) <= before
+            Threading.Thread.Sleep(250)
+        End While
+        Assert.True(IO.Directory.GetFiles(pdfDir).Length > before, "no receipt printed")
+    End Sub
+
+    ' Job 4: 선납금추가 (cash and card), the 선납금액 box and its list, then 선납금환불.
+    <Fact>
+    Public Sub DepositAddListAndRefund()
+        Seed()
+        Dim added As String = "", listed As Integer, refunded As String = ""
+        Answers.Clear()
+        Assert.True(StartProgram(Login("ADMIN", SitePassword),
+            Upon(Of frmCareMain)(Sub(f)
+                                     PickPatient(f)
+                                     f.btnPSunap.PerformClick()
+                                     added = f.txtAdvanceKumak.Text
+                                     Raise(f.txtAdvanceKumak, "DoubleClick", EventArgs.Empty)
+                                     Dim l = Application.OpenForms.OfType(Of frmCareAdvanceList)().Single()
+                                     listed = l.sprList.Sheets(0).RowCount
+                                     l.Close()
+                                     Answers.Enqueue(DialogResult.Yes)
+                                     f.btnPSunapDel.PerformClick()
+                                     refunded = f.txtAdvanceKumak.Text
+                                     f.Close()
+                                 End Sub),
+            Upon(Of frmCareSeonnap)(Sub(d)
+                                        d.txtCashKumak.Text = "100,000"
+                                        d.txtCard.Text = "50,000"
+                                        d.btnAdd.PerformClick()
+                                    End Sub)))
+        Assert.Equal("150,000", added)
+        Assert.True(listed >= 1)
+        Assert.Contains("선납금액을 전부 환불하시겠습니까?", Messages)
+        Assert.Equal("0", refunded)
+        Assert.Equal("150000,0,100000,50000", String.Join(",", Sql("SELECT snbm_depositkumak, snbm_depositrest, snbm_etc1, snbm_etc2 FROM snbatchmoney WHERE snbm_section = '0' AND snbm_kind = '2'").Rows(0).ItemArray))
+        Assert.Equal("150000", String.Join(",", Sql("SELECT snbm_depositkumak FROM snbatchmoney WHERE snbm_section = '1' AND snbm_kind = '3'").Rows(0).ItemArray))
+        ' (sbmoney takes the care database's default character set, so the memo itself isn't compared.)
+        Assert.Equal(1, Sql("SELECT * FROM sbmoney WHERE sm_snbmauto = (SELECT snbm_auto FROM snbatchmoney WHERE snbm_section = '1')").Rows.Count)
+    End Sub
+
+    ' Job 5: right-click a bill ▸ 거래처변환 moves it to another vendor. Vendors are offered to
+    ' part-9 staff (the built-in ADMIN has no vendor part and is offered 미등록 only).
+    <Fact>
+    Public Sub BillVendorChange()
+        Seed()
+        Exec("INSERT INTO vender (vender_auto, vender_nm, vender_endymd, vender_dc) VALUES ('0001', '행복간병', '99991231', '0')")
+        StartTests.AddMember("clerk9", "Care!2345")
+        Dim shown As String = ""
+        Assert.True(StartProgram(Login("clerk9", "Care!2345"),
+            Upon(Of frmCareMain)(Sub(f)
+                                     PickPatient(f)
+                                     Raise(f.sprBatch, "CellClick", Click(0, 1, MouseButtons.Right))
+                                     f.ctmsBatch.Close()
+                                     f.거래처변환.PerformClick()
+                                     shown = Cell(f.sprBatch.Sheets(0), 0, "거래처")
+                                     f.Close()
+                                 End Sub),
+            Upon(Of frmCareChangeVender)(Sub(d)
+                                             d.cmbVender.SelectedItem = "0001 | 행복간병"
+                                             d.btnAdd.PerformClick()
+                                         End Sub)))
+        Assert.Equal("행복간병", shown)
+        Assert.Equal("0001", Sql("SELECT snb_vender FROM snbatch WHERE snb_fymd = '" & Format(Now.AddDays(-10), "yyyyMMdd") & "'").Rows(0)(0))
+        Assert.Equal(3, Sql("SELECT * FROM snbatch WHERE snb_vender = '9999'").Rows.Count)
+    End Sub
 End Class
