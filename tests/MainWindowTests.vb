@@ -159,8 +159,10 @@ Public Class MainWindowTests
         Exec("INSERT INTO br (br_code, br_myung, br_username, br_toyak) VALUES ('0000001', '국민은행', '요양원', '123-456-789')")
         Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim before = If(IO.Directory.Exists(pdfDir), IO.Directory.GetFiles(pdfDir).Length, 0)
+        Dim printDialog As String = ""
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
             Upon(Of frmCareMain)(Sub(f)
+                                     f.btnPrtSet.PerformClick()
                                      PickPatient(f)
                                      f.sprBatch.Sheets(0).SetActiveCell(1, 1)
                                      Raise(f.sprBatch, "CellDoubleClick", Click(1))
@@ -172,11 +174,17 @@ Public Class MainWindowTests
                                      f.btnSunapPrt.PerformClick()
                                      f.Close()
                                  End Sub),
+            New UiStep With {.Matches = Function(w) w.Text = "Print",
+                             .Act = Sub(w)
+                                        printDialog = w.GetType().Name
+                                        w.Close()
+                                    End Sub},
             Upon(Of frmCareSunapAdd)(Sub(d)
                                          d.txtCash1.Text = "50,000"
                                          Leave(d.txtCash1)
                                          d.btnSave.PerformClick()
                                      End Sub)))
+        Assert.NotEqual("", printDialog)
         Assert.Equal(50000.0, CDbl(Sql("SELECT cs_intongjang FROM caresunap").Rows(0)(0)))
         Assert.Equal("1,50000,박보호", String.Join(",", Sql("SELECT tj_gubun, tj_inkumak, tj_inname FROM tongjangcare").Rows(0).ItemArray))
         Assert.Equal("300000,0", String.Join(",", Sql("SELECT snb_carerest, snb_daiperrest FROM snbatch WHERE snb_fymd = '" & Ib8 & "' AND snb_chart = '00009001'").Rows(0).ItemArray))
