@@ -68,6 +68,7 @@ Namespace cspModCommon
                 cs &= "PWD=" & v("DbPassword") & ";"
                 cs &= "CHARSET=utf8;"
                 cs &= "ALLOW USER VARIABLES=TRUE;"
+                cs &= "CHARSET=utf8mb4;"
                 myCon = New MySqlConnection(cs)
                 myCon.Open()
             Catch ex As Exception
