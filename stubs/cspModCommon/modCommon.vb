@@ -66,7 +66,6 @@ Namespace cspModCommon
                 cs &= "PORT=" & v("Port") & ";"
                 cs &= "UID=" & v("UserID") & ";"
                 cs &= "PWD=" & v("DbPassword") & ";"
-                cs &= "CHARSET=utf8;"
                 cs &= "ALLOW USER VARIABLES=TRUE;"
                 cs &= "CHARSET=utf8mb4;"
                 myCon = New MySqlConnection(cs)
