@@ -96,6 +96,32 @@ Public Class ListTests
     End Sub
 
     <Fact>
+    Public Sub ManagerScreensUnlockOnlyWithSitePassword()
+        StartTests.AddMember("boss9", "Care!2345")
+        Dim enabled As New List(Of Boolean)
+        Dim unlock = Sub(box As TextBox, panel As Control)
+                         For Each pass In {"wrong1", SitePassword}
+                             box.Text = pass
+                             Raise(box, "KeyDown", New KeyEventArgs(Keys.Enter))
+                             enabled.Add(panel.Enabled)
+                         Next
+                     End Sub
+        Assert.True(StartProgram(Login("boss9", "Care!2345"), Upon(Of frmCareMain)(Sub(f) f.btnVender.PerformClick()),
+            Upon(Of frmCareAddVender)(Sub(f)
+                                          unlock(f.txtManagerPass, f.CompanyInfoPanel)
+                                          f.btnExit.PerformClick()
+                                      End Sub),
+            Upon(Of frmCareMain)(Sub(f) f.btnManagement.PerformClick()),
+            Upon(Of frmCareUser)(Sub(f)
+                                     unlock(f.txtManagerPass, f.pnlBon)
+                                     f.btnExit.PerformClick()
+                                 End Sub),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Assert.Equal({False, True, False, True}, enabled)
+        Assert.Equal(2, Messages.Where(Function(m) m = "패스워드가 맞지 않습니다.").Count())
+    End Sub
+
+    <Fact>
     Public Sub UserAddChangeResetDeleteAndLogs()
         StartDb()
         Exec("DELETE FROM member WHERE user_id = 'clerk1'")
@@ -166,6 +192,14 @@ Public Class ListTests
         Exec("INSERT INTO snbatch (snb_itauto, snb_chart, snb_suname, snb_ibymd, snb_vender, snb_ym, snb_ymd, snb_fymd, snb_lymd, snb_carecheck, snb_dc, " &
              "snb_carekumak, snb_daiperkumak, snb_etckumak, snb_carerest, snb_daiperrest, snb_etcrest) VALUES " &
              "(1, 'T0000001', '김환자', '" & yy & "0301', '0021', '" & yy & "03', '" & yy & "0331', '" & yy & "0301', '" & yy & "0331', '1', '0', 300000, 20000, 0, 100000, 0, 0)")
+        ' A discharged patient who paid 200,000 of 300,000 on the 10th of March.
+        Exec("DELETE FROM it WHERE it_auto = 904", "cs2002")
+        Exec("INSERT INTO it (it_auto, it_chart, it_suname, it_sex, it_ibymd, it_teymd, it_bscode, it_gubun) VALUES (904, 'T0000004', '최퇴원', 'F', '" & yy & "0201', '" & yy & "0315', '0101', '2')", "cs2002")
+        Exec("DELETE FROM snbatch WHERE snb_chart = 'T0000004'")
+        Exec("INSERT INTO snbatch (snb_itauto, snb_chart, snb_suname, snb_ibymd, snb_vender, snb_ym, snb_ymd, snb_fymd, snb_lymd, snb_carecheck, snb_dc, snb_carekumak, snb_carerest) " &
+             "VALUES (904, 'T0000004', '최퇴원', '" & yy & "0201', '0021', '" & yy & "03', '" & yy & "0315', '" & yy & "0301', '" & yy & "0315', '1', '0', 300000, 100000)")
+        Exec("INSERT INTO snbatchlist (snbl_snbauto, snbl_section, snbl_seq, snbl_snymd, snbl_dc, snbl_carekumak, snbl_carecashkumak) " &
+             "SELECT snb_auto, '1', 1, '" & yy & "0310', '0', 300000, 200000 FROM snbatch WHERE snb_chart = 'T0000004'")
         Dim cells As New List(Of String)
         FromMain(Function(m) m.btnBatchList,
             Upon(Of frmCarePaymentList)(Sub(f)
@@ -176,10 +210,17 @@ Public Class ListTests
                                             For Each c In {"간병비(대상)3", "기저귀(대상)3", "미납금액(케어)3", "간병비(현재미납케어)"}
                                                 cells.Add(sh.Cells(row, sh.Columns(c).Index).Text)
                                             Next
+                                            Dim rest = Function() sh.Cells(Enumerable.Range(0, sh.RowCount).First(Function(r) sh.Cells(r, 0).Text = "T0000004"), sh.Columns("간병비(현재미납케어)").Index).Text
+                                            cells.Add(rest())
                                             f.chkTewonMinap.Checked = True
                                             f.btnSearch.PerformClick()
-                                            f.chkTewonMinap.Checked = False
-                                            f.btnSearch.PerformClick()
+                                            cells.Add(String.Join(",", Enumerable.Range(0, sh.RowCount).Select(Function(r) sh.Cells(r, sh.Columns("차트번호").Index).Text)))
+                                            f.chkNotNextYear.Checked = True
+                                            For Each day In {5, 20}
+                                                f.dtpYmd.Value = New Date(CInt(yy), 3, day)
+                                                f.btnSearch.PerformClick()
+                                                cells.Add(CBool(f.chkTewonMinap.Checked) & rest())
+                                            Next
                                             Answers.Enqueue(DialogResult.Yes)
                                             f.btnPrint.PerformClick()
                                             f.btnCancel.PerformClick()
@@ -188,7 +229,7 @@ Public Class ListTests
                                         End Sub),
             CancelFileDialog(),
             Upon(Of frmCarePaymentList)(Sub(f) f.btnExit.PerformClick()))
-        Assert.Equal({"300,000", "20,000", "100,000", "100,000", "0"}, cells)
+        Assert.Equal({"300,000", "20,000", "100,000", "100,000", "100,000", "T0000004", "False300,000", "False100,000", "0"}, cells)
         Assert.Contains("출력하시겠습니까?", Messages)
     End Sub
     <Fact>
