@@ -369,7 +369,8 @@ Namespace FarPoint.Win.Spread
                 LabelText = value
                 If Owner IsNot Nothing AndAlso Owner.Sheet IsNot Nothing AndAlso Owner.IsSheetColumns Then
                     Dim d As CellData = Nothing
-                    If HeaderData.TryGetValue(Owner.Sheet.ColumnHeader.RowCount - 1, d) Then d.Value = Nothing
+                    ' As in Spread, the label is the value of the column's last header cell.
+                    If HeaderData.TryGetValue(Owner.Sheet.ColumnHeader.RowCount - 1, d) Then d.Value = value
                     Owner.Sheet.NotifyChanged()
                 End If
             End Set

@@ -67,6 +67,8 @@ Namespace cspModCommon
                 cs &= "UID=" & v("UserID") & ";"
                 cs &= "PWD=" & v("DbPassword") & ";"
                 cs &= "ALLOW USER VARIABLES=TRUE;"
+                ' Korean text needs a Unicode connection whatever the server's default character set.
+                cs &= "CHARSET=utf8mb4;"
                 myCon = New MySqlConnection(cs)
                 myCon.Open()
             Catch ex As Exception
