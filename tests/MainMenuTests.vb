@@ -110,6 +110,7 @@ Public Class MainMenuTests
         Dim snbAuto = AddBillAndReceipt(itAuto, "M8000003", "내역환자")
         Dim billRows As New List(Of String)
         Dim receipts As Integer
+        Dim memo As String = ""
         Answers.Enqueue(DialogResult.Yes)
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
             Upon(Of frmCareMain)(Sub(f)
@@ -134,6 +135,7 @@ Public Class MainMenuTests
             Upon(Of frmCareBigo)(Sub(b)
                                      b.txtBon.Text = "카드 분할"
                                      b.btnSave.PerformClick()
+                                     memo = CStr(Sql("SELECT cs_memo FROM caresunap WHERE cs_chart = 'M8000003'").Rows(0)(0))
                                      b.Close()
                                  End Sub),
             Upon(Of frmCareChart)(Sub(c)
@@ -146,6 +148,7 @@ Public Class MainMenuTests
             Upon(Of frmCareMain)(Sub(f) f.Close())))
         Assert.Equal({Format(Today, "yyyy-MM-dd") & "/500,000"}, billRows.Take(1))
         Assert.Equal(1, receipts)
+        Assert.Equal("카드 분할", memo)
         Assert.Contains(Messages, Function(m) m.Contains("해당 수납내역을 지우시겠습니까?"))
         Assert.Equal("1", Sql("SELECT snbl_dc FROM snbatchlist WHERE snbl_snbauto = " & snbAuto).Rows(0)(0))
         Assert.Equal(0, Sql("SELECT * FROM caresunap WHERE cs_chart = 'M8000003'").Rows.Count)
@@ -161,6 +164,8 @@ Public Class MainMenuTests
                  "VALUES ('" & row.Item1 & "', '" & row.Item1 & "', '1', 'M8000004', '통장환자', " & row.Item2 & ", '보호자', '9999', '" & row.Item1 & "120000')")
         Next
         Dim lines As New List(Of String)
+        Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "통장내역.xlsx")
+        IO.File.Delete(xlsx)
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
             Upon(Of frmCareMain)(Sub(f) f.btnTongjang.PerformClick()),
             Upon(Of frmCareTongjang)(Sub(t)
@@ -172,9 +177,12 @@ Public Class MainMenuTests
                                                  lines.Add(Trim(.Cells(r, .Columns("통장입금일").Index).Text) & "=" & .Cells(r, .Columns("통장입금금액").Index).Text)
                                              Next
                                          End With
-                                         t.btnExit.PerformClick()
+                                         t.btnExcel.PerformClick()
                                      End Sub),
+            New UiStep With {.Matches = Function(w) w.GetType().Name = "DialogForm", .Act = Sub(w) AnswerFileDialog(w, xlsx)},
+            Upon(Of frmCareTongjang)(Sub(t) t.btnExit.PerformClick()),
             Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Assert.True(IO.File.Exists(xlsx))
         Dim d1 = Format(Today.AddDays(-1), "yyyy-MM-dd"), d2 = Format(Today, "yyyy-MM-dd")
         Dim expected As New List(Of String) From {d1 & "=100,000", d1 & " 일 합 계=100,000"}
         If Month(Today.AddDays(-1)) <> Month(Today) Then expected.Add(Format(Today.AddDays(-1), "yyyy-MM") & " 월 합 계=100,000")
@@ -232,13 +240,13 @@ Public Class MainMenuTests
         Assert.Equal({"입원약정서.txt"}, listed)
     End Sub
 
-    ' Mono's OpenFileDialog is a form of its own: type the file's full path in its name box and
-    ' press its open button.
+    ' Mono's file dialogs are forms of their own: type the file's full path in the name box and
+    ' press Open or Save.
     Private Shared Sub AnswerFileDialog(w As Form, path As String)
         Dim all = AllControls(w).ToList()
         Dim box = all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
         box.Text = path
-        all.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+        all.OfType(Of Button)().First(Function(b) {"Open", "Save"}.Contains(b.Text.Replace("&", ""))).PerformClick()
     End Sub
 
     Private Shared Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
