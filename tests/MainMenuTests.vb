@@ -207,6 +207,8 @@ Public Class MainMenuTests
                                            .Act = Sub(w) AnswerFileDialog(w, doc)}
         StartDb()
         Exec("UPDATE conversion SET cv_dc = '0'")
+        Dim before As New galriVan.My.MySettings
+        Dim saved As galriVan.My.MySettings
         Try
             Assert.True(StartProgram(Login("ADMIN", SitePassword),
                 Upon(Of frmCareMain)(Sub(f) f.btnPgSet.PerformClick()),
@@ -228,11 +230,14 @@ Public Class MainMenuTests
                                             w.DialogResult = DialogResult.Cancel
                                         End Sub},
                 Upon(Of frmCareMain)(Sub(f) f.Close())))
+            ' A new settings object reads what was saved to disk.
+            saved = New galriVan.My.MySettings
         Finally
             Exec("UPDATE conversion SET cv_dc = '0'")
+            ' The saved settings are shared with other runs of the program: put them back.
+            Dim back As New galriVan.My.MySettings With {.YoungSuSet = before.YoungSuSet, .YoungLogoSet = before.YoungLogoSet}
+            back.Save()
         End Try
-        ' A new settings object reads what was saved to disk.
-        Dim saved As New galriVan.My.MySettings
         Assert.Equal("2", saved.YoungSuSet)
         Assert.True(saved.YoungLogoSet)
         Assert.Contains(Messages, Function(m) m.Contains("변환 작업이 완료되었습니다"))
