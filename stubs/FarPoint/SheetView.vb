@@ -168,7 +168,7 @@ Namespace FarPoint.Win.Spread
         Public Property Value As Object
             Get
                 Dim d = First()
-                ' A header cell whose value was cleared by Column.Label shows (and gives) the label.
+                ' A header cell without a value of its own shows (and gives) its default text.
                 If d Is Nothing OrElse (d.Value Is Nothing AndAlso Not TypeOf Area Is DataArea) Then
                     If TypeOf Area Is DataArea Then Return Nothing
                     Dim t As String = Area.DefaultText(r1, c1)
@@ -370,7 +370,8 @@ Namespace FarPoint.Win.Spread
                 LabelText = value
                 If Owner IsNot Nothing AndAlso Owner.Sheet IsNot Nothing AndAlso Owner.IsSheetColumns Then
                     Dim d As CellData = Nothing
-                    If HeaderData.TryGetValue(Owner.Sheet.ColumnHeader.RowCount - 1, d) Then d.Value = Nothing
+                    ' As in Spread, the label is the value of the column's last header cell.
+                    If HeaderData.TryGetValue(Owner.Sheet.ColumnHeader.RowCount - 1, d) Then d.Value = value
                     Owner.Sheet.NotifyChanged()
                 End If
             End Set
