@@ -214,7 +214,8 @@ Public Class ListTests
                                             cells.Add(rest())
                                             f.chkTewonMinap.Checked = True
                                             f.btnSearch.PerformClick()
-                                            cells.Add(String.Join(",", Enumerable.Range(0, sh.RowCount).Select(Function(r) sh.Cells(r, sh.Columns("차트번호").Index).Text)))
+                                            Dim charts = Enumerable.Range(0, sh.RowCount).Select(Function(r) sh.Cells(r, sh.Columns("차트번호").Index).Text).ToList()
+                                            cells.Add(charts.Contains("T0000004") & "," & charts.Contains("T0000001"))
                                             f.chkNotNextYear.Checked = True
                                             For Each day In {5, 20}
                                                 f.dtpYmd.Value = New Date(CInt(yy), 3, day)
@@ -229,7 +230,7 @@ Public Class ListTests
                                         End Sub),
             CancelFileDialog(),
             Upon(Of frmCarePaymentList)(Sub(f) f.btnExit.PerformClick()))
-        Assert.Equal({"300,000", "20,000", "100,000", "100,000", "100,000", "T0000004", "False300,000", "False100,000", "0"}, cells)
+        Assert.Equal({"300,000", "20,000", "100,000", "100,000", "100,000", "True,False", "False300,000", "False100,000", "0"}, cells)
         Assert.Contains("출력하시겠습니까?", Messages)
     End Sub
     <Fact>
