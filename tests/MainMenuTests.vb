@@ -111,6 +111,17 @@ Public Class MainMenuTests
         Dim billRows As New List(Of String)
         Dim receipts As Integer
         Dim memo As String = ""
+        ' A prepayment of 300,000 taken today, as frmCareSeonnap writes it, with its memo.
+        Exec("DELETE FROM snbatchmoney WHERE snbm_chart = 'M8000003'")
+        Exec("INSERT INTO snbatchmoney (snbm_section, snbm_kind, snbm_itauto, snbm_chart, snbm_snbmauto, snbm_seq, snbm_snblauto, snbm_ymd, snbm_depositkumak, snbm_depositrest, snbm_name, snbm_inuser, snbm_dcuser, snbm_indate, snbm_dcdate, snbm_etc1, snbm_etc2, snbm_etc3, snbm_etc4, snbm_etc5) " &
+             "VALUES ('0', '2', " & itAuto & ", 'M8000003', 0, 0, 0, '" & Ymd & "', 300000, 300000, '', 'ADMIN', '', '" & Ymd & "090000', '', '300000', '0', '0', '', '')")
+        Dim snbmAuto = CLng(Sql("SELECT MAX(snbm_auto) FROM snbatchmoney WHERE snbm_chart = 'M8000003'").Rows(0)(0))
+        Exec("INSERT INTO sbmoney (sm_snbmauto, sm_memo) VALUES (" & snbmAuto & ", '선납')")
+        Dim deposits, listRows As Integer
+        Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "환자내역.xlsx")
+        IO.File.Delete(xlsx)
+        Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim pdfs = If(IO.Directory.Exists(pdfDir), IO.Directory.GetFiles(pdfDir).Length, 0)
         Answers.Enqueue(DialogResult.Yes)
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
             Upon(Of frmCareMain)(Sub(f)
@@ -139,6 +150,21 @@ Public Class MainMenuTests
                                      b.Close()
                                  End Sub),
             Upon(Of frmCareChart)(Sub(c)
+                                      c.tab.SelectedTabIndex = 1
+                                      listRows = c.sprList2.Sheets(0).RowCount
+                                      c.btnPrint.PerformClick()
+                                      c.btnExcel.PerformClick()
+                                  End Sub),
+            New UiStep With {.Matches = Function(w) w.GetType().Name = "DialogForm", .Act = Sub(w) AnswerFileDialog(w, xlsx)},
+            Upon(Of frmCareChart)(Sub(c)
+                                      c.tab.SelectedTabIndex = 0
+                                      c.sprList.ActiveSheetIndex = 1
+                                      deposits = c.sprList.Sheets(1).RowCount
+                                      c.sprList.Sheets(1).SetActiveCell(0, 0)
+                                      c.보증선납금삭제.PerformClick()
+                                      deposits -= c.sprList.Sheets(1).RowCount
+                                      c.sprList.ActiveSheetIndex = 0
+                                      Click(c.sprList, 0)
                                       c.sprYongsu.Sheets(0).SetActiveCell(0, 0)
                                       c.수납내역삭제.PerformClick()
                                       c.sprList.Sheets(0).SetActiveCell(0, 0)
@@ -153,6 +179,16 @@ Public Class MainMenuTests
         Assert.Equal("1", Sql("SELECT snbl_dc FROM snbatchlist WHERE snbl_snbauto = " & snbAuto).Rows(0)(0))
         Assert.Equal(0, Sql("SELECT * FROM caresunap WHERE cs_chart = 'M8000003'").Rows.Count)
         Assert.Equal("1", Sql("SELECT snb_dc FROM snbatch WHERE snb_auto = " & snbAuto).Rows(0)(0))
+        Assert.Equal(1, deposits)
+        Assert.Equal("1", Sql("SELECT snbm_dc FROM snbatchmoney WHERE snbm_auto = " & snbmAuto).Rows(0)(0))
+        Assert.True(listRows > 0)
+        Assert.True(IO.File.Exists(xlsx))
+        Assert.DoesNotContain(Messages, Function(m) m.Contains("Print"))
+        For i = 1 To 40
+            If IO.Directory.Exists(pdfDir) AndAlso IO.Directory.GetFiles(pdfDir).Length > pdfs Then Exit For
+            Threading.Thread.Sleep(250)
+        Next
+        Assert.True(IO.Directory.GetFiles(pdfDir).Length > pdfs)
     End Sub
 
     <Fact>
