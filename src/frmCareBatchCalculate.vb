@@ -387,7 +387,8 @@ Public Class frmCareBatchCalculate
             dt = My_SELECT(myCon, query, "")
             If dt.Rows.Count = 0 Then
                 dt = Nothing
-                Exit Sub
+                iStr = iStr.AddMonths(1)
+                Continue Do
             End If
             nCount = dt.Rows.Count
             For i = 0 To dt.Rows.Count - 1

@@ -1,0 +1,98 @@
+' Issue 9, items 2 and 3: 일괄계산 (frmCareBatchCalculate, frmCareBatchReset) and
+' 환자별초기미납금액등록 (frmCareBatchInitial).
+Imports FarPoint.Win.Spread
+
+<Collection("program")>
+Public Class BatchTests
+    Private Shared ReadOnly Ibymd As String = Format(Today.AddMonths(-1), "yyyyMM") & "01"
+    Private Shared ReadOnly Ym As String = Format(Today, "yyyyMM")
+
+    ' A patient admitted on the first of last month, in the host tables, with an agreement of
+    ' 1,500,000 care and 100,000 diapers a month closing on the last day. Returns it_auto.
+    Private Shared Function AddPatient(chart As String, name As String) As Long
+        StartDb()
+        For Each t In {"it WHERE it_chart", "ich WHERE ch_chart", "wj WHERE wj_chart", "bsh WHERE bsh_chart"}
+            Exec("DELETE FROM " & t & " = '" & chart & "'", "cs2002")
+        Next
+        For Each t In {"snbaseinfo WHERE sinfo_chart", "snbatch WHERE snb_chart", "snbatchlog WHERE snb_chart"}
+            Exec("DELETE FROM " & t & " = '" & chart & "'")
+        Next
+        Exec("INSERT INTO wj (wj_chart, wj_suname, wj_sex, wj_birthday) VALUES ('" & chart & "', '" & name & "', 'F', '19400101')", "cs2002")
+        Exec("INSERT INTO it (it_chart, it_ibymd, it_suname, it_sex, it_birthday, it_bscode, it_jinchal) VALUES ('" & chart & "', '" & Ibymd & "', '" & name & "', 'F', '19400101', '0301', '01')", "cs2002")
+        Dim itAuto = CLng(Sql("SELECT MAX(it_auto) FROM it WHERE it_chart = '" & chart & "'", "cs2002").Rows(0)(0))
+        Exec("INSERT INTO ich (ch_itauto, ch_chart, ch_ibymd, ch_startymd, ch_saup, ch_yuhyung, ch_etc2) VALUES (" & itAuto & ", '" & chart & "', '" & Ibymd & "', '" & Ibymd & "', '1', '11', '1')", "cs2002")
+        Exec("INSERT INTO bsh (bsh_itauto, bsh_chart, bsh_ibymd, bsh_ymd, bsh_jinchal, bsh_bscode) VALUES (" & itAuto & ", '" & chart & "', '" & Ibymd & "', '" & Ibymd & "', '01', '0301')", "cs2002")
+        Exec("INSERT INTO snbaseinfo (sinfo_itauto, sinfo_chart, sinfo_ibymd, sinfo_ymd, sinfo_kind, sinfo_calday, sinfo_snday, sinfo_carekumak, sinfo_caredaykumak, sinfo_daiperkumak, sinfo_daiperdaykumak, sinfo_etckumak, sinfo_etcdaykumak, sinfo_chamgo) " &
+             "VALUES (" & itAuto & ", '" & chart & "', '" & Ibymd & "', '" & Ibymd & "', '1', '31', '31', 1500000, 50000, 100000, 4000, 0, 0, '')")
+        Return itAuto
+    End Function
+
+    Private Shared Function Click(row As Integer, Optional column As Integer = 1, Optional button As MouseButtons = MouseButtons.Left) As CellClickEventArgs
+        Return New CellClickEventArgs(Nothing, row, column, 0, 0, button, False, False)
+    End Function
+
+    Private Shared Function Rows(sheet As SheetView, column As String) As String
+        Return String.Join(",", Enumerable.Range(0, sheet.RowCount).Select(Function(r) CStr(sheet.Cells(r, 0).Value) & "/" & sheet.Cells(r, sheet.Columns(column).Index).Text))
+    End Function
+
+    ' Job 2: 조회 lists the month's bill made from the agreement, 일괄계산 saves it, the right-click
+    ' menu edits it (계산내역수정), shows the patient's history, ticks rows and cancels the bill.
+    <Fact>
+    Public Sub BatchCalculateListsSavesEditsAndCancels()
+        AddPatient("B9000001", "일괄환자")
+        Dim listed As String = "", saved As String = "", afterReset As String = "", checks As New List(Of String), yearRows As String = ""
+        Dim chartShown As Boolean
+        Assert.True(StartProgram(Login("ADMIN", SitePassword),
+            Upon(Of frmCareMain)(Sub(f) f.btnBatch.PerformClick()),
+            Upon(Of frmCareBatchCalculate)(Sub(b)
+                                               Dim s = b.sprList.Sheets(0)
+                                               b.chkAll.Checked = True
+                                               b.txtChart.Text = "B9000001"
+                                               b.btnSearch.PerformClick()
+                                               listed = Rows(s, "간병비(약정)")
+                                               b.btnCalculate.PerformClick()
+                                               saved = Rows(s, "snbAuto")
+                                               s.SetActiveCell(0, 1)
+                                               Raise(b.sprList, "CellClick", Click(0, 1, MouseButtons.Right))
+                                               b.ContextMenu.Close()
+                                               b.계산내역수정.PerformClick()
+                                               afterReset = Rows(s, "간병비(약정)")
+                                               b.전체체크취소.PerformClick()
+                                               checks.Add(Rows(s, "차트번호"))
+                                               b.선택체크.PerformClick()
+                                               checks.Add(Rows(s, "차트번호"))
+                                               b.환자별내역.PerformClick()
+                                               Dim c = Application.OpenForms.OfType(Of frmCareChart)().SingleOrDefault()
+                                               chartShown = c IsNot Nothing
+                                               c?.Close()
+                                               b.chkYear.Checked = True
+                                               b.btnSearch.PerformClick()
+                                               yearRows = Rows(s, "시작일자")
+                                               b.chkYear.Checked = False
+                                               b.btnSearch.PerformClick()
+                                               s.SetActiveCell(0, 1)
+                                               b.간병비계산취소ToolStripMenuItem.PerformClick()
+                                               b.Close()
+                                           End Sub),
+            Upon(Of frmCareBatchReset)(Sub(r)
+                                           r.txtCareKumak.Text = "1,400,000"
+                                           r.btnSave.PerformClick()
+                                       End Sub),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Assert.Equal("True/1,500,000", listed)
+        Assert.Contains("일괄계산이 완료되었습니다.!!", Messages)
+        Assert.NotEqual("True/0", saved)
+        Assert.Equal("/1,400,000", afterReset.Replace("False", ""))
+        Assert.Equal({"False/B9000001", "True/B9000001"}, checks)
+        Assert.True(chartShown)
+        Assert.Equal("/" & Format(Today, "yyyy-MM") & "-01", yearRows.Replace("False", "").Replace("True", ""))
+        Dim bill = Sql("SELECT snb_dc, snb_carekumak, snb_carerest, snb_daiperkumak, snb_fymd FROM snbatch WHERE snb_chart = 'B9000001'")
+        Assert.Equal(1, bill.Rows.Count)
+        With bill.Rows(0)
+            Assert.Equal("1", .Item("snb_dc"))
+            Assert.Equal({1400000.0, 1400000.0, 100000.0}, {CDbl(.Item("snb_carekumak")), CDbl(.Item("snb_carerest")), CDbl(.Item("snb_daiperkumak"))})
+            Assert.Equal(Ym & "01", .Item("snb_fymd"))
+        End With
+        Assert.Equal("A,U,D", String.Join(",", Sql("SELECT sbl_type FROM snbatchlog WHERE snb_chart = 'B9000001' ORDER BY sbl_auto").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)))))
+    End Sub
+End Class
