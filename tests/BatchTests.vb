@@ -95,4 +95,60 @@ Public Class BatchTests
         End With
         Assert.Equal("A,U,D", String.Join(",", Sql("SELECT sbl_type FROM snbatchlog WHERE snb_chart = 'B9000001' ORDER BY sbl_auto").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)))))
     End Sub
+    ' Job 3: 기초 ▸ 환자별초기미납금액등록 adds an admission (double-click), takes the amounts typed in
+    ' the grid under the chosen vendor, saves them as an initial bill, then prints and exports.
+    ' Vendors are offered to part-9 staff (the built-in ADMIN has no vendor part).
+    <Fact>
+    Public Sub InitialUnpaidAmountsAddedTypedAndSaved()
+        Dim itAuto = AddPatient("B9000002", "초기환자")
+        Exec("REPLACE vender SET vender_auto = '0021', vender_nm = '서울지점', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
+        StartTests.AddMember("clerk9", "Care!2345")
+        Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before = If(IO.Directory.Exists(pdfDir), IO.Directory.GetFiles(pdfDir).Length, 0)
+        Dim added As String = "", saved As String = "", excel As Boolean
+        Assert.True(StartProgram(Login("clerk9", "Care!2345"),
+            Upon(Of frmCareMain)(Sub(f) f.btnInitial.PerformClick()),
+            Upon(Of frmCareBatchInitial)(Sub(b)
+                                             b.cmbVender.SelectedItem = "0021 | 서울지점"
+                                             Dim l = b.sprList.Sheets(0), s = b.sprInitial.Sheets(0)
+                                             Dim row = Enumerable.Range(0, l.RowCount).First(Function(r) l.Cells(r, l.Columns("차트번호").Index).Text = "B9000002")
+                                             l.SetActiveCell(row, 1)
+                                             Raise(b.sprList, "CellDoubleClick", Click(row))
+                                             Dim n = Enumerable.Range(0, s.RowCount).First(Function(r) s.Cells(r, s.Columns("차트번호").Index).Text = "B9000002")
+                                             added = s.Cells(n, s.Columns("시작일자").Index).Text & "/" & s.Cells(n, s.Columns("종료일자").Index).Text
+                                             For Each c In {"간병비", "기저귀"}
+                                                 s.Cells(n, s.Columns(c).Index).Value = If(c = "간병비", "300,000", "20,000")
+                                                 Raise(b.sprInitial, "Change", New ChangeEventArgs(s, n, s.Columns(c).Index))
+                                             Next
+                                             b.btnSave.PerformClick()
+                                             n = Enumerable.Range(0, s.RowCount).First(Function(r) s.Cells(r, s.Columns("차트번호").Index).Text = "B9000002")
+                                             saved = s.Cells(n, s.Columns("간병비미납금액").Index).Text & "/" & s.Cells(n, s.Columns("거래처명").Index).Text
+                                             Answers.Enqueue(DialogResult.Yes)
+                                             b.btnPrint.PerformClick()
+                                             b.btnExcel.PerformClick()
+                                         End Sub),
+            New UiStep With {.Matches = Function(w) w.GetType().FullName = "System.Windows.Forms.CommonDialog+DialogForm",
+                             .Act = Sub(w)
+                                        excel = True
+                                        w.Close()
+                                    End Sub},
+            Upon(Of frmCareBatchInitial)(Sub(b) b.btnExit.PerformClick()),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Assert.Equal(Format(Val(Ibymd), "0000-00-00") & "/" & Format(Today, "yyyy-MM-dd"), added)
+        Assert.Equal("300,000/서울지점", saved)
+        Dim bill = Sql("SELECT * FROM snbatch WHERE snb_chart = 'B9000002'")
+        Assert.Equal(1, bill.Rows.Count)
+        With bill.Rows(0)
+            Assert.Equal({"1", "0021", Ibymd, Format(Today, "yyyyMMdd")}, {CStr(.Item("snb_initial")), CStr(.Item("snb_vender")), CStr(.Item("snb_fymd")), CStr(.Item("snb_lymd"))})
+            Assert.Equal(itAuto, CLng(.Item("snb_itauto")))
+            Assert.Equal({300000.0, 20000.0, 320000.0}, {CDbl(.Item("snb_carerest")), CDbl(.Item("snb_daiperrest")), CDbl(.Item("snb_caretotal"))})
+        End With
+        Assert.Contains("출력하시겠습니까?", Messages)
+        Assert.True(excel)
+        Dim clock = Stopwatch.StartNew()
+        While clock.Elapsed.TotalSeconds < 20 AndAlso If(IO.Directory.Exists(pdfDir), IO.Directory.GetFiles(pdfDir).Length, 0) <= before
+            Threading.Thread.Sleep(250)
+        End While
+        Assert.True(IO.Directory.GetFiles(pdfDir).Length > before, "nothing printed")
+    End Sub
 End Class
