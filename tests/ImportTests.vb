@@ -1,0 +1,96 @@
+' Issue 9, items 4-6: 엑셀일괄입력, 환자별 거래처 등록 and the chart boxes' patient search.
+Imports FarPoint.Win.Spread
+
+<Collection("program")>
+Public Class ImportTests
+    Private Shared ReadOnly Ibymd As String = Format(Today.AddMonths(-1), "yyyyMM") & "01"
+    Private Shared ReadOnly Ymd As String = Format(Today, "yyyyMMdd")
+
+    ' A patient admitted on the first of last month, in the host tables, with an agreement of
+    ' 1,500,000 a month under no vendor ('9999'). Returns it_auto.
+    Private Shared Function AddPatient(chart As String, name As String) As Long
+        StartDb()
+        For Each t In {"it WHERE it_chart", "ich WHERE ch_chart", "wj WHERE wj_chart", "bsh WHERE bsh_chart"}
+            Exec("DELETE FROM " & t & " = '" & chart & "'", "cs2002")
+        Next
+        For Each t In {"snbaseinfo WHERE sinfo_chart", "snbaseinfolog WHERE sinfo_chart", "snbatch WHERE snb_chart"}
+            Exec("DELETE FROM " & t & " = '" & chart & "'")
+        Next
+        Exec("INSERT INTO wj (wj_chart, wj_suname, wj_sex, wj_birthday) VALUES ('" & chart & "', '" & name & "', 'F', '19400101')", "cs2002")
+        Exec("INSERT INTO it (it_chart, it_ibymd, it_suname, it_sex, it_birthday, it_bscode, it_jinchal) VALUES ('" & chart & "', '" & Ibymd & "', '" & name & "', 'F', '19400101', '0301', '01')", "cs2002")
+        Dim itAuto = CLng(Sql("SELECT MAX(it_auto) FROM it WHERE it_chart = '" & chart & "'", "cs2002").Rows(0)(0))
+        Exec("INSERT INTO ich (ch_itauto, ch_chart, ch_ibymd, ch_startymd, ch_saup, ch_yuhyung, ch_etc2) VALUES (" & itAuto & ", '" & chart & "', '" & Ibymd & "', '" & Ibymd & "', '1', '11', '1')", "cs2002")
+        Exec("INSERT INTO bsh (bsh_itauto, bsh_chart, bsh_ibymd, bsh_ymd, bsh_jinchal, bsh_bscode) VALUES (" & itAuto & ", '" & chart & "', '" & Ibymd & "', '" & Ibymd & "', '01', '0301')", "cs2002")
+        Exec("INSERT INTO snbaseinfo (sinfo_itauto, sinfo_chart, sinfo_ibymd, sinfo_ymd, sinfo_lastymd, sinfo_vender, sinfo_kind, sinfo_calday, sinfo_snday, sinfo_carekumak, sinfo_caredaykumak, sinfo_chamgo) " &
+             "VALUES (" & itAuto & ", '" & chart & "', '" & Ibymd & "', '" & Ibymd & "', '99991231', '9999', '1', '31', '31', 1500000, 50000, '')")
+        Exec("REPLACE vender SET vender_auto = '0031', vender_nm = '강남지점', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
+        Return itAuto
+    End Function
+
+    Private Shared Sub Click(spread As FpSpread, row As Integer, column As Integer, Optional button As MouseButtons = MouseButtons.Left)
+        spread.ActiveSheet.SetActiveCell(row, column)
+        Raise(spread, "CellClick", New CellClickEventArgs(spread.ActiveSheet, row, column, 0, 0, button, False, False))
+    End Sub
+
+    Private Shared Function RowOf(sheet As SheetView, chart As String) As Integer
+        Return Enumerable.Range(0, sheet.RowCount).First(Function(r) CStr(sheet.Cells(r, sheet.Columns("차트번호").Index).Value) = chart)
+    End Function
+
+    <Fact>
+    Public Sub PaymentAddVenderRegistersTickedPatientsRefusesCalculatedMonthExportsAndOpensHistory()
+        Dim itAuto = AddPatient("M9000001", "거래환자")
+        Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "환자별거래처.xlsx")
+        IO.File.Delete(xlsx)
+        Dim listed As Integer
+        ' ADMIN (Part "") is offered no vendors to choose: a Part "9" member registers them.
+        StartTests.AddMember("vend9", "Care!2345")
+        Assert.True(StartProgram(Login("vend9", "Care!2345"),
+            Upon(Of frmCareMain)(Sub(f) f.btnPaymnetVender.PerformClick()),
+            Upon(Of frmCarePaymentAddVender)(Sub(v)
+                                                 v.cmbVenderSearch.SelectedItem = "9999 | 미등록"
+                                                 v.dtpInfo.Value = Today
+                                                 v.btnSearch.PerformClick()
+                                                 listed = v.sprList.Sheets(0).RowCount
+                                                 Click(v.sprList, RowOf(v.sprList.Sheets(0), "M9000001"), 0)
+                                                 v.cmbVender.SelectedItem = "0031 | 강남지점"
+                                                 v.btnSave.PerformClick()
+                                                 ' The same patient, now billed for this month, is refused.
+                                                 v.cmbVenderSearch.SelectedItem = "0031 | 강남지점"
+                                                 v.btnSearch.PerformClick()
+                                                 Exec("INSERT INTO snbatch (snb_itauto, snb_chart, snb_ibymd, snb_ym, snb_ymd, snb_initial, snb_dc) VALUES (" & itAuto & ", 'M9000001', '" & Ibymd & "', '" & Strings.Left(Ymd, 6) & "', '" & Ymd & "', '0', '0')")
+                                                 Click(v.sprList, RowOf(v.sprList.Sheets(0), "M9000001"), 0)
+                                                 v.btnSave.PerformClick()
+                                                 Click(v.sprList, RowOf(v.sprList.Sheets(0), "M9000001"), 1, MouseButtons.Right)
+                                                 v.ctms.Close()
+                                                 v.환자내역.PerformClick()
+                                             End Sub),
+            Upon(Of frmCareChart)(Sub(c) c.Close()),
+            Upon(Of frmCarePaymentAddVender)(Sub(v) v.btnExcel.PerformClick()),
+            New UiStep With {.Matches = Function(w) w.GetType().Name = "DialogForm", .Act = Sub(w) AnswerFileDialog(w, xlsx)},
+            Upon(Of frmCarePaymentAddVender)(Sub(v) v.btnExit.PerformClick()),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Assert.True(listed > 0)
+        Dim infos = Sql("SELECT sinfo_ymd, sinfo_lastymd, sinfo_vender FROM snbaseinfo WHERE sinfo_chart = 'M9000001' ORDER BY sinfo_ymd")
+        Assert.Equal({Ibymd & "/" & Format(Today.AddDays(-1), "yyyyMMdd") & "/9999", Ymd & "/99991231/0031"},
+                     infos.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "/" & r(1) & "/" & r(2)))
+        Assert.True(Sql("SELECT * FROM snbaseinfolog WHERE sinfo_chart = 'M9000001'").Rows.Count > 0)
+        Assert.Contains(Messages, Function(m) m.Contains("1번째 줄 환자의 해당월에 계산된 내역이 이미 존재합니다"))
+        Assert.True(IO.File.Exists(xlsx))
+    End Sub
+
+    ' Mono's file dialogs are forms of their own: type the file's full path in the name box and
+    ' press Open or Save.
+    Private Shared Sub AnswerFileDialog(w As Form, path As String)
+        Dim all = AllControls(w).ToList()
+        Dim box = all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+        box.Text = path
+        all.OfType(Of Button)().First(Function(b) {"Open", "Save"}.Contains(b.Text.Replace("&", ""))).PerformClick()
+    End Sub
+
+    Private Shared Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
+        For Each k As Control In c.Controls
+            Yield k
+            For Each g In AllControls(k) : Yield g : Next
+        Next
+    End Function
+End Class
