@@ -78,6 +78,53 @@ Public Class ImportTests
         Assert.True(IO.File.Exists(xlsx))
     End Sub
 
+    <Fact>
+    Public Sub ExcelLoadSavesPatientAgreementsFromCsvAndRefusesUnknownChart()
+        AddPatient("M9000002", "엑셀환자")
+        Exec("DELETE FROM snbaseinfo WHERE sinfo_chart = 'M9000002'")
+        Dim good = IO.Path.Combine(IO.Path.GetTempPath(), "환자별정보.csv")
+        IO.File.WriteAllLines(good, {"차트,입원일,마감,수납일,간병비", "M9000002," & Ibymd & ",1,10,900000"}, Text.Encoding.UTF8)
+        Dim bad = IO.Path.Combine(IO.Path.GetTempPath(), "없는차트.csv")
+        IO.File.WriteAllLines(bad, {"차트,입원일,마감,수납일,간병비", "M9999999," & Ibymd & ",1,10,900000"}, Text.Encoding.UTF8)
+        Dim rows As Integer
+        ' Maps the file's columns 1-5 to the fields and skips the heading row.
+        Dim map = Sub(x As frmCareExcelLoad)
+                      With x.sprField.Sheets(0)
+                          For Each m In {("차트번호", "1"), ("입원일자", "2"), ("마감구분", "3"), ("수납예정일자", "4"), ("간병비약정금액", "5")}
+                              .Cells(.Rows(m.Item1).Index, 1).Value = m.Item2
+                          Next
+                      End With
+                      x.iiRowH.Value = 1
+                  End Sub
+        Assert.True(StartProgram(Login("ADMIN", SitePassword),
+            Upon(Of frmCareMain)(Sub(f) f.btnExcel.PerformClick()),
+            Upon(Of frmCareExcelLoad)(Sub(x) x.btnLoad.PerformClick()),
+            New UiStep With {.Matches = Function(w) w.GetType().Name = "DialogForm", .Act = Sub(w) AnswerFileDialog(w, good)},
+            Upon(Of frmCareExcelLoad)(Sub(x)
+                                          rows = x.sprExcel.Sheets(0).RowCount
+                                          map(x)
+                                          x.btnSave.PerformClick()
+                                          ' A file dropped on the grid with a chart the host doesn't know.
+                                          Raise(x.sprExcel, "DragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {bad}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                                          map(x)
+                                          x.btnSave.PerformClick()
+                                          x.btnExit.PerformClick()
+                                      End Sub),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Assert.Equal(2, rows)
+        Assert.Contains("환자정보가 저장되었습니다.", Messages)
+        Assert.Contains("2줄 차트번호:M9999999는(은) 인적사항이 존재하지 않습니다.!!", Messages)
+        Dim info = Sql("SELECT * FROM snbaseinfo WHERE sinfo_chart = 'M9000002'")
+        Assert.Equal(1, info.Rows.Count)
+        With info.Rows(0)
+            Assert.Equal(Ymd, .Item("sinfo_ymd"))
+            Assert.Equal("31", .Item("sinfo_calday"))
+            Assert.Equal("10", .Item("sinfo_snday"))
+            Assert.Equal(900000.0, CDbl(.Item("sinfo_carekumak")))
+            Assert.Equal(30000.0, CDbl(.Item("sinfo_caredaykumak")))
+        End With
+    End Sub
+
     ' Mono's file dialogs are forms of their own: type the file's full path in the name box and
     ' press Open or Save.
     Private Shared Sub AnswerFileDialog(w As Form, path As String)
