@@ -125,6 +125,32 @@ Public Class ImportTests
         End With
     End Sub
 
+    <Fact>
+    Public Sub ChartBoxSearchButtonAndEnterFillChartAndName()
+        AddPatient("09000003", "검색환자")
+        Dim searched As String = "", entered As String = ""
+        Assert.True(StartProgram(Login("ADMIN", SitePassword),
+            Upon(Of frmCareMain)(Sub(f) f.btnTongjang.PerformClick()),
+            Upon(Of frmCareTongjang)(Sub(t) Raise(Field(t.txtChart, "btn2"), "Click", EventArgs.Empty)),
+            New UiStep With {.Matches = Function(w) w.Text = "환자 검색",
+                             .Act = Sub(w)
+                                        Dim all = AllControls(w).ToList()
+                                        all.OfType(Of TextBox)().First().Text = "검색환자"
+                                        all.OfType(Of Button)().First(Function(b) b.Text = "검색").PerformClick()
+                                        all.OfType(Of Button)().First(Function(b) b.Text = "선택").PerformClick()
+                                    End Sub},
+            Upon(Of frmCareTongjang)(Sub(t)
+                                         searched = t.txtChart.Text
+                                         t.txtChart.Text = "9000003"
+                                         Raise(t.txtChart, "KeyDown", New KeyEventArgs(Keys.Enter))
+                                         entered = t.txtChart.Text
+                                         t.btnExit.PerformClick()
+                                     End Sub),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Assert.Equal("09000003 (검색환자)", searched)
+        Assert.Equal("09000003 (검색환자)", entered)
+    End Sub
+
     ' Mono's file dialogs are forms of their own: type the file's full path in the name box and
     ' press Open or Save.
     Private Shared Sub AnswerFileDialog(w As Form, path As String)
