@@ -67,6 +67,7 @@ Namespace cspModCommon
                 cs &= "UID=" & v("UserID") & ";"
                 cs &= "PWD=" & v("DbPassword") & ";"
                 cs &= "ALLOW USER VARIABLES=TRUE;"
+                cs &= "CHARSET=utf8mb4;"
                 myCon = New MySqlConnection(cs)
                 myCon.Open()
             Catch ex As Exception

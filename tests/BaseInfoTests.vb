@@ -1,0 +1,100 @@
+Imports FarPoint.Win.Spread
+
+' Issue 9: 기초 (patients' agreements, initial unpaid amounts, Excel input, vendors) and 일괄계산.
+<Collection("program")>
+Public Class BaseInfoTests
+    ' A host patient admitted on ibymd (still in hospital), insured from the admission, in room 0101.
+    Private Shared Sub AddAdmission(itAuto As Integer, chart As String, name As String, ibymd As String)
+        StartDb()
+        Exec("DELETE FROM it WHERE it_auto = " & itAuto & " OR it_chart = '" & chart & "'", "cs2002")
+        Exec("DELETE FROM ich WHERE ch_itauto = " & itAuto, "cs2002")
+        Exec("DELETE FROM wj WHERE wj_chart = '" & chart & "'", "cs2002")
+        Exec("DELETE FROM bsh WHERE bsh_itauto = " & itAuto, "cs2002")
+        Exec("INSERT INTO it (it_auto, it_chart, it_ibymd, it_gubun, it_suname, it_sex, it_birthday, it_bscode, it_jinchal) " &
+             "VALUES (" & itAuto & ", '" & chart & "', '" & ibymd & "', '1', '" & name & "', 'M', '19400101', '0101', '01')", "cs2002")
+        Exec("INSERT INTO ich (ch_itauto, ch_chart, ch_ibymd, ch_startymd, ch_endymd, ch_gubun, ch_jabo, ch_saup, ch_yuhyung, ch_etc2) " &
+             "VALUES (" & itAuto & ", '" & chart & "', '" & ibymd & "', '" & ibymd & "', '', '0', '0', '1', '1', '1')", "cs2002")
+        Exec("INSERT INTO wj (wj_chart, wj_suname, wj_sex, wj_birthday, wj_jinchal) VALUES ('" & chart & "', '" & name & "', 'M', '19400101', '01')", "cs2002")
+        Exec("INSERT INTO bsh (bsh_itauto, bsh_chart, bsh_ibymd, bsh_ymd, bsh_jinchal, bsh_bscode) " &
+             "VALUES (" & itAuto & ", '" & chart & "', '" & ibymd & "', '" & ibymd & "', '01', '0101')", "cs2002")
+        For Each t In {"snbaseinfo", "snbaseinfolog", "snbatch", "snbatchlog"}
+            Exec("DELETE FROM " & t & " WHERE " & If(t.StartsWith("snbatch"), "snb_itauto", "sinfo_itauto") & " = " & itAuto)
+        Next
+        Exec("DELETE FROM bohojalist WHERE bo_chart = '" & chart & "'")
+    End Sub
+
+    Private Shared Sub AddVender()
+        Exec("DELETE FROM vender WHERE vender_auto = '0001'")
+        Exec("INSERT INTO vender (vender_auto, vender_nm, vender_nm2, vender_saup, vender_ceo, vender_tel, vender_fax, vender_email, vender_upcode, " &
+             "vender_uptae, vender_upjong, vender_startymd, vender_endymd, vender_address) VALUES ('0001', '한빛간병', '', '', '', '', '', '', '', '', '', '20200101', '99991231', '')")
+    End Sub
+
+    ' An agreement of 900,000 a month (30,000 a day) from the admission, vendor 0001, closing at month end.
+    Private Shared Sub AddAgreement(itAuto As Integer, chart As String, ibymd As String)
+        Exec("REPLACE INTO snbaseinfo (sinfo_itauto, sinfo_chart, sinfo_ibymd, sinfo_ymd, sinfo_lastymd, sinfo_kind, sinfo_calmethod, sinfo_calday, sinfo_snday, " &
+             "sinfo_carekumak, sinfo_caredaykumak, sinfo_daiperkumak, sinfo_daiperdaykumak, sinfo_etckumak, sinfo_etcdaykumak, sinfo_guardianname, sinfo_guardiantel, " &
+             "sinfo_guardianname2, sinfo_guardiantel2, sinfo_dccareper, sinfo_dcdaiperper, sinfo_dcetcper, sinfo_chamgo, sinfo_etc1, sinfo_etc2, sinfo_etc3, sinfo_etc4, sinfo_etc5, sinfo_vender) " &
+             "VALUES (" & itAuto & ", '" & chart & "', '" & ibymd & "', '" & ibymd & "', '99991231', '1', '1', '31', '05', 900000, 30000, 0, 0, 0, 0, '', '', '', '', 0, 0, 0, '', '', '', '', '', '', '0001')")
+    End Sub
+
+    ' A step taken when the topmost window is a T whose Load has finished (its FormLoadChk is set).
+    Private Shared Function Loaded(Of T As Form)(act As Action(Of T)) As UiStep
+        Return New UiStep With {.Matches = Function(f) TypeOf f Is T AndAlso CBool(Field(f, "FormLoadChk")), .Act = Sub(f) act(DirectCast(f, T))}
+    End Function
+
+    Private Shared Function RowOf(sheet As SheetView, col As Integer, text As String) As Integer
+        For r = 0 To sheet.RowCount - 1
+            If CStr(sheet.Cells(r, col).Value & "") = text Then Return r
+        Next
+        Return -1
+    End Function
+
+    Private Shared Function Click(sheet As SheetView, row As Integer, col As Integer, Optional button As MouseButtons = MouseButtons.Left) As CellClickEventArgs
+        Return New CellClickEventArgs(sheet, row, col, 0, 0, button, False, False)
+    End Function
+
+    <Fact>
+    Public Sub AgreementIsSavedWithGuardiansAndRefusedWithoutVendor()
+        Dim ibymd = Format(Today.AddDays(-10), "yyyyMMdd")
+        AddAdmission(9101, "91010001", "김간병", ibymd)
+        Dim suname = "", segments = 0
+        Assert.True(StartProgram(Login("ADMIN", SitePassword),
+            Upon(Of frmCareMain)(Sub(f) f.btnPatientBase.PerformClick()),
+            Loaded(Of frmCareInformation)(
+                Sub(g)
+                    Try
+                    Dim row = RowOf(g.sprList.Sheets(0), 0, "91010001")
+                    Raise(g.sprList, "CellDoubleClick", Click(g.sprList.Sheets(0), row, 0))
+                    suname = g.txtSuname.Text
+                    g.txtCareKumak.Text = "900000"
+                    g.txtCareDayKumak.Text = "30000"
+                    g.cmbVender.SelectedIndex = -1 : g.cmbVender.Text = ""
+                    g.btnSave.PerformClick()
+                    g.cmbVender.SelectedItem = "9999 | 미등록"
+                    Answers.Enqueue(DialogResult.Yes)
+                    g.cmbSnDay.Text = "05 일"
+                    With g.sprBohoja.Sheets(0)
+                        .Cells(0, .Columns("이름").Index).Value = "김보호"
+                        .Cells(0, .Columns("전화번호").Index).Value = "010-1111-2222"
+                        .Cells(0, .Columns("관계").Index).Value = "자"
+                    End With
+                    g.btnSave.PerformClick()
+                    segments = g.sprInfo.Sheets(0).RowCount
+                    Finally
+                        g.Close()
+                    End Try
+                End Sub),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Assert.Equal("김간병", suname)
+        Assert.True(segments = 1, String.Join(" | ", Messages))
+        Assert.Contains(Messages, Function(m) m.Contains("거래처는 반드시 입력해야 합니다"))
+        Dim info = Sql("SELECT * FROM snbaseinfo WHERE sinfo_itauto = 9101").Rows
+        Assert.Equal(1, info.Count)
+        Assert.Equal(900000.0, CDbl(info(0)("sinfo_carekumak")))
+        Assert.Equal("9999", info(0)("sinfo_vender"))
+        Assert.Equal("05", info(0)("sinfo_snday"))
+        Assert.Equal("김보호", info(0)("sinfo_guardianname"))
+        Assert.Equal("010-1111-2222", Sql("SELECT bo_tel FROM bohojalist WHERE bo_chart = '91010001'").Rows(0)(0))
+        Assert.Equal("A", Sql("SELECT sbil_type FROM snbaseinfolog WHERE sinfo_itauto = 9101").Rows(0)(0))
+    End Sub
+End Class
