@@ -29,12 +29,12 @@ Public Class BaseInfoTests
              "vender_uptae, vender_upjong, vender_startymd, vender_endymd, vender_address) VALUES ('0001', '한빛간병', '', '', '', '', '', '', '', '', '', '20200101', '99991231', '')")
     End Sub
 
-    ' An agreement of 900,000 a month (30,000 a day) from the admission, vendor 0001, closing at month end.
+    ' An agreement of 900,000 a month (30,000 a day) from the admission, unregistered vendor (9999, all that ADMIN sees), closing at month end.
     Private Shared Sub AddAgreement(itAuto As Integer, chart As String, ibymd As String)
         Exec("REPLACE INTO snbaseinfo (sinfo_itauto, sinfo_chart, sinfo_ibymd, sinfo_ymd, sinfo_lastymd, sinfo_kind, sinfo_calmethod, sinfo_calday, sinfo_snday, " &
              "sinfo_carekumak, sinfo_caredaykumak, sinfo_daiperkumak, sinfo_daiperdaykumak, sinfo_etckumak, sinfo_etcdaykumak, sinfo_guardianname, sinfo_guardiantel, " &
              "sinfo_guardianname2, sinfo_guardiantel2, sinfo_dccareper, sinfo_dcdaiperper, sinfo_dcetcper, sinfo_chamgo, sinfo_etc1, sinfo_etc2, sinfo_etc3, sinfo_etc4, sinfo_etc5, sinfo_vender) " &
-             "VALUES (" & itAuto & ", '" & chart & "', '" & ibymd & "', '" & ibymd & "', '99991231', '1', '1', '31', '05', 900000, 30000, 0, 0, 0, 0, '', '', '', '', 0, 0, 0, '', '', '', '', '', '', '0001')")
+             "VALUES (" & itAuto & ", '" & chart & "', '" & ibymd & "', '" & ibymd & "', '99991231', '1', '1', '31', '05', 900000, 30000, 0, 0, 0, 0, '', '', '', '', 0, 0, 0, '', '', '', '', '', '', '9999')")
     End Sub
 
     ' A step taken when the topmost window is a T whose Load has finished (its FormLoadChk is set).
@@ -96,5 +96,40 @@ Public Class BaseInfoTests
         Assert.Equal("김보호", info(0)("sinfo_guardianname"))
         Assert.Equal("010-1111-2222", Sql("SELECT bo_tel FROM bohojalist WHERE bo_chart = '91010001'").Rows(0)(0))
         Assert.Equal("A", Sql("SELECT sbil_type FROM snbaseinfolog WHERE sinfo_itauto = 9101").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub BatchCalculationSavesTheMonthsBillAndCancelsIt()
+        Dim first = New Date(Today.Year, Today.Month, 1)
+        AddAdmission(9201, "92010001", "이계산", Format(first, "yyyyMMdd"))
+        AddAgreement(9201, "92010001", Format(first, "yyyyMMdd"))
+        Dim listed = -1, saved = -1, after = -1
+        Assert.True(StartProgram(Login("ADMIN", SitePassword),
+            Upon(Of frmCareMain)(Sub(f) f.btnBatch.PerformClick()),
+            Loaded(Of frmCareBatchCalculate)(
+                Sub(g)
+                    Try
+                        g.DatePicker.Value = first.AddMonths(1).AddDays(-1)
+                        g.btnSearch.PerformClick()
+                        Dim sheet = g.sprList.Sheets(0)
+                        Dim row = RowOf(sheet, sheet.Columns("차트번호").Index, "92010001")
+                        listed = row
+                        g.전체체크.PerformClick()
+                        g.btnCalculate.PerformClick()
+                        saved = Sql("SELECT * FROM snbatch WHERE snb_itauto = 9201 AND snb_dc <> '1'").Rows.Count
+                        row = RowOf(sheet, sheet.Columns("차트번호").Index, "92010001")
+                        sheet.SetActiveCell(row, 1)
+                        g.간병비계산취소ToolStripMenuItem.PerformClick()
+                        after = Sql("SELECT * FROM snbatch WHERE snb_itauto = 9201 AND snb_dc <> '1'").Rows.Count
+                    Finally
+                        g.Close()
+                    End Try
+                End Sub),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Assert.True(listed >= 0, String.Join(" | ", Messages))
+        Assert.Contains(Messages, Function(m) m.Contains("일괄계산이 완료되었습니다"))
+        Assert.Equal(1, saved)
+        Assert.Equal(0, after)
+        Assert.True(Sql("SELECT * FROM snbatchlog WHERE snb_itauto = 9201").Rows.Count > 0)
     End Sub
 End Class
