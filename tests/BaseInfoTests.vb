@@ -132,4 +132,42 @@ Public Class BaseInfoTests
         Assert.Equal(0, after)
         Assert.True(Sql("SELECT * FROM snbatchlog WHERE snb_itauto = 9201").Rows.Count > 0)
     End Sub
+
+    ' A real vendor can be chosen only by a member who sees every vendor (part 9; ADMIN has no part and sees only 9999).
+    <Fact>
+    Public Sub InitialUnpaidAmountIsSavedForAnAddedAdmission()
+        Dim ibymd = Format(Today.AddDays(-20), "yyyyMMdd")
+        AddAdmission(9301, "93010001", "박미납", ibymd)
+        AddVender()
+        StartTests.AddMember("clerk9", "Care!2345")
+        Dim added = 0
+        Assert.True(StartProgram(Login("clerk9", "Care!2345"),
+            Upon(Of frmCareMain)(Sub(f) f.btnInitial.PerformClick()),
+            Loaded(Of frmCareBatchInitial)(
+                Sub(g)
+                    Try
+                        g.cmbVender.SelectedItem = "0001 | 한빛간병"
+                        Dim list = g.sprList.Sheets(0)
+                        For r = 0 To list.RowCount - 1
+                            If TypeOf list.Cells(r, 0).Tag Is modCareList.ibwonRecord AndAlso DirectCast(list.Cells(r, 0).Tag, modCareList.ibwonRecord).Chart = "93010001" Then list.SetActiveCell(r, 0)
+                        Next
+                        Raise(g.sprList, "CellDoubleClick", Click(list, list.ActiveRowIndex, 0))
+                        With g.sprInitial.Sheets(0)
+                            added = .RowCount
+                            .Cells(0, .Columns("간병비").Index).Value = "500000"
+                            Raise(g.sprInitial, "Change", New ChangeEventArgs(g.sprInitial.Sheets(0), 0, .Columns("간병비").Index))
+                        End With
+                        g.btnSave.PerformClick()
+                    Finally
+                        g.Close()
+                    End Try
+                End Sub),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Assert.True(added = 1, String.Join(" | ", Messages))
+        Dim rows = Sql("SELECT * FROM snbatch WHERE snb_itauto = 9301").Rows
+        Assert.Equal(1, rows.Count)
+        Assert.Equal("1", rows(0)("snb_initial"))
+        Assert.Equal("0001", rows(0)("snb_vender"))
+        Assert.Equal(500000.0, CDbl(rows(0)("snb_carekumak")))
+    End Sub
 End Class
