@@ -170,4 +170,39 @@ Public Class BaseInfoTests
         Assert.Equal("0001", rows(0)("snb_vender"))
         Assert.Equal(500000.0, CDbl(rows(0)("snb_carekumak")))
     End Sub
+
+    <Fact>
+    Public Sub VendorIsReRegisteredFromAChosenDay()
+        Dim ibymd = Format(Today.AddDays(-20), "yyyyMMdd")
+        AddAdmission(9501, "95010001", "최거래", ibymd)
+        AddAgreement(9501, "95010001", ibymd)
+        AddVender()
+        StartTests.AddMember("clerk9", "Care!2345")
+        Dim listed = -1
+        Assert.True(StartProgram(Login("clerk9", "Care!2345"),
+            Upon(Of frmCareMain)(Sub(f) f.btnPaymnetVender.PerformClick()),
+            Loaded(Of frmCarePaymentAddVender)(
+                Sub(g)
+                    Try
+                        g.dtpInfo.Value = Today
+                        g.btnSearch.PerformClick()
+                        Dim sheet = g.sprList.Sheets(0)
+                        listed = RowOf(sheet, sheet.Columns("차트번호").Index, "95010001")
+                        sheet.Cells(listed, 0).Value = True
+                        g.cmbVender.SelectedItem = "0001 | 한빛간병"
+                        g.btnSave.PerformClick()
+                    Finally
+                        g.Close()
+                    End Try
+                End Sub),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Assert.True(listed >= 0, String.Join(" | ", Messages))
+        Dim rows = Sql("SELECT sinfo_ymd, sinfo_lastymd, sinfo_vender FROM snbaseinfo WHERE sinfo_itauto = 9501 ORDER BY sinfo_ymd").Rows
+        Assert.Equal(2, rows.Count)
+        Assert.Equal(Format(Today.AddDays(-1), "yyyyMMdd"), rows(0)("sinfo_lastymd"))
+        Assert.Equal("9999", rows(0)("sinfo_vender"))
+        Assert.Equal(Format(Today, "yyyyMMdd"), rows(1)("sinfo_ymd"))
+        Assert.Equal("0001", rows(1)("sinfo_vender"))
+        Assert.True(Sql("SELECT * FROM snbaseinfolog WHERE sinfo_itauto = 9501 AND sinfo_vender = '0001'").Rows.Count > 0)
+    End Sub
 End Class
