@@ -296,12 +296,12 @@ Public Class frmCareExcelLoad
             Qry &= " ( sinfo_itauto, sinfo_chart, sinfo_ibymd, sinfo_ymd, sinfo_kind, sinfo_calmethod, sinfo_calday, sinfo_snday, "
             Qry &= " sinfo_carekumak, sinfo_caredaykumak, sinfo_daiperkumak, sinfo_daiperdaykumak, sinfo_etckumak, sinfo_etcdaykumak, "
             Qry &= " sinfo_guardianname, sinfo_guardiantel, sinfo_guardianname2, sinfo_guardiantel2, sinfo_chamgo, sinfo_etc1, sinfo_etc2, "
-            Qry &= " sinfo_etc3, sinfo_etc4, sinfo_etc5 ) "
+            Qry &= " sinfo_etc3, sinfo_etc4, sinfo_etc5, sinfo_vender ) "
             Qry &= " VALUES ( "
             Qry &= " " & Rec.itAuto & ", '" & SqlText(Rec.Chart) & "', '" & SqlText(Rec.Ibymd) & "', '" & SqlText(Rec.Ymd) & "', '" & Rec.Kind & "', '" & SqlText(Rec.calMethod) & "', "
             Qry &= " '" & Rec.calDay & "', '" & Rec.snDay & "', " & Rec.careKumak & ", " & Rec.careDayKumak & ", " & Rec.daiperKumak & ", "
             Qry &= " " & Rec.daiperDayKumak & ", " & Rec.etcKumak & ", " & Rec.etcDayKumak & ", '" & SqlText(Rec.guardianName) & "', '" & SqlText(Rec.guardianTel) & "', '" & SqlText(Rec.guardianName2) & "', "
-            Qry &= " '" & SqlText(Rec.guardianTel2) & "', '" & SqlText(Rec.Chamgo) & "', '" & SqlText(Rec.Etc1) & "', '" & SqlText(Rec.Etc2) & "', '" & SqlText(Rec.Etc3) & "', '" & SqlText(Rec.Etc4) & "', '" & SqlText(Rec.Etc5) & "' ) "
+            Qry &= " '" & SqlText(Rec.guardianTel2) & "', '" & SqlText(Rec.Chamgo) & "', '" & SqlText(Rec.Etc1) & "', '" & SqlText(Rec.Etc2) & "', '" & SqlText(Rec.Etc3) & "', '" & SqlText(Rec.Etc4) & "', '" & SqlText(Rec.Etc5) & "', '" & SqlText(Rec.Vender) & "' ) "
             '--======================================================================================--'
             Call My_EXECUTE(myCon, Qry, "care")
             bar.Value = Int((I + 1) / nRow * 100)

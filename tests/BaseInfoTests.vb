@@ -205,4 +205,43 @@ Public Class BaseInfoTests
         Assert.Equal("0001", rows(1)("sinfo_vender"))
         Assert.True(Sql("SELECT * FROM snbaseinfolog WHERE sinfo_itauto = 9501 AND sinfo_vender = '0001'").Rows.Count > 0)
     End Sub
+
+    <Fact>
+    Public Sub ExcelFileOfAgreementsIsSavedAndUnknownChartRefused()
+        Dim ibymd = Format(Today.AddDays(-5), "yyyyMMdd")
+        AddAdmission(9401, "94010001", "정엑셀", ibymd)
+        AddVender()
+        StartTests.AddMember("clerk9", "Care!2345")
+        Dim bad = IO.Path.Combine(IO.Path.GetTempPath(), "wt9_bad.csv"), good = IO.Path.Combine(IO.Path.GetTempPath(), "wt9_good.csv")
+        IO.File.WriteAllLines(bad, {"차트,입원일,마감,수납일,간병비", "99999999," & ibymd & ",1,10,600000"}, Text.Encoding.UTF8)
+        IO.File.WriteAllLines(good, {"차트,입원일,마감,수납일,간병비", "94010001," & ibymd & ",1,10,600000"}, Text.Encoding.UTF8)
+        Assert.True(StartProgram(Login("clerk9", "Care!2345"),
+            Upon(Of frmCareMain)(Sub(f) f.btnExcel.PerformClick()),
+            Loaded(Of frmCareExcelLoad)(
+                Sub(g)
+                    Try
+                        g.cmbVender.SelectedItem = "0001 | 한빛간병"
+                        For Each file In {bad, good}
+                            Raise(g.sprExcel, "DragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {file}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                            g.iiRowH.Value = 1
+                            With g.sprField.Sheets(0)
+                                For Each m In {"차트번호|1", "입원일자|2", "마감구분|3", "수납예정일자|4", "간병비약정금액|5"}
+                                    .Cells(.Rows(m.Split("|"c)(0)).Index, 1).Value = m.Split("|"c)(1)
+                                Next
+                            End With
+                            g.btnSave.PerformClick()
+                        Next
+                    Finally
+                        g.Close()
+                    End Try
+                End Sub),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Assert.Contains(Messages, Function(m) m.Contains("차트번호:99999999는(은) 인적사항이 존재하지 않습니다"))
+        Assert.Contains(Messages, Function(m) m.Contains("환자정보가 저장되었습니다"))
+        Dim rows = Sql("SELECT * FROM snbaseinfo WHERE sinfo_itauto = 9401").Rows
+        Assert.Equal(1, rows.Count)
+        Assert.Equal(600000.0, CDbl(rows(0)("sinfo_carekumak")))
+        Assert.Equal(20000.0, CDbl(rows(0)("sinfo_caredaykumak")))
+        Assert.Equal("0001", rows(0)("sinfo_vender"))
+    End Sub
 End Class
