@@ -314,7 +314,9 @@ Public Class MainMenuTests
             steps.Add(Upon(Of frmCareMain)(Sub(f)
                                                f.GetType().GetProperty(item.Key, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f).PerformClick()
                                            End Sub))
-            steps.Add(New UiStep With {.Matches = Function(w) w.GetType().Name = item.Value,
+            ' Closed once its Load has finished (FormLoadChk), as a user can only close it then.
+            steps.Add(New UiStep With {.Matches = Function(w) w.GetType().Name = item.Value AndAlso
+                                           (w.GetType().GetField("FormLoadChk", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) Is Nothing OrElse CBool(Field(w, "FormLoadChk"))),
                                        .Act = Sub(w)
                                                   opened.Add(w.GetType().Name)
                                                   w.Close()
