@@ -249,7 +249,7 @@ Public Class frmCareInformationList
         ' Only vendors with an end date on or after today and vender_dc '0' are listed.
         Sql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Replace(Today, "-", "") & "' AND vender_dc = '0' "
         If mUsrR.Part <> "9" Then
-            Sql += " AND vender_auto = '" & MySqlHelper.EscapeString(mUsrR.Bu) & "' "
+            Sql += " AND vender_auto = '" & MySqlHelper.EscapeString(mUsrR.Bu & "") & "' "
         End If
         Dim User As DataTable = My_SELECT(myCon, Sql, "care")
         ' The fixed entries are still present, so index 0 is "전체" or "미등록".

@@ -128,4 +128,94 @@ Public Class BaseInfoTests
         Assert.Equal(20000.0, CDbl(rows(0)("sinfo_caredaykumak")))
         Assert.Equal("0001", rows(0)("sinfo_vender"))
     End Sub
+
+    <Fact>
+    Public Sub EarlierAgreementIsCarriedOverDeletedAndSavedForSeveral()
+        Dim ibymd = Format(Today.AddDays(-3), "yyyyMMdd"), old = Format(Today.AddDays(-100), "yyyyMMdd")
+        AddAdmission(9102, "91020001", "박재입", ibymd)
+        AddAdmission(9104, "91040001", "최일괄", ibymd)
+        Exec("DELETE FROM snbaseinfo WHERE sinfo_itauto = 9103")
+        Exec("INSERT INTO it (it_auto, it_chart, it_ibymd, it_gubun, it_teymd, it_suname, it_sex, it_birthday, it_bscode, it_jinchal) " &
+             "VALUES (9103, '91020001', '" & old & "', '2', '" & Format(Today.AddDays(-50), "yyyyMMdd") & "', '박재입', 'M', '19400101', '0101', '01')", "cs2002")
+        Exec("INSERT INTO snbaseinfo (sinfo_itauto, sinfo_chart, sinfo_ibymd, sinfo_ymd, sinfo_lastymd, sinfo_kind, sinfo_calmethod, sinfo_calday, sinfo_snday, " &
+             "sinfo_carekumak, sinfo_caredaykumak, sinfo_vender) VALUES (9103, '91020001', '" & old & "', '" & old & "', '99991231', '1', '1', '31', '10', 750000, 25000, '9999')")
+        Dim kumak = "", ymd = "", infoAmount = "", afterMenuDelete = -1, afterDelete = -1, chartRows = 0
+        Dim bohojaRows As New List(Of Integer), listed As New List(Of String)
+        Dim count = Function(itAuto As Integer) Sql("SELECT COUNT(*) FROM snbaseinfo WHERE sinfo_itauto = " & itAuto).Rows(0)(0)
+        Assert.True(StartProgram(Login("ADMIN", SitePassword),
+            Upon(Of frmCareMain)(Sub(f) f.btnPatientBase.PerformClick()),
+            Loaded(Of frmCareInformation)(
+                Sub(g)
+                    Dim row = RowOf(g.sprList.Sheets(0), 0, "91020001")
+                    Answers.Enqueue(DialogResult.No)
+                    Raise(g.sprList, "CellDoubleClick", Click(g.sprList.Sheets(0), row, 0))
+                    With g.sprBohoja.Sheets(0)
+                        .SetActiveCell(0, 0)
+                        bohojaRows.Add(.RowCount)
+                        Raise(g.sprBohoja, "KeyDown", New KeyEventArgs(Keys.Insert))
+                        bohojaRows.Add(.RowCount)
+                        .Cells(0, .Columns("이름").Index).Value = "임시"
+                        Raise(g.sprBohoja, "KeyDown", New KeyEventArgs(Keys.Delete))
+                        bohojaRows.Add(If(CStr(.Cells(0, .Columns("이름").Index).Value & "") = "", .RowCount, -1))
+                    End With
+                    g.sprList.Sheets(0).SetActiveCell(row, 0)
+                    g.이전입원수납.PerformClick()
+                    kumak = g.txtCareKumak.Text
+                    ymd = Format(g.dtpYmd.Value, "yyyyMMdd")
+                    Answers.Enqueue(DialogResult.Yes)
+                    g.btnSave.PerformClick()
+                    With g.sprInfo.Sheets(0)
+                        If .RowCount = 1 Then infoAmount = CStr(.Cells(0, .Columns("월금액(간병비)").Index).Value)
+                        .SetActiveCell(0, 0)
+                    End With
+                    Answers.Enqueue(DialogResult.Yes) : Answers.Enqueue(DialogResult.Yes)
+                    g.삭제.PerformClick()
+                    afterMenuDelete = count(9102)
+                    Answers.Enqueue(DialogResult.Yes)
+                    g.btnSave.PerformClick()
+                    Answers.Enqueue(DialogResult.Yes) : Answers.Enqueue(DialogResult.No)
+                    g.btnDelete.PerformClick()
+                    afterDelete = count(9102)
+                    g.btnCancel.PerformClick()
+                    g.tabBase.SelectedTabIndex = 1
+                    For Each chart In {"91020001", "91040001"}
+                        g.sprList.Sheets(0).AddSelection(RowOf(g.sprList.Sheets(0), 0, chart), 0, 1, 1)
+                    Next
+                    g.선택추가.PerformClick()
+                    chartRows = g.sprChart.Sheets(0).RowCount
+                    g.txtCareKumak.Text = "600000"
+                    g.txtCareDayKumak.Text = "20000"
+                    g.cmbVender.SelectedItem = "9999 | 미등록"
+                    Answers.Enqueue(DialogResult.Yes)
+                    g.btnSave.PerformClick()
+                    g.btnPrint.PerformClick()
+                End Sub),
+            Loaded(Of frmCareInformationList)(
+                Sub(l)
+                    l.btnSearch.PerformClick()
+                    With l.sprList.Sheets(0)
+                        For r = 0 To .RowCount - 1
+                            listed.Add(.Cells(r, .Columns("차트번호").Index).Value & " " & .Cells(r, .Columns("간병비(월)").Index).Value)
+                        Next
+                    End With
+                    l.Close()
+                End Sub),
+            Upon(Of frmCareInformation)(Sub(g) g.Close()),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Dim note = String.Join(" | ", Messages)
+        Assert.True(New List(Of Integer) From {10, 11, 11}.SequenceEqual(bohojaRows), String.Join(",", bohojaRows))
+        Assert.True(kumak = "750,000", kumak & ": " & note)
+        Assert.Equal(ibymd, ymd)
+        Assert.Equal("750,000", infoAmount)
+        Assert.Equal(0L, CLng(afterMenuDelete))
+        Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM snbaseinfolog WHERE sinfo_itauto = 9102 AND sbil_type = 'D'").Rows(0)(0)))
+        Assert.Equal(0L, CLng(afterDelete))
+        Assert.Equal(2, chartRows)
+        For Each itAuto In {9102, 9104}
+            Dim rows = Sql("SELECT sinfo_carekumak FROM snbaseinfo WHERE sinfo_itauto = " & itAuto).Rows
+            Assert.True(rows.Count = 1 AndAlso CDbl(rows(0)(0)) = 600000.0, itAuto & ": " & note)
+        Next
+        Assert.Contains("91020001 600,000", listed)
+        Assert.Contains("91040001 600,000", listed)
+    End Sub
 End Class
