@@ -188,7 +188,7 @@ Partial Public Class frmCareInformation
             End If
 
             Dim SQL As String = " SELECT 1 FROM snbaseinfo WHERE sinfo_itauto = '" & Info.itAuto & "' AND sinfo_chart = '" & Info.Chart & "' "
-            SQL = SQL & " AND sinfo_ibymd = '" & Info.Ibymd & "' AND '" & Info.Ymd & "' "
+            SQL = SQL & " AND sinfo_ibymd = '" & Info.Ibymd & "' AND sinfo_ymd = '" & Info.Ymd & "' "
             If My_SELECT(myCon, SQL, "care").Rows.Count = 0 Then
                 SignKeep = "A"
             Else
