@@ -67,6 +67,36 @@ Public Module Harness
                                      End Sub)
     End Function
 
+    ' A patient admitted on ibymd in the host tables (wj, it, ich, bsh), any earlier rows of that
+    ' chart there removed. Returns it_auto.
+    Public Function AddHostPatient(chart As String, name As String, ibymd As String) As Long
+        For Each t In {"it WHERE it_chart", "ich WHERE ch_chart", "wj WHERE wj_chart", "bsh WHERE bsh_chart"}
+            Exec("DELETE FROM " & t & " = '" & chart & "'", "cs2002")
+        Next
+        Exec("INSERT INTO wj (wj_chart, wj_suname, wj_sex, wj_birthday) VALUES ('" & chart & "', '" & name & "', 'F', '19400101')", "cs2002")
+        Exec("INSERT INTO it (it_chart, it_ibymd, it_suname, it_sex, it_birthday, it_bscode, it_jinchal) VALUES ('" & chart & "', '" & ibymd & "', '" & name & "', 'F', '19400101', '0301', '01')", "cs2002")
+        Dim itAuto = CLng(Sql("SELECT MAX(it_auto) FROM it WHERE it_chart = '" & chart & "'", "cs2002").Rows(0)(0))
+        Exec("INSERT INTO ich (ch_itauto, ch_chart, ch_ibymd, ch_startymd, ch_saup, ch_yuhyung, ch_etc2) VALUES (" & itAuto & ", '" & chart & "', '" & ibymd & "', '" & ibymd & "', '1', '11', '1')", "cs2002")
+        Exec("INSERT INTO bsh (bsh_itauto, bsh_chart, bsh_ibymd, bsh_ymd, bsh_jinchal, bsh_bscode) VALUES (" & itAuto & ", '" & chart & "', '" & ibymd & "', '" & ibymd & "', '01', '0301')", "cs2002")
+        Return itAuto
+    End Function
+
+    ' Mono's file dialogs are forms of their own: type the file's full path in the name box and
+    ' press Open or Save.
+    Public Sub AnswerFileDialog(w As Form, path As String)
+        Dim all = AllControls(w).ToList()
+        Dim box = all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+        box.Text = path
+        all.OfType(Of Button)().First(Function(b) {"Open", "Save"}.Contains(b.Text.Replace("&", ""))).PerformClick()
+    End Sub
+
+    Public Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
+        For Each k As Control In c.Controls
+            Yield k
+            For Each g In AllControls(k) : Yield g : Next
+        Next
+    End Function
+
     Public Function Sql(query As String, Optional db As String = "care") As DataTable
         StartDb()
         Return My_SELECT(myCon, query, db)

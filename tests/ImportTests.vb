@@ -10,17 +10,10 @@ Public Class ImportTests
     ' 1,500,000 a month under no vendor ('9999'). Returns it_auto.
     Private Shared Function AddPatient(chart As String, name As String) As Long
         StartDb()
-        For Each t In {"it WHERE it_chart", "ich WHERE ch_chart", "wj WHERE wj_chart", "bsh WHERE bsh_chart"}
-            Exec("DELETE FROM " & t & " = '" & chart & "'", "cs2002")
-        Next
         For Each t In {"snbaseinfo WHERE sinfo_chart", "snbaseinfolog WHERE sinfo_chart", "snbatch WHERE snb_chart"}
             Exec("DELETE FROM " & t & " = '" & chart & "'")
         Next
-        Exec("INSERT INTO wj (wj_chart, wj_suname, wj_sex, wj_birthday) VALUES ('" & chart & "', '" & name & "', 'F', '19400101')", "cs2002")
-        Exec("INSERT INTO it (it_chart, it_ibymd, it_suname, it_sex, it_birthday, it_bscode, it_jinchal) VALUES ('" & chart & "', '" & Ibymd & "', '" & name & "', 'F', '19400101', '0301', '01')", "cs2002")
-        Dim itAuto = CLng(Sql("SELECT MAX(it_auto) FROM it WHERE it_chart = '" & chart & "'", "cs2002").Rows(0)(0))
-        Exec("INSERT INTO ich (ch_itauto, ch_chart, ch_ibymd, ch_startymd, ch_saup, ch_yuhyung, ch_etc2) VALUES (" & itAuto & ", '" & chart & "', '" & Ibymd & "', '" & Ibymd & "', '1', '11', '1')", "cs2002")
-        Exec("INSERT INTO bsh (bsh_itauto, bsh_chart, bsh_ibymd, bsh_ymd, bsh_jinchal, bsh_bscode) VALUES (" & itAuto & ", '" & chart & "', '" & Ibymd & "', '" & Ibymd & "', '01', '0301')", "cs2002")
+        Dim itAuto = AddHostPatient(chart, name, Ibymd)
         Exec("INSERT INTO snbaseinfo (sinfo_itauto, sinfo_chart, sinfo_ibymd, sinfo_ymd, sinfo_lastymd, sinfo_vender, sinfo_kind, sinfo_calday, sinfo_snday, sinfo_carekumak, sinfo_caredaykumak, sinfo_chamgo) " &
              "VALUES (" & itAuto & ", '" & chart & "', '" & Ibymd & "', '" & Ibymd & "', '99991231', '9999', '1', '31', '31', 1500000, 50000, '')")
         Exec("REPLACE vender SET vender_auto = '0031', vender_nm = '강남지점', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
@@ -150,20 +143,4 @@ Public Class ImportTests
         Assert.Equal("09000003 (검색환자)", searched)
         Assert.Equal("09000003 (검색환자)", entered)
     End Sub
-
-    ' Mono's file dialogs are forms of their own: type the file's full path in the name box and
-    ' press Open or Save.
-    Private Shared Sub AnswerFileDialog(w As Form, path As String)
-        Dim all = AllControls(w).ToList()
-        Dim box = all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-        box.Text = path
-        all.OfType(Of Button)().First(Function(b) {"Open", "Save"}.Contains(b.Text.Replace("&", ""))).PerformClick()
-    End Sub
-
-    Private Shared Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
-        For Each k As Control In c.Controls
-            Yield k
-            For Each g In AllControls(k) : Yield g : Next
-        Next
-    End Function
 End Class
