@@ -33,6 +33,15 @@ Namespace FarPoint.Win.Spread
         Public Sheet As SheetView
         Public MustOverride Function GetData(row As Integer, column As Integer, create As Boolean) As CellData
         Public MustOverride Function DefaultText(row As Integer, column As Integer) As String
+        ' The cell kept under key, made (and kept) when create is set.
+        Protected Shared Function Lookup(dict As Dictionary(Of Integer, CellData), key As Integer, create As Boolean) As CellData
+            Dim d As CellData = Nothing
+            If Not dict.TryGetValue(key, d) AndAlso create Then
+                d = New CellData()
+                dict(key) = d
+            End If
+            Return d
+        End Function
         Public Overridable Function CellTypeAt(row As Integer, column As Integer) As ICellType
             Dim d As CellData = GetData(row, column, False)
             If d IsNot Nothing Then Return d.CellType
@@ -55,13 +64,7 @@ Namespace FarPoint.Win.Spread
                 If create Then Return New CellData() ' outside the sheet: the write is dropped
                 Return Nothing
             End If
-            Dim d As CellData = Nothing
-            Dim dict = Sheet.RowList(row).Data
-            If Not dict.TryGetValue(column, d) AndAlso create Then
-                d = New CellData()
-                dict(column) = d
-            End If
-            Return d
+            Return Lookup(Sheet.RowList(row).Data, column, create)
         End Function
         Public Overrides Function DefaultText(row As Integer, column As Integer) As String
             Return ""
@@ -78,13 +81,7 @@ Namespace FarPoint.Win.Spread
                 If create Then Return New CellData() ' outside the sheet: the write is dropped
                 Return Nothing
             End If
-            Dim d As CellData = Nothing
-            Dim dict = Sheet.ColumnList(column).HeaderData
-            If Not dict.TryGetValue(row, d) AndAlso create Then
-                d = New CellData()
-                dict(row) = d
-            End If
-            Return d
+            Return Lookup(Sheet.ColumnList(column).HeaderData, row, create)
         End Function
         Public Overrides Function DefaultText(row As Integer, column As Integer) As String
             If row = Sheet.ColumnHeader.RowCount - 1 AndAlso column < Sheet.ColumnList.Count Then
@@ -113,13 +110,7 @@ Namespace FarPoint.Win.Spread
                 If create Then Return New CellData() ' outside the sheet: the write is dropped
                 Return Nothing
             End If
-            Dim d As CellData = Nothing
-            Dim dict = Sheet.RowList(row).HeaderData
-            If Not dict.TryGetValue(column, d) AndAlso create Then
-                d = New CellData()
-                dict(column) = d
-            End If
-            Return d
+            Return Lookup(Sheet.RowList(row).HeaderData, column, create)
         End Function
         Public Overrides Function DefaultText(row As Integer, column As Integer) As String
             If column = Sheet.RowHeader.ColumnCount - 1 Then

@@ -99,15 +99,7 @@ Namespace cspModCommon
         ' Runs statements (several may be joined by ";"), on database db when given; failures
         ' are logged.
         Public Sub My_EXECUTE(con As MySqlConnection, sql As String, Optional db As String = "")
-            Try
-                UseDatabase(con, db)
-                Using cmd As New MySqlCommand(sql, con)
-                    cmd.CommandTimeout = 600
-                    cmd.ExecuteNonQuery()
-                End Using
-            Catch ex As Exception
-                ErrLog2(ex.Message & "/ Query => " & sql, True)
-            End Try
+            byteToBlobField(con, sql, db, Nothing)
         End Sub
 
         ' Runs sql with ?1, ?2, ... bound to the non-Nothing items of blobs, in order.
