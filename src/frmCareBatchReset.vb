@@ -1,5 +1,5 @@
 Imports cspModCommon.modCommon
-Imports cspModComSpread.modComSpread
+Imports cspModComSpread.modSpread
 
 Public Class frmCareBatchReset
 

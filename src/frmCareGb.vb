@@ -64,8 +64,7 @@ Public Class frmCareGb
     End Sub
 
     ''' <summary>
-    ''' caresunap columns are read under the gb_* names gbrReadFromRs expects. gb_gubun is "1" for
-    ''' a receipt paid into the bank account (cs_intongjang), else "0".
+    ''' caresunap columns are read under the gb_* names gbrReadFromRs expects.
     ''' </summary>
     Private Sub ListLoad()
         Dim Q As String
@@ -75,7 +74,7 @@ Public Class frmCareGb
         Dim Tot(4) As Double
 
         Q = " SELECT cs_auto AS gb_auto, cs_ymd AS gb_ymd, cs_num AS gb_num, "
-        Q &= " IF(cs_intongjang <> 0, '1', '0') AS gb_gubun, cs_time AS gb_time, cs_chart AS gb_chart, "
+        Q &= " '' AS gb_gubun, cs_time AS gb_time, cs_chart AS gb_chart, "
         Q &= " cs_yuhyung AS gb_yuhyung, cs_jongbl AS gb_jongbl, cs_suname AS gb_suname, cs_sex AS gb_sex, "
         Q &= " cs_bscode AS gb_bscode, cs_inkumak AS gb_inkumak, cs_inkumakcard AS gb_inkumakcard, "
         Q &= " cs_inuser AS gb_inuser, cs_memo AS gb_memo, cs_etc1 AS gb_etc1, cs_etc2 AS gb_etc2, cs_etc3 AS gb_etc3, "

@@ -46,42 +46,26 @@ Public Class frmCareTranse
         End Select
     End Sub
 
-    Private Function ConversionSelect(Q As String) As DataTable
-        Dim dT As New DataTable
-        Using Da As New MySqlDataAdapter(New MySqlCommand(Q, myCon))
-            Da.Fill(dT)
-        End Using
-        Return dT
-    End Function
-
     ''' <summary>
     ''' When every row is already done (a confirmed rerun), all rows are run again.
     ''' </summary>
     Private Sub Transe()
         Dim dT As DataTable
-        Dim First As Integer = 0
         Dim Done As Integer = 0
 
-        dT = ConversionSelect(" SELECT cv_auto, cv_table FROM care.conversion WHERE cv_dc = '0' ORDER BY cv_auto ")
-        If dT.Rows.Count = 0 Then dT = ConversionSelect(" SELECT cv_auto, cv_table FROM care.conversion ORDER BY cv_auto ")
+        dT = My_SELECT(myCon, " SELECT cv_auto, cv_table FROM care.conversion WHERE cv_dc = '0' ORDER BY cv_auto ", "care")
+        If dT.Rows.Count = 0 Then dT = My_SELECT(myCon, " SELECT cv_auto, cv_table FROM care.conversion ORDER BY cv_auto ", "care")
         If dT.Rows.Count = 0 Then
             Msg("변환할 테이블이 없습니다.", MessageBoxButtons.OK, 1, "")
             Exit Sub
         End If
 
-        ' The resume point is the given table; the rows before it are left as they are.
-        If StartTable <> "" Then
-            For i As Integer = 0 To dT.Rows.Count - 1
-                If Trim(dT.Rows(i)("cv_table") & "") = StartTable Then First = i : Exit For
-            Next
-        End If
-
-        bar.Maximum = dT.Rows.Count - First
+        bar.Maximum = dT.Rows.Count
         bar.Value = 0
 
-        For i As Integer = First To dT.Rows.Count - 1
+        For i As Integer = 0 To dT.Rows.Count - 1
             Dim T As String = Trim(dT.Rows(i)("cv_table") & "")
-            lbTable.Text = "변환중: " & T & " (" & (i - First + 1) & "/" & (dT.Rows.Count - First) & ")"
+            lbTable.Text = "변환중: " & T & " (" & (i + 1) & "/" & dT.Rows.Count & ")"
             Application.DoEvents()
 
             Try
@@ -103,7 +87,7 @@ Public Class frmCareTranse
             Application.DoEvents()
         Next
 
-        TCheck = (ConversionSelect(" SELECT cv_auto FROM care.conversion WHERE cv_dc = '0' ").Rows.Count = 0)
+        TCheck = (My_SELECT(myCon, " SELECT cv_auto FROM care.conversion WHERE cv_dc = '0' ", "care").Rows.Count = 0)
         lbTable.Text = If(TCheck, "변환 완료", "변환되지 않은 테이블이 남아 있습니다")
         If TCheck Then Me.Close()
     End Sub
