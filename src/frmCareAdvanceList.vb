@@ -109,7 +109,7 @@ Public Class frmCareAdvanceList
                                     If ChartNo <> "" Then
                                         rtnVal += String.Format(" AND snbm_chart = '{0}' ", ChartNo)
                                     End If
-                                    rtnVal += String.Format(" AND snbm_kind = '{0}' ", Kind)
+                                    rtnVal += String.Format(" AND snbm_kind IN ({0}) ", Kind)
                                     rtnVal += String.Format(" ) {0}", tblAlias)
                                     Return rtnVal
                                 End Function
@@ -121,9 +121,9 @@ Public Class frmCareAdvanceList
         ' The LEFT OUTER JOIN keeps deposits with no refund; IFNULL turns their refund key into 0,
         ' which ChamgoSet maps to an empty memo without querying.
         sel_Sql = sel_Sql + " A.snbm_auto, A.snbm_snblauto, A.snbm_ymd inymd, A.snbm_depositkumak inkumak, IFNULL(B.snbm_auto, 0) refundauto, B.snbm_ymd outymd, B.snbm_depositkumak outkumak, B.snbm_depositrest outrest FROM " _
-        & BuildSectionQuery("0", "A", "2") _
+        & BuildSectionQuery("0", "A", "'2'") _
         & " LEFT OUTER JOIN " _
-        & BuildSectionQuery("1", "B", "2") _
+        & BuildSectionQuery("1", "B", "'2', '3'") _
         & " ON A.snbm_auto = .B.snbm_snbmauto " _
         & " INNER JOIN cs2002.it " _
         & " ON A.snbm_itauto = it_auto " _

@@ -422,7 +422,7 @@ Public Class frmCareBatchCalculate
                             Ldy = If(Val(snbR.calDay) > Ldy, Ldy, Format(Val(snbR.calDay), "00"))
                         End If
 
-                        tewonR.Eymd = Format(sDt, "yyyyMM") & Ldy
+                        tewonR.Eymd = Format(sDt, "yyyyMM") & Format(Ldy, "00")
                         If Len(tewonR.lastYmd) = 8 AndAlso tewonR.Eymd > tewonR.lastYmd Then tewonR.Eymd = tewonR.lastYmd
 
 

@@ -401,7 +401,7 @@ Public Class frmCareChart
 
                 restKumakSeek(Chart, careNow, snbR.Ymd, 1, True, 0, 0, "")
                 depositRestSeek("0", Chart, 0, snbR.Ymd, True)
-                depositNow = depositRestSeek("1", Chart, 0, snbR.Ymd, True)
+                depositNow = depositRestSeek("2", Chart, 0, snbR.Ymd, True)
 
                 .Cells(sRow, .Columns("선납금액(현재)").Index).Value = Format(depositNow, "#,###")
                 .Cells(sRow, .Columns("케어금액(현재)").Index).Value = Format(careNow, "#,###")
@@ -469,7 +469,7 @@ Public Class frmCareChart
 
                 restKumakSeek(Chart, careNow, snbmR.Ymd, 1, True, 0, 0, "")
                 depositRestSeek("0", Chart, 0, snbmR.Ymd, True)
-                depositNow = depositRestSeek("1", Chart, 0, snbmR.Ymd, True)
+                depositNow = depositRestSeek("2", Chart, 0, snbmR.Ymd, True)
 
                 .Cells(Row, .Columns("선납금액(현재)").Index).Value = Format(depositNow, "#,###")
                 .Cells(Row, .Columns("케어금액(현재)").Index).Value = Format(careNow, "#,###")

@@ -367,7 +367,7 @@ Partial Public Class frmCareMain
         sR.Eymd = sR.Snymd
         snbmOutAdd(sR.Snymd, Kumak, Dc, "2", True, True)
         ' The advance box is refilled with the remaining deposit after the refund.
-        txtAdvanceKumak.Text = depositRestSeek("1", _chartInfo.Chart, 0, "", False)
+        txtAdvanceKumak.Text = depositRestSeek("2", _chartInfo.Chart, 0, "", False)
         Return True
     End Function
 

@@ -42,15 +42,13 @@ Partial Public Class frmCareMain
                     If Suffix <> "기저귀" Then totKumak = totKumak + tVal(.Cells(ii, .Columns("미납(기저귀)").Index).Value)
                     If Suffix <> "기타" Then totKumak = totKumak + tVal(.Cells(ii, .Columns("미납(기타)").Index).Value)
                     If totKumak <= 0 Then
-                        If .Cells(ii, 0).Value = True Then
-                            .Cells(ii, 0).Value = False
-                            .Cells(ii, FindColumnIndex("현금")).Value = ""
-                            .Cells(ii, FindColumnIndex("카드")).Value = ""
-                            .Cells(ii, FindColumnIndex("할인")).Value = ""
-                            ' A cleared row shows its full unpaid amount as the difference again.
-                            .Cells(ii, FindColumnIndex("수납차액")).Value = Format(mkumak.orestKumak, "#,##0")
-                        End If
+                        If .Cells(ii, 0).Value = True Then .Cells(ii, 0).Value = False
                     End If
+                    .Cells(ii, FindColumnIndex("현금")).Value = ""
+                    .Cells(ii, FindColumnIndex("카드")).Value = ""
+                    .Cells(ii, FindColumnIndex("할인")).Value = ""
+                    ' A cleared row shows its full unpaid amount as the difference again.
+                    .Cells(ii, FindColumnIndex("수납차액")).Value = Format(mkumak.orestKumak, "#,##0")
                 Else
                     If tdKumak.restKumak >= mkumak.orestKumak Then
                         mkumak.snKumak = mkumak.orestKumak

@@ -88,6 +88,47 @@ Public Class BatchTests
         End With
         Assert.Equal("A,U,D", String.Join(",", Sql("SELECT sbl_type FROM snbatchlog WHERE snb_chart = 'B9000001' ORDER BY sbl_auto").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)))))
     End Sub
+    ' Job 2 for an agreement closing on the 9th, saved on 기초 ▸ 환자별 기본정보 (마감 2 특정일자, 09
+    ' 일): the month calculated is listed again by 조회.
+    <Fact>
+    Public Sub BatchCalculatedMonthClosingOnTheNinthIsListedAgain()
+        StartDb()
+        For Each t In {"snbaseinfo WHERE sinfo_chart", "snbatch WHERE snb_chart", "snbatchlog WHERE snb_chart"}
+            Exec("DELETE FROM " & t & " = 'B9000003'")
+        Next
+        AddHostPatient("B9000003", "구일환자", Ibymd)
+        Dim listed As String = "", relisted As String = ""
+        Assert.True(StartProgram(Login("ADMIN", SitePassword),
+            Upon(Of frmCareMain)(Sub(f) f.btnPatientBase.PerformClick()),
+            New UiStep With {.Matches = Function(w) TypeOf w Is frmCareInformation AndAlso CBool(Field(w, "FormLoadChk")),
+                             .Act = Sub(w)
+                                        Dim g = DirectCast(w, frmCareInformation), s = g.sprList.Sheets(0)
+                                        Dim row = Enumerable.Range(0, s.RowCount).First(Function(r) CStr(s.Cells(r, 0).Value) = "B9000003")
+                                        Raise(g.sprList, "CellDoubleClick", New CellClickEventArgs(s, row, 0, 0, 0, MouseButtons.Left, False, False))
+                                        g.txtCareKumak.Text = "1500000" : g.txtCareDayKumak.Text = "50000"
+                                        g.cmbVender.SelectedItem = "9999 | 미등록"
+                                        g.cmbCalMethod.SelectedItem = "2 특정일자"
+                                        g.cmbCalDay.Text = "09 일"
+                                        Answers.Enqueue(DialogResult.Yes)
+                                        g.btnSave.PerformClick()
+                                        g.Close()
+                                    End Sub},
+            Upon(Of frmCareMain)(Sub(f) f.btnBatch.PerformClick()),
+            Upon(Of frmCareBatchCalculate)(Sub(b)
+                                               b.chkAll.Checked = True
+                                               b.txtChart.Text = "B9000003"
+                                               b.btnSearch.PerformClick()
+                                               listed = Rows(b.sprList.Sheets(0), "시작일자") & "-" & Rows(b.sprList.Sheets(0), "종료일자")
+                                               b.btnCalculate.PerformClick()
+                                               b.btnSearch.PerformClick()
+                                               relisted = Rows(b.sprList.Sheets(0), "시작일자") & "-" & Rows(b.sprList.Sheets(0), "종료일자")
+                                               b.Close()
+                                           End Sub),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Dim term = "/" & Format(Today.AddMonths(-1), "yyyy-MM") & "-10-/" & Format(Today, "yyyy-MM") & "-09"
+        Assert.Equal(term, listed.Replace("True", "").Replace("False", ""))
+        Assert.Equal(term, relisted.Replace("True", "").Replace("False", ""))
+    End Sub
     ' Job 3: 기초 ▸ 환자별초기미납금액등록 adds an admission (double-click), takes the amounts typed in
     ' the grid under the chosen vendor, saves them as an initial bill, then prints and exports.
     ' Vendors are offered to part-9 staff (the built-in ADMIN has no vendor part).

@@ -266,21 +266,30 @@ Public Class ListTests
         Assert.Equal({"2025-04-10/100,000,/200,000", "2025-04-10/100,000,2025-04-10/200,000"}, dates)
         Assert.Contains("출력하시겠습니까?", Messages)
     End Sub
+    ' 선납금추가 of 500,000 for a patient and its 선납금환불 on the main window: the list shows the
+    ' deposit with the refund and the refund's memo.
     <Fact>
     Public Sub AdvanceListShowsDepositsWithRefundsAndMemos()
-        StartDb()
-        Exec("DELETE FROM it WHERE it_auto = 903", "cs2002")
-        Exec("INSERT INTO it (it_auto, it_chart, it_suname, it_sex, it_ibymd, it_bscode, it_gubun) VALUES (903, '00000903', '박환자', 'M', '20250101', '0101', '1')", "cs2002")
+        AddHostPatient("00000903", "박환자", "20250101")
         Exec("DELETE FROM snbatchmoney WHERE snbm_chart = '00000903'")
-        Exec("INSERT INTO snbatchmoney (snbm_itauto, snbm_chart, snbm_section, snbm_kind, snbm_ymd, snbm_depositkumak, snbm_dc) VALUES (903, '00000903', '0', '2', '20250105', 500000, '0')")
-        Dim inAuto = Sql("SELECT snbm_auto FROM snbatchmoney WHERE snbm_chart = '00000903'").Rows(0)(0)
-        Exec("INSERT INTO snbatchmoney (snbm_itauto, snbm_chart, snbm_section, snbm_kind, snbm_ymd, snbm_depositkumak, snbm_depositrest, snbm_snbmauto, snbm_dc) VALUES (903, '00000903', '1', '2', '20250120', 200000, 300000, " & inAuto & ", '0')")
-        Exec("DELETE FROM sbmoney WHERE sm_snbmauto = " & inAuto)
-        Exec("INSERT INTO sbmoney (sm_snbmauto, sm_memo) VALUES (" & inAuto & ", 'memo 1')")
         Dim cells As New List(Of String)
-        FromMain(Function(m) m.btnAdvenceList,
+        Assert.True(StartProgram(Login("ADMIN", SitePassword),
+            Upon(Of frmCareMain)(Sub(m)
+                                     m.cmbSection.SelectedIndex = 4
+                                     Dim l = m.sprList.Sheets(0)
+                                     Dim row = Enumerable.Range(0, l.RowCount).First(Function(r) CStr(l.Cells(r, l.Columns("차트번호").Index).Value) = "00000903")
+                                     l.SetActiveCell(row, 0)
+                                     Raise(m.sprList, "CellClick", Click(row))
+                                     m.btnPSunap.PerformClick()
+                                     Answers.Enqueue(DialogResult.Yes)
+                                     m.btnPSunapDel.PerformClick()
+                                     m.btnAdvenceList.PerformClick()
+                                 End Sub),
+            Upon(Of frmCareSeonnap)(Sub(d)
+                                        d.txtCashKumak.Text = "500,000"
+                                        d.btnAdd.PerformClick()
+                                    End Sub),
             Upon(Of frmCareAdvanceList)(Sub(f)
-                                            f.dtpSymd.Value = New Date(2025, 1, 1) : f.dtpEymd.Value = New Date(2025, 1, 31)
                                             f.txtChart.Text = "00000903"
                                             f.btnSearch.PerformClick()
                                             Dim sh = f.sprList.Sheets(0)
@@ -292,8 +301,10 @@ Public Class ListTests
                                             f.btnExcel.PerformClick()
                                         End Sub),
             CancelFileDialog(),
-            Upon(Of frmCareAdvanceList)(Sub(f) f.btnExit.PerformClick()))
-        Assert.Equal({"박환자", "2025-01-05", "500,000", "memo 1", "2025-01-20", "200,000", "300,000"}, cells)
+            Upon(Of frmCareAdvanceList)(Sub(f) f.btnExit.PerformClick()),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
+        Dim day = Format(Today, "yyyy-MM-dd")
+        Assert.Equal({"박환자", day, "500,000", "선납금 환불", day, "500,000", "0"}, cells)
         Assert.Contains("출력하시겠습니까?", Messages)
     End Sub
 End Class

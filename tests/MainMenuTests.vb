@@ -110,7 +110,7 @@ Public Class MainMenuTests
              "VALUES ('0', '2', " & itAuto & ", 'M8000003', 0, 0, 0, '" & Ymd & "', 300000, 300000, '', 'ADMIN', '', '" & Ymd & "090000', '', '300000', '0', '0', '', '')")
         Dim snbmAuto = CLng(Sql("SELECT MAX(snbm_auto) FROM snbatchmoney WHERE snbm_chart = 'M8000003'").Rows(0)(0))
         Exec("INSERT INTO sbmoney (sm_snbmauto, sm_memo) VALUES (" & snbmAuto & ", '선납')")
-        Dim deposits, listRows As Integer
+        Dim deposits, listRows As Integer, depositNow As String = ""
         Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "환자내역.xlsx")
         IO.File.Delete(xlsx)
         Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
@@ -145,6 +145,7 @@ Public Class MainMenuTests
             Upon(Of frmCareChart)(Sub(c)
                                       c.tab.SelectedTabIndex = 1
                                       listRows = c.sprList2.Sheets(0).RowCount
+                                      depositNow = c.sprList2.Sheets(0).Cells(0, c.sprList2.Sheets(0).Columns("선납금액(현재)").Index).Text
                                       c.btnPrint.PerformClick()
                                       c.btnExcel.PerformClick()
                                   End Sub),
@@ -175,6 +176,7 @@ Public Class MainMenuTests
         Assert.Equal(1, deposits)
         Assert.Equal("1", Sql("SELECT snbm_dc FROM snbatchmoney WHERE snbm_auto = " & snbmAuto).Rows(0)(0))
         Assert.True(listRows > 0)
+        Assert.Equal("300,000", depositNow)
         Assert.True(IO.File.Exists(xlsx))
         Assert.DoesNotContain(Messages, Function(m) m.Contains("Print"))
         For i = 1 To 40

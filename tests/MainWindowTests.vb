@@ -120,11 +120,12 @@ Public Class MainWindowTests
         Assert.Equal("00009001", found)
     End Sub
     ' Job 2: amounts typed in the 간병비 box spread over the ticked bills (bottom first) and, with
-    ' 선납금액사용 ticked, the deposit is drawn; more than the unpaid total is refused.
+    ' 선납금액사용 ticked, the deposit is drawn; more than the unpaid total is refused. The box
+    ' cleared takes its spread off every bill, also the one that still owes 위생소모품.
     <Fact>
     Public Sub PaymentSpreadsOverBillsAndDrawsDeposit()
         Seed(deposit:=100000)
-        Dim refused As String = "x", ticked As String = "", useDeposit As Boolean
+        Dim refused As String = "x", spreads As New List(Of String), useDeposit As Boolean
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
             Upon(Of frmCareMain)(Sub(f)
                                      PickPatient(f)
@@ -132,17 +133,19 @@ Public Class MainWindowTests
                                      f.txtCareKumak0.Text = "999,999"
                                      Leave(f.txtCareKumak0)
                                      refused = f.txtCareKumak0.Text
-                                     f.txtCareKumak0.Text = "350,000"
-                                     Leave(f.txtCareKumak0)
                                      Dim b = f.sprBatch.Sheets(0)
-                                     ticked = String.Join(",", Enumerable.Range(0, b.RowCount).Select(Function(r) CStr(b.Cells(r, 0).Value) & "/" & Cell(b, r, "현금(간병비)") & "/" & Cell(b, r, "수납차액(간병비)")))
+                                     For Each typed In {"350,000", "", "350,000"}
+                                         f.txtCareKumak0.Text = typed
+                                         Leave(f.txtCareKumak0)
+                                         spreads.Add(String.Join(",", Enumerable.Range(0, b.RowCount).Select(Function(r) CStr(b.Cells(r, 0).Value) & "/" & Cell(b, r, "현금(간병비)") & "/" & Cell(b, r, "수납차액(간병비)"))))
+                                     Next
                                      f.btnSunap.PerformClick()
                                      f.Close()
                                  End Sub)))
         Assert.Contains("간병비금액이 간병비미납금액보다 더 큽니다.!!", Messages)
         Assert.Equal("", refused)
         Assert.True(useDeposit)
-        Assert.Equal("True/50,000/150,000,True/300,000/0", ticked)
+        Assert.Equal({"True/50,000/150,000,True/300,000/0", "False//200,000,True//300,000", "True/50,000/150,000,True/300,000/0"}, spreads)
         Assert.Equal(350000.0, CDbl(Sql("SELECT cs_inkumak FROM caresunap WHERE cs_chart = '00009001'").Rows(0)(0)))
         Assert.Equal(1, Sql("SELECT * FROM caresunaplog").Rows.Count)
         Assert.Equal("0,1|150000,1", String.Join("|", Sql("SELECT snb_carerest, snb_carecheck FROM snbatch WHERE snb_carecheck <> '2' AND snb_chart = '00009001' ORDER BY snb_fymd").Rows.Cast(Of DataRow).Select(Function(r) r(0) & "," & r(1))))
