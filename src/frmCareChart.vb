@@ -1087,11 +1087,20 @@ Public Class frmCareChart
 
                 If Msg("해당 수납내역을 지우시겠습니까? ", MessageBoxButtons.YesNo, 1, "") = DialogResult.No Then Exit Sub
 
-                '수납내역 취소
-                sunapCancel(snblR.Auto)
-
                 Dim sSql As String = " SELECT snbl_csauto FROM snbatchlist WHERE snbl_auto = " & snblR.Auto
                 Dim dtCare As DataTable = My_SELECT(myCon, sSql, "care")
+
+                '수납내역 취소: 영수증의 살아있는 수납내역 전부
+                Dim dtList As New DataTable
+                Using Cmd As New MySqlCommand(" SELECT snbl_auto FROM care.snbatchlist WHERE snbl_csauto = @auto AND snbl_dc <> '1' ", myCon)
+                    Cmd.Parameters.AddWithValue("@auto", dtCare.Rows(0)("snbl_csauto"))
+                    Using Da As New MySqlDataAdapter(Cmd)
+                        Da.Fill(dtList)
+                    End Using
+                End Using
+                For Each dR As DataRow In dtList.Rows
+                    sunapCancel(dR("snbl_auto"))
+                Next
 
                 GbDataDelete(dtCare.Rows(0)("snbl_csauto"))
 

@@ -132,8 +132,10 @@ Partial Public Class frmCareInformation
                 Select Case tabBase.SelectedTabIndex
                     Case 0
                         선택추가.Visible = False
+                        이전입원수납.Visible = True
                     Case 1
                         선택추가.Visible = True
+                        이전입원수납.Visible = False
                 End Select
 
                 ctms.Show(Windows.Forms.Cursor.Position)

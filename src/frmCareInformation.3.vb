@@ -465,13 +465,14 @@ Partial Public Class frmCareInformation
 
     End Sub
     ''' <summary>
-    ''' 이전입원수납: loads the latest agreement of an earlier admission of the active sprList row into
-    ''' the form, as baseInfoLoad offers; the row must be the admission already loaded (sprChart).
+    ''' 이전입원수납: loads the active (right-clicked) sprList row's admission as a double-click does,
+    ''' then the latest agreement of its earlier admission into the form, as baseInfoLoad offers.
     ''' </summary>
     Private Sub 이전입원수납_Click(sender As Object, e As EventArgs) Handles 이전입원수납.Click
         Dim ibR As modCareList.ibwonRecord = GetIbwonStruct_FromSpread(sprList.Sheets(0), sprList.Sheets(0).ActiveRowIndex)
         Dim siR As New modCareList.snBaseInfoRecord(True)
         If ibR.itAuto = 0 Then Exit Sub
+        sprList_CellDoubleClick(sprList, New FarPoint.Win.Spread.CellClickEventArgs(Nothing, sprList.Sheets(0).ActiveRowIndex, 0, 0, 0, MouseButtons.Left, False, False))
         If PrevBaseInfoLoad(ibR, siR) = False Then
             Msg("이전 입원정보가 없습니다.", MessageBoxButtons.OK, 1, "") : Exit Sub
         End If

@@ -526,6 +526,8 @@ Friend Class ClsCareLogin
 
         COMIP = ComputerIPSeek(COMNAME)
 
+        ' Starts from no user, so that a window closed without a login returns none.
+        userR = New clsVarSetup.userRecord
         Dim f As New frmCareLogin
 
         f.userLoad()

@@ -327,6 +327,9 @@ Public Class frmCareTongjang
             tSql += " AND tj_chart = '" + SqlText(stChart) + "' "
         End If
 
+        If optIn.Checked Then tSql += " AND tj_gubun = '0' "
+        If optOut.Checked Then tSql += " AND tj_gubun = '1' "
+
         mDt = My_SELECT(myCon, tSql, "care")
 
         rtnD = CDbl(mDt.Rows(0)("cal"))

@@ -139,7 +139,8 @@ Public Class BaseInfoTests
              "VALUES (9103, '91020001', '" & old & "', '2', '" & Format(Today.AddDays(-50), "yyyyMMdd") & "', '박재입', 'M', '19400101', '0101', '01')", "cs2002")
         Exec("INSERT INTO snbaseinfo (sinfo_itauto, sinfo_chart, sinfo_ibymd, sinfo_ymd, sinfo_lastymd, sinfo_kind, sinfo_calmethod, sinfo_calday, sinfo_snday, " &
              "sinfo_carekumak, sinfo_caredaykumak, sinfo_vender) VALUES (9103, '91020001', '" & old & "', '" & old & "', '99991231', '1', '1', '31', '10', 750000, 25000, '9999')")
-        Dim kumak = "", ymd = "", infoAmount = "", afterMenuDelete = -1, afterDelete = -1, chartRows = 0
+        Dim kumak = "", ymd = "", infoAmount = "", afterMenuDelete = -1, afterDelete = -1, chartRows = 0, loadedChart = ""
+        Dim offered As New List(Of Boolean)
         Dim bohojaRows As New List(Of Integer), listed As New List(Of String)
         Dim count = Function(itAuto As Integer) Sql("SELECT COUNT(*) FROM snbaseinfo WHERE sinfo_itauto = " & itAuto).Rows(0)(0)
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
@@ -158,8 +159,13 @@ Public Class BaseInfoTests
                         Raise(g.sprBohoja, "KeyDown", New KeyEventArgs(Keys.Delete))
                         bohojaRows.Add(If(CStr(.Cells(0, .Columns("이름").Index).Value & "") = "", .RowCount, -1))
                     End With
-                    g.sprList.Sheets(0).SetActiveCell(row, 0)
+                    ' 이전입원수납 is offered on tab 0 and loads the right-clicked patient, not the one loaded.
+                    Raise(g.sprList, "CellDoubleClick", Click(g.sprList.Sheets(0), RowOf(g.sprList.Sheets(0), 0, "91040001"), 0))
+                    Raise(g.sprList, "CellClick", Click(g.sprList.Sheets(0), row, 0, MouseButtons.Right))
+                    offered.Add(g.이전입원수납.Available)
+                    g.ctms.Close()
                     g.이전입원수납.PerformClick()
+                    loadedChart = g.txtChart.Text
                     kumak = g.txtCareKumak.Text
                     ymd = Format(g.dtpYmd.Value, "yyyyMMdd")
                     Answers.Enqueue(DialogResult.Yes)
@@ -178,6 +184,9 @@ Public Class BaseInfoTests
                     afterDelete = count(9102)
                     g.btnCancel.PerformClick()
                     g.tabBase.SelectedTabIndex = 1
+                    Raise(g.sprList, "CellClick", Click(g.sprList.Sheets(0), row, 0, MouseButtons.Right))
+                    offered.Add(g.이전입원수납.Available)
+                    g.ctms.Close()
                     For Each chart In {"91020001", "91040001"}
                         g.sprList.Sheets(0).AddSelection(RowOf(g.sprList.Sheets(0), 0, chart), 0, 1, 1)
                     Next
@@ -204,6 +213,8 @@ Public Class BaseInfoTests
             Upon(Of frmCareMain)(Sub(f) f.Close())))
         Dim note = String.Join(" | ", Messages)
         Assert.True(New List(Of Integer) From {10, 11, 11}.SequenceEqual(bohojaRows), String.Join(",", bohojaRows))
+        Assert.Equal({True, False}, offered)
+        Assert.Equal("91020001", loadedChart)
         Assert.True(kumak = "750,000", kumak & ": " & note)
         Assert.Equal(ibymd, ymd)
         Assert.Equal("750,000", infoAmount)

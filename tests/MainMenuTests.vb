@@ -19,12 +19,17 @@ Public Class MainMenuTests
         Return itAuto
     End Function
 
+    ' A bill for 1,500,000 from fymd to lymd of which rest is unpaid. Returns its snb_auto.
+    Private Shared Function AddBill(itAuto As Long, chart As String, name As String, fymd As String, lymd As String, rest As Double) As Long
+        Exec("INSERT INTO snbatch (snb_itauto, snb_carecheck, snb_vender, snb_chart, snb_ymd, snb_ibymd, snb_ym, snb_fymd, snb_lymd, snb_suname, snb_kind, snb_carekumak, snb_caretotal, snb_carerest) " &
+             "VALUES (" & itAuto & ", '1', '9999', '" & chart & "', '" & Ymd & "', '" & Ibymd & "', '" & Strings.Left(fymd, 6) & "', '" & fymd & "', '" & lymd & "', '" & name & "', '1', 1500000, 1500000, " & rest & ")")
+        Return CLng(Sql("SELECT MAX(snb_auto) FROM snbatch WHERE snb_chart = '" & chart & "'").Rows(0)(0))
+    End Function
+
     ' A bill of this month for 1,500,000 of which 500,000 was paid in cash today (receipt 00001).
     ' Returns the bill's snb_auto.
     Private Shared Function AddBillAndReceipt(itAuto As Long, chart As String, name As String) As Long
-        Exec("INSERT INTO snbatch (snb_itauto, snb_carecheck, snb_vender, snb_chart, snb_ymd, snb_ibymd, snb_ym, snb_fymd, snb_lymd, snb_suname, snb_kind, snb_carekumak, snb_caretotal, snb_carerest) " &
-             "VALUES (" & itAuto & ", '1', '9999', '" & chart & "', '" & Ymd & "', '" & Ibymd & "', '" & Strings.Left(Ymd, 6) & "', '" & Strings.Left(Ymd, 6) & "01', '" & Ymd & "', '" & name & "', '1', 1500000, 1500000, 1000000)")
-        Dim snbAuto = CLng(Sql("SELECT MAX(snb_auto) FROM snbatch WHERE snb_chart = '" & chart & "'").Rows(0)(0))
+        Dim snbAuto = AddBill(itAuto, chart, name, Strings.Left(Ymd, 6) & "01", Ymd, 1000000)
         Exec("INSERT INTO caresunap (cs_ymd, cs_num, cs_time, cs_vender, cs_chart, cs_suname, cs_inkumak, cs_inuser, cs_memo) " &
              "VALUES ('" & Ymd & "', '00001', '0930', '9999', '" & chart & "', '" & name & "', 500000, 'ADMIN', '')")
         Dim csAuto = CLng(Sql("SELECT MAX(cs_auto) FROM caresunap WHERE cs_chart = '" & chart & "'").Rows(0)(0))
@@ -100,7 +105,9 @@ Public Class MainMenuTests
     <Fact>
     Public Sub PatientHistoryEditsNoteDeletesReceiptAndBillAndBillListShowsReceipts()
         Dim itAuto = AddPatient("M8000003", "내역환자")
-        Dim snbAuto = AddBillAndReceipt(itAuto, "M8000003", "내역환자")
+        ' Last month's and this month's bills, paid 2,000,000 in cash on one receipt through 수납.
+        Dim earlier = AddBill(itAuto, "M8000003", "내역환자", Ibymd, Format(Today.AddDays(-Today.Day), "yyyyMMdd"), 1500000)
+        Dim snbAuto = AddBill(itAuto, "M8000003", "내역환자", Strings.Left(Ymd, 6) & "01", Ymd, 1500000)
         Dim billRows As New List(Of String)
         Dim receipts As Integer
         Dim memo As String = ""
@@ -118,6 +125,11 @@ Public Class MainMenuTests
         Answers.Enqueue(DialogResult.Yes)
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
             Upon(Of frmCareMain)(Sub(f)
+                                     SelectPatient(f, "M8000003", 3)
+                                     f.chkAdvanceMinusCare.Checked = False
+                                     f.txtCareKumak0.Text = "2,000,000"
+                                     Invoke(f.txtCareKumak0, "OnLeave", EventArgs.Empty)
+                                     f.btnSunap.PerformClick()
                                      SelectPatient(f, "M8000003", 3)
                                      f.청구서내역.PerformClick()
                                  End Sub),
@@ -165,12 +177,15 @@ Public Class MainMenuTests
                                       c.Close()
                                   End Sub),
             Upon(Of frmCareMain)(Sub(f) f.Close())))
-        Assert.Equal({Format(Today, "yyyy-MM-dd") & "/500,000"}, billRows.Take(1))
+        Assert.Equal({Format(Today, "yyyy-MM-dd") & "/2,000,000"}, billRows.Take(1))
         Assert.Equal(1, receipts)
         Assert.Equal("카드 분할", memo)
         Assert.Contains(Messages, Function(m) m.Contains("해당 수납내역을 지우시겠습니까?"))
         Assert.Equal("1", Sql("SELECT snbl_dc FROM snbatchlist WHERE snbl_snbauto = " & snbAuto).Rows(0)(0))
         Assert.Equal(0, Sql("SELECT * FROM caresunap WHERE cs_chart = 'M8000003'").Rows.Count)
+        ' The receipt's line on the other bill is cancelled too, and that bill is owed in full again.
+        Assert.Equal("1", Sql("SELECT snbl_dc FROM snbatchlist WHERE snbl_snbauto = " & earlier).Rows(0)(0))
+        Assert.Equal(1500000.0, CDbl(Sql("SELECT snb_carerest FROM snbatch WHERE snb_auto = " & earlier).Rows(0)(0)))
         Assert.Equal("1", Sql("SELECT snb_dc FROM snbatch WHERE snb_auto = " & snbAuto).Rows(0)(0))
         Assert.Equal(1, deposits)
         Assert.Equal("1", Sql("SELECT snbm_dc FROM snbatchmoney WHERE snbm_auto = " & snbmAuto).Rows(0)(0))
@@ -188,9 +203,10 @@ Public Class MainMenuTests
     Public Sub BankDepositsListedWithDayMonthAndTotalRows()
         AddPatient("M8000004", "통장환자")
         Dim yesterday = Format(Today.AddDays(-1), "yyyyMMdd")
-        For Each row In {(Ymd, 300000), (Ymd, 200000), (yesterday, 100000)}
+        ' Payments (구분 '1') and a prepayment (구분 '0'), which the 수납 option leaves out of rows and totals.
+        For Each row In {(Ymd, 300000, "1"), (Ymd, 200000, "1"), (yesterday, 100000, "1"), (Ymd, 250000, "0")}
             Exec("INSERT INTO tongjangcare (tj_ymd, tj_snymd, tj_gubun, tj_chart, tj_suname, tj_inkumak, tj_inname, tj_vender, tj_indate) " &
-                 "VALUES ('" & row.Item1 & "', '" & row.Item1 & "', '1', 'M8000004', '통장환자', " & row.Item2 & ", '보호자', '9999', '" & row.Item1 & "120000')")
+                 "VALUES ('" & row.Item1 & "', '" & row.Item1 & "', '" & row.Item3 & "', 'M8000004', '통장환자', " & row.Item2 & ", '보호자', '9999', '" & row.Item1 & "120000')")
         Next
         Dim lines As New List(Of String)
         Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "통장내역.xlsx")
@@ -200,6 +216,7 @@ Public Class MainMenuTests
             Upon(Of frmCareTongjang)(Sub(t)
                                          t.dtiSymd.Value = Today.AddDays(-1)
                                          t.txtChart.Text = "M8000004"
+                                         t.optOut.Checked = True
                                          t.btnSearch.PerformClick()
                                          With t.sprList.Sheets(0)
                                              For r = 0 To .RowCount - 1

@@ -102,14 +102,18 @@ Public Class StartTests
     <Fact>
     Public Sub IdleTimeLogsOutToTheLoginWindow()
         Dim countdown As String = ""
+        Dim main As frmCareMain = Nothing
+        ' Escape closes the login window without a login, and the program ends as with 취소.
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
             Upon(Of frmCareMain)(Sub(f)
+                                     main = f
                                      Threading.Thread.Sleep(600)
                                      Application.DoEvents()
                                      countdown = f.lbLogOut.Text
                                      f.GetType().GetField("AutoLogout_Min", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, 0)
                                  End Sub),
-            Upon(Of frmCareLogin)(Sub(f) f.btnCancel.PerformClick())))
+            Upon(Of frmCareLogin)(Sub(f) Raise(f, "KeyDown", New KeyEventArgs(Keys.Escape)))))
         Assert.StartsWith("로그아웃까지 남은 시간: ", countdown)
+        Assert.False(main.Visible)
     End Sub
 End Class
