@@ -193,6 +193,15 @@ Public Class MainWindowTests
             Threading.Thread.Sleep(250)
         End While
         Assert.True(IO.Directory.GetFiles(pdfDir).Length > before, "no receipt printed")
+        ' The receipt prints whole: its last line, the hospital's name, lies on the landscape page.
+        Dim receipt = New IO.DirectoryInfo(pdfDir).GetFiles().OrderBy(Function(p) p.LastWriteTime).Last().FullName
+        Dim printed As String = ""
+        While clock.Elapsed.TotalSeconds < 30 AndAlso Not printed.Contains("영수증")
+            Threading.Thread.Sleep(250)
+            printed = Process.Start(New ProcessStartInfo("pdftotext", "-q """ & receipt & """ -") With {
+                .UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}).StandardOutput.ReadToEnd()
+        End While
+        Assert.Contains("테스트요양병원", printed)
     End Sub
 
     ' Job 4: 선납금추가 (cash and card), the 선납금액 box and its list, then 선납금환불.

@@ -16,16 +16,21 @@ Namespace cspDrawPrint
         Private _font As New Drawing.Font("돋움", 10, FontStyle.Regular)
         Private _pen As New Drawing.Pen(Color.Black, 1)
 
-        ' a, b: left and top offset of the grid in 1/100 inch.
+        ' a, b: left and top offset of the grid in 1/100 inch. The grid spans the paper, turned for a
+        ' landscape page (Mono's PageBounds stays portrait), and is drawn in points, the unit in which
+        ' Mono places text whatever the page unit.
         Public Sub Set_Position(e As PrintPageEventArgs, columns As Single, rows As Single, Optional a As Single = 0, Optional b As Single = 0)
             _g = e.Graphics
-            Dim page As Rectangle = e.PageBounds
-            _left = a
-            _top = b
+            _g.PageUnit = GraphicsUnit.Point
+            Dim paper As PaperSize = e.PageSettings.PaperSize
+            Dim width As Single = If(e.PageSettings.Landscape, paper.Height, paper.Width) * 0.72
+            Dim height As Single = If(e.PageSettings.Landscape, paper.Width, paper.Height) * 0.72
+            _left = a * 0.72
+            _top = b * 0.72
             If columns <= 0 Then columns = 1
             If rows <= 0 Then rows = 1
-            _unitX = (page.Width - a) / columns
-            _unitY = (page.Height - b) / rows
+            _unitX = (width - _left) / columns
+            _unitY = (height - _top) / rows
         End Sub
 
         Public Sub Font(name As String, size As Single, style As FontStyle)
