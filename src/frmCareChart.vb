@@ -692,6 +692,24 @@ Public Class frmCareChart
 
     End Sub
 
+    ''' <summary>
+    ''' Cancels every live snbatchlist line of receipt csAuto through sunapCancel, then the receipt
+    ''' through GbDataDelete.
+    ''' </summary>
+    Friend Sub ReceiptCancel(csAuto As Integer)
+        Dim dT As New DataTable
+        Using Cmd As New MySqlCommand(" SELECT snbl_auto FROM care.snbatchlist WHERE snbl_csauto = @auto AND snbl_dc <> '1' ", myCon)
+            Cmd.Parameters.AddWithValue("@auto", csAuto)
+            Using Da As New MySqlDataAdapter(Cmd)
+                Da.Fill(dT)
+            End Using
+        End Using
+        For Each dR As DataRow In dT.Rows
+            sunapCancel(dR("snbl_auto"))
+        Next
+        GbDataDelete(csAuto)
+    End Sub
+
     Friend Sub GbDataDelete(gbAuto As Integer)
 
         Dim sSql As String
@@ -1090,19 +1108,8 @@ Public Class frmCareChart
                 Dim sSql As String = " SELECT snbl_csauto FROM snbatchlist WHERE snbl_auto = " & snblR.Auto
                 Dim dtCare As DataTable = My_SELECT(myCon, sSql, "care")
 
-                '수납내역 취소: 영수증의 살아있는 수납내역 전부
-                Dim dtList As New DataTable
-                Using Cmd As New MySqlCommand(" SELECT snbl_auto FROM care.snbatchlist WHERE snbl_csauto = @auto AND snbl_dc <> '1' ", myCon)
-                    Cmd.Parameters.AddWithValue("@auto", dtCare.Rows(0)("snbl_csauto"))
-                    Using Da As New MySqlDataAdapter(Cmd)
-                        Da.Fill(dtList)
-                    End Using
-                End Using
-                For Each dR As DataRow In dtList.Rows
-                    sunapCancel(dR("snbl_auto"))
-                Next
-
-                GbDataDelete(dtCare.Rows(0)("snbl_csauto"))
+                '수납내역 취소
+                ReceiptCancel(dtCare.Rows(0)("snbl_csauto"))
 
                 sprYongsu.ActiveSheet.RowCount = 0
             ElseIf TypeOf .Cells(.ActiveRowIndex, 0).Tag Is snbmRecord Then

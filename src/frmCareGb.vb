@@ -137,12 +137,10 @@ Public Class frmCareGb
     End Sub
 
     ''' <summary>
-    ''' Cancels the active receipt the way frmCareChart's 수납내역삭제 does: every live
-    ''' snbatchlist line of the receipt through sunapCancel, then the receipt through GbDataDelete.
+    ''' Cancels the active receipt the way frmCareChart's 수납내역삭제 does (ReceiptCancel).
     ''' </summary>
     Private Sub GbCancel()
         Dim gbR As gbRecord
-        Dim dT As New DataTable
 
         If UserLevelChk("delete") = False Then
             LevelMsg()
@@ -158,20 +156,10 @@ Public Class frmCareGb
         If Msg(gbR.Suname & "(" & gbR.Chart & ") " & Format(Val(gbR.Ymd), "0000-00-00") & " [" & gbR.Num & "]" & vbCrLf &
                "해당 수납내역을 취소하시겠습니까?", MessageBoxButtons.YesNo, 1, "") = DialogResult.No Then Exit Sub
 
-        Using Cmd As New MySqlCommand(" SELECT snbl_auto FROM care.snbatchlist WHERE snbl_csauto = @auto AND snbl_dc <> '1' ", myCon)
-            Cmd.Parameters.AddWithValue("@auto", gbR.Auto)
-            Using Da As New MySqlDataAdapter(Cmd)
-                Da.Fill(dT)
-            End Using
-        End Using
-
         ' The cancel routines belong to frmCareChart; an unshown instance reaches them.
         Dim f As New frmCareChart
         f.pUsrR = PUsrR
-        For Each dR As DataRow In dT.Rows
-            f.sunapCancel(dR("snbl_auto"))
-        Next
-        f.GbDataDelete(gbR.Auto)
+        f.ReceiptCancel(gbR.Auto)
         f.Dispose()
 
         Popup("수납이 취소되었습니다", Me, 2000)
