@@ -32,7 +32,7 @@ Namespace DevComponents.DotNetBar
             Dim list As New List(Of ToolStripItem)
             For Each it As BaseItem In Me
                 If Not it.Visible Then Continue For
-                Dim mi As New ToolStripMenuItem(it.Text) With {.Name = it.Name, .Enabled = it.Enabled}
+                Dim mi As New ToolStripMenuItem(it.Text) With {.Name = it.Name}
                 If it.SubItems.Count > 0 Then
                     mi.DropDownItems.AddRange(it.SubItems.ToMenuItems())
                 Else
@@ -55,7 +55,6 @@ Namespace DevComponents.DotNetBar
         Private _visible As Boolean = True
 
         Public Property Name As String = ""
-        Public Property Enabled As Boolean = True
         Public Property GlobalItem As Boolean
         Public ReadOnly Property SubItems As New SubItemsCollection
 
@@ -92,9 +91,6 @@ Namespace DevComponents.DotNetBar
     Public Class ButtonItem
         Inherits BaseItem
         Public Property ColorTable As eButtonColor
-        Public Property Symbol As String = ""
-        Public Property SymbolColor As Color
-        Public Property SymbolSize As Single
     End Class
 
     ''' <summary>A Button; with SubItems it shows them as a menu, on any click (AutoExpandOnClick)

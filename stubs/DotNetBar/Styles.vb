@@ -40,12 +40,10 @@ Namespace DevComponents.DotNetBar
     End Enum
 
     Public Enum eBorderType
-        None = 0
         SingleLine = 1
     End Enum
 
     Public Enum eStyleBorderType
-        None = 0
         Solid = 1
     End Enum
 
@@ -64,7 +62,6 @@ Namespace DevComponents.DotNetBar
     End Enum
 
     Public Enum eSymbolSet
-        Awesome = 0
         Material = 1
     End Enum
 
@@ -77,7 +74,6 @@ Namespace DevComponents.DotNetBar
     End Enum
 
     Public Enum eWatermarkBehavior
-        HideOnFocus = 0
         HideNonEmpty = 1
     End Enum
 

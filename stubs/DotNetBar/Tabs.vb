@@ -23,9 +23,6 @@ Namespace DevComponents.DotNetBar
     Public Class TabItem
         Inherits TabItemBase
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(container As IContainer)
             container.Add(Me)
         End Sub
@@ -47,22 +44,10 @@ Namespace DevComponents.DotNetBar
 
     Public Class TabStripTabChangedEventArgs
         Inherits EventArgs
-        Public ReadOnly OldTab As TabItem, NewTab As TabItem
-
-        Public Sub New(oldTab As TabItem, newTab As TabItem)
-            Me.OldTab = oldTab
-            Me.NewTab = newTab
-        End Sub
     End Class
 
     Public Class SuperTabStripSelectedTabChangedEventArgs
         Inherits EventArgs
-        Public ReadOnly OldValue As BaseItem, NewValue As BaseItem
-
-        Public Sub New(oldValue As BaseItem, newValue As BaseItem)
-            Me.OldValue = oldValue
-            Me.NewValue = newValue
-        End Sub
     End Class
 
     ''' <summary>What TabControl and SuperTabControl share: the strip, Tabs and SelectedTabIndex.</summary>
@@ -90,11 +75,11 @@ Namespace DevComponents.DotNetBar
                 Dim old As Integer = _selected
                 _selected = value
                 ShowSelected()
-                If old <> value AndAlso Not initializing Then OnSelectedTabChanged(TabAt(old), TabAt(value))
+                If old <> value AndAlso Not initializing Then OnSelectedTabChanged()
             End Set
         End Property
 
-        Protected MustOverride Sub OnSelectedTabChanged(oldTab As BaseItem, newTab As BaseItem)
+        Protected MustOverride Sub OnSelectedTabChanged()
 
         Protected Function TabAt(index As Integer) As BaseItem
             If index < 0 OrElse index >= Tabs.Count Then Return Nothing
@@ -155,8 +140,8 @@ Namespace DevComponents.DotNetBar
             End Get
         End Property
 
-        Protected Overrides Sub OnSelectedTabChanged(oldTab As BaseItem, newTab As BaseItem)
-            RaiseEvent SelectedTabChanged(Me, New TabStripTabChangedEventArgs(TryCast(oldTab, TabItem), TryCast(newTab, TabItem)))
+        Protected Overrides Sub OnSelectedTabChanged()
+            RaiseEvent SelectedTabChanged(Me, New TabStripTabChangedEventArgs())
         End Sub
     End Class
 
@@ -175,14 +160,8 @@ Namespace DevComponents.DotNetBar
         Public Property ReorderTabsEnabled As Boolean
         Public Property TabFont As Font
 
-        Public ReadOnly Property SelectedTab As SuperTabItem
-            Get
-                Return TryCast(TabAt(SelectedTabIndex), SuperTabItem)
-            End Get
-        End Property
-
-        Protected Overrides Sub OnSelectedTabChanged(oldTab As BaseItem, newTab As BaseItem)
-            RaiseEvent SelectedTabChanged(Me, New SuperTabStripSelectedTabChangedEventArgs(oldTab, newTab))
+        Protected Overrides Sub OnSelectedTabChanged()
+            RaiseEvent SelectedTabChanged(Me, New SuperTabStripSelectedTabChangedEventArgs())
         End Sub
     End Class
 

@@ -12,7 +12,6 @@ Namespace FarPoint.Win.Spread.CellType
             If value Is Nothing OrElse IsDBNull(value) Then Return ""
             Return CStr(value)
         End Function
-        Public Property [ReadOnly] As Boolean
     End Class
 
     Public Class GeneralCellType
@@ -26,20 +25,11 @@ Namespace FarPoint.Win.Spread.CellType
         Public Property Multiline As Boolean
         Public Property WordWrap As Boolean
         Public Property MaxLength As Integer = 255
-        Public Property CharacterCasing As CharacterCasing
-        Public Property PasswordChar As Char
-        Public Property ScrollBars As ScrollBars
-        Public Property AcceptsTab As Boolean
-        Public Property AcceptsReturn As Boolean
         Public Property [Static] As Boolean
     End Class
 
     Public Class CheckBoxCellType
         Inherits BaseCellType
-        Public Property Caption As String
-        Public Property ThreeState As Boolean
-        Public Property TextTrue As String
-        Public Property TextFalse As String
         Public Overrides Function FormatValue(value As Object) As String
             Return If(IsChecked(value), "True", "False")
         End Function
@@ -54,11 +44,7 @@ Namespace FarPoint.Win.Spread.CellType
     Public Class ComboBoxCellType
         Inherits BaseCellType
         Public Property Items As String() = New String() {}
-        Public Property ItemData As String()
         Public Property Editable As Boolean
-        Public Property MaxDrop As Integer = 8
-        Public Property ListWidth As Integer
-        Public Property EditorValue As Integer
     End Class
 
     Public Class NumberCellType
@@ -66,68 +52,37 @@ Namespace FarPoint.Win.Spread.CellType
         Public Property DecimalPlaces As Integer = 2
         Public Property ShowSeparator As Boolean
         Public Property Separator As String = ","
-        Public Property MaximumValue As Double = 99999999999999.0
-        Public Property MinimumValue As Double = -99999999999999.0
-        Public Property FixedPoint As Boolean = True
-        Protected Function FormatNumber(value As Object, prefix As String) As String
+        Public Overrides Function FormatValue(value As Object) As String
             If value Is Nothing OrElse IsDBNull(value) Then Return ""
             If TypeOf value Is String AndAlso CStr(value) = "" Then Return ""
             If Not IsNumeric(value) Then Return CStr(value)
             Dim d As Decimal = CDec(value)
             Dim fmt As String = If(ShowSeparator, "#,##0", "0")
-            If DecimalPlaces > 0 Then fmt &= "." & New String(If(FixedPoint, "0"c, "#"c), DecimalPlaces)
-            Return prefix & d.ToString(fmt)
-        End Function
-        Public Overrides Function FormatValue(value As Object) As String
-            Return FormatNumber(value, "")
+            If DecimalPlaces > 0 Then fmt &= "." & New String("0"c, DecimalPlaces)
+            Return d.ToString(fmt)
         End Function
     End Class
 
     Public Class CurrencyCellType
         Inherits NumberCellType
         Public Property ShowCurrencySymbol As Boolean = True
-        Public Property CurrencySymbol As String = ""
         Public Sub New()
             DecimalPlaces = 0
             ShowSeparator = True
         End Sub
-        Public Overrides Function FormatValue(value As Object) As String
-            Return FormatNumber(value, If(ShowCurrencySymbol, CurrencySymbol, ""))
-        End Function
     End Class
-
-    Public Enum DateTimeFormat
-        ShortDate
-        LongDate
-        ShortDateWithTime
-        TimeOnly
-        UserDefined
-    End Enum
 
     Public Class DateTimeCellType
         Inherits BaseCellType
-        Public Property DateTimeFormat As DateTimeFormat = DateTimeFormat.ShortDate
-        Public Property UserDefinedFormat As String = ""
-        Public Property DropDownButton As Boolean
         Public Property Calendar As System.Globalization.Calendar
         Public Property CalendarSurroundingDaysColor As Color
         Public Property MaximumTime As TimeSpan
-        Public Property MinimumTime As TimeSpan
         Public Property MinimumDate As Date
-        Public Property MaximumDate As Date
         Public Property TimeDefault As Date
-        Public Property DateDefault As Date
         Public Overrides Function FormatValue(value As Object) As String
             If value Is Nothing OrElse IsDBNull(value) Then Return ""
             If Not TypeOf value Is Date Then Return CStr(value)
-            Dim d As Date = CDate(value)
-            Select Case DateTimeFormat
-                Case DateTimeFormat.LongDate : Return d.ToLongDateString()
-                Case DateTimeFormat.ShortDateWithTime : Return d.ToString("g")
-                Case DateTimeFormat.TimeOnly : Return d.ToLongTimeString()
-                Case DateTimeFormat.UserDefined : Return d.ToString(UserDefinedFormat)
-                Case Else : Return d.ToShortDateString()
-            End Select
+            Return CDate(value).ToShortDateString()
         End Function
     End Class
 

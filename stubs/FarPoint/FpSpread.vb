@@ -25,12 +25,6 @@ Namespace FarPoint.Win.Spread
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(name As String) As SheetView
-            Get
-                Return List.FirstOrDefault(Function(s) s.SheetName = name)
-            End Get
-        End Property
-
         Public Function Add(sheet As SheetView) As Integer
             sheet.Owner = owner
             List.Add(sheet)
@@ -46,22 +40,6 @@ Namespace FarPoint.Win.Spread
             owner.SheetsChanged()
         End Sub
 
-        Public Sub Remove(sheet As SheetView)
-            List.Remove(sheet)
-            owner.SheetsChanged()
-        End Sub
-
-        Public Sub RemoveAt(index As Integer)
-            List.RemoveAt(index)
-            owner.SheetsChanged()
-        End Sub
-
-        Public Sub Clear()
-            List.Clear()
-            owner.SheetsChanged()
-        End Sub
-
-
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return List.GetEnumerator()
         End Function
@@ -70,14 +48,11 @@ Namespace FarPoint.Win.Spread
     Public Class CellClickEventArgs
         Inherits EventArgs
         Public Sub New(view As Object, row As Integer, column As Integer, x As Integer, y As Integer, button As MouseButtons, columnHeader As Boolean, rowHeader As Boolean)
-            Me.View = view : Me.Row = row : Me.Column = column : Me.X = x : Me.Y = y
+            Me.Row = row : Me.Column = column
             Me.Button = button : Me.ColumnHeader = columnHeader : Me.RowHeader = rowHeader
         End Sub
-        Public ReadOnly Property View As Object
         Public ReadOnly Property Row As Integer
         Public ReadOnly Property Column As Integer
-        Public ReadOnly Property X As Integer
-        Public ReadOnly Property Y As Integer
         Public ReadOnly Property Button As MouseButtons
         Public ReadOnly Property ColumnHeader As Boolean
         Public ReadOnly Property RowHeader As Boolean
@@ -87,28 +62,21 @@ Namespace FarPoint.Win.Spread
     Public Class ChangeEventArgs
         Inherits EventArgs
         Public Sub New(view As Object, row As Integer, column As Integer)
-            Me.View = view : Me.Row = row : Me.Column = column
+            Me.Row = row : Me.Column = column
         End Sub
-        Public ReadOnly Property View As Object
         Public ReadOnly Property Row As Integer
         Public ReadOnly Property Column As Integer
     End Class
 
     Public Class TextTipFetchEventArgs
         Inherits EventArgs
-        Public Sub New(view As Object, row As Integer, column As Integer, columnHeader As Boolean, rowHeader As Boolean)
-            Me.View = view : Me.Row = row : Me.Column = column
-            Me.ColumnHeader = columnHeader : Me.RowHeader = rowHeader
+        Public Sub New(row As Integer, column As Integer, columnHeader As Boolean)
+            Me.Row = row : Me.Column = column : Me.ColumnHeader = columnHeader
         End Sub
-        Public ReadOnly Property View As Object
         Public ReadOnly Property Row As Integer
         Public ReadOnly Property Column As Integer
         Public ReadOnly Property ColumnHeader As Boolean
-        Public ReadOnly Property RowHeader As Boolean
         Public Property ShowTip As Boolean
-        Public Property TipText As String = ""
-        Public Property TipWidth As Integer
-        Public Property WrapText As Boolean
     End Class
 
     Public Delegate Sub CellClickEventHandler(sender As Object, e As CellClickEventArgs)
@@ -142,45 +110,23 @@ Namespace FarPoint.Win.Spread
 
         ' ---- designer settings (kept) ----
         Public Property Skin As SpreadSkin
-        Public Property ActiveSkin As SpreadSkin
         Public Property FocusRenderer As Object
         Public Property HorizontalScrollBar As New ScrollBarInfo()
         Public Property VerticalScrollBar As New ScrollBarInfo()
         Public Property HorizontalScrollBarPolicy As ScrollBarPolicy = ScrollBarPolicy.AsNeeded
-        Public Property VerticalScrollBarPolicy As ScrollBarPolicy = ScrollBarPolicy.AsNeeded
         Public Property TabStrip As New TabStripInfo()
         Public Property TabStripInsertTab As Boolean
         Public Property TabStripPolicy As TabStripPolicy = TabStripPolicy.AsNeeded
         Public Property TabStripRatio As Double = 0.6
         Public Property TextTipPolicy As TextTipPolicy = TextTipPolicy.Off
         Public Property TextTipAppearance As TipAppearance
-        Public Property TextTipDelay As Integer = 500
         Public Property EditModeReplace As Boolean
-        Public Property EditModePermanent As Boolean
         Public Property AllowDragFill As Boolean
         Public Property AllowDragDrop As Boolean
-        Public Property AllowColumnMove As Boolean
-        Public Property AllowCellOverflow As Boolean
-        Public Property AutoClipboard As Boolean = True
         Public Property NamedStyles As New NamedStyleCollection()
         Public Property BorderStyle As BorderStyle = BorderStyle.FixedSingle
-        Public Property ButtonDrawMode As Integer
-        Public Property ClipboardOptions As Integer
-        Public Property ColumnSplitBoxPolicy As Integer
-        Public Property RowSplitBoxPolicy As Integer
-        Public Property ScrollBarTrackPolicy As Integer
-        Public Property ScrollTipPolicy As Integer
-        Public Property InterfaceRenderer As Object
-        Public Property HorizontalScrollBarHeight As Integer
-        Public Property VerticalScrollBarWidth As Integer
-
-        Public Sub SetViewportLeftColumn(viewport As Integer, column As Integer)
-        End Sub
 
         Public Sub SetViewportLeftColumn(rowViewport As Integer, columnViewport As Integer, column As Integer)
-        End Sub
-
-        Public Sub SetActiveViewport(rowViewport As Integer, columnViewport As Integer)
         End Sub
 
         Public Sub SetActiveViewport(viewport As Integer, rowViewport As Integer, columnViewport As Integer)

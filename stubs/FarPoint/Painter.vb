@@ -36,8 +36,6 @@ Namespace FarPoint.Win.Spread
         Public HeaderRowH As New List(Of Integer)
         Public LastFullRow As Integer = -1
         Public LastFullCol As Integer = -1
-        Public ContentRight As Integer
-        Public ContentBottom As Integer
 
         Private Const Hidden As Integer = Integer.MinValue
         Private ReadOnly gridPen As New Pen(Color.FromArgb(212, 212, 212))
@@ -47,7 +45,7 @@ Namespace FarPoint.Win.Spread
             Dim s As SheetView = Sheet
             HeaderH = 0
             HeaderRowY.Clear() : HeaderRowH.Clear()
-            If ShowColumnHeader AndAlso s.ColumnHeader.Visible AndAlso s.ColumnHeaderVisible Then
+            If ShowColumnHeader Then
                 For Each hr As Row In s.ColumnHeader.Rows.List
                     HeaderRowY.Add(Bounds.Y + HeaderH)
                     Dim h As Integer = If(hr.Visible, CInt(hr.Height), 0)
@@ -56,7 +54,7 @@ Namespace FarPoint.Win.Spread
                 Next
             End If
             RowHeaderW = 0
-            If ShowRowHeader AndAlso s.RowHeader.Visible AndAlso s.RowHeaderVisible Then
+            If ShowRowHeader Then
                 For Each hc As Column In s.RowHeader.Columns.List
                     If hc.Visible Then RowHeaderW += CInt(hc.Width)
                 Next
@@ -84,7 +82,6 @@ Namespace FarPoint.Win.Spread
                     If x <= Bounds.Right Then LastFullCol = c
                 End If
             Next
-            ContentRight = Math.Min(x, Bounds.Right)
             Dim x2 As Integer = FrozenRight
             For c As Integer = LeftCol - 1 To Frozen Step -1
                 If c < n AndAlso ColW(c) > 0 Then x2 -= ColW(c) : ColX(c) = x2
@@ -103,7 +100,6 @@ Namespace FarPoint.Win.Spread
                     If y <= Bounds.Bottom Then LastFullRow = r
                 End If
             Next
-            ContentBottom = Math.Min(y, Bounds.Bottom)
         End Sub
 
         Private Shared Function Key(r As Integer, c As Integer) As Long
@@ -233,7 +229,6 @@ Namespace FarPoint.Win.Spread
                             Dim ind As String = ""
                             If hr = HeaderRowY.Count - 1 OrElse lastHr = HeaderRowY.Count - 1 Then
                                 If s.ColumnList(c).SortIndicator = SortIndicator.Ascending Then ind = " ▲"
-                                If s.ColumnList(c).SortIndicator = SortIndicator.Descending Then ind = " ▼"
                             End If
                             PaintHeaderCell(g, rc, txt & ind, d, spread IsNot Nothing AndAlso Not ForPrint AndAlso c = s.ActiveColumnIndex AndAlso s.OperationMode = OperationMode.Normal)
                         Next
@@ -272,7 +267,7 @@ Namespace FarPoint.Win.Spread
                 sf.LineAlignment = StringAlignment.Center
                 sf.Trimming = StringTrimming.None
                 Using b As New SolidBrush(fore)
-                    g.DrawString(text, If(d IsNot Nothing AndAlso d.Font IsNot Nothing, d.Font, BaseFont), b, New RectangleF(rc.X + 1, rc.Y + 1, rc.Width - 2, rc.Height - 2), sf)
+                    g.DrawString(text, BaseFont, b, New RectangleF(rc.X + 1, rc.Y + 1, rc.Width - 2, rc.Height - 2), sf)
                 End Using
             End Using
         End Sub
@@ -304,13 +299,6 @@ Namespace FarPoint.Win.Spread
             End Using
             Dim ct As ICellType = s.GetCellType(r, c)
             Dim font As Font = BaseFont
-            If d IsNot Nothing AndAlso d.Font IsNot Nothing Then
-                font = d.Font
-            ElseIf s.RowList(r).Font IsNot Nothing Then
-                font = s.RowList(r).Font
-            ElseIf s.ColumnList(c).Font IsNot Nothing Then
-                font = s.ColumnList(c).Font
-            End If
             If TypeOf ct Is CheckBoxCellType Then
                 Dim sz As Integer = Math.Min(13, Math.Min(rc.Width, rc.Height) - 2)
                 If sz > 2 Then
@@ -328,11 +316,8 @@ Namespace FarPoint.Win.Spread
                             Case CellHorizontalAlignment.Right : sf.Alignment = StringAlignment.Far
                             Case Else : sf.Alignment = StringAlignment.Near
                         End Select
-                        Dim va As CellVerticalAlignment = CellVerticalAlignment.Center
-                        If d IsNot Nothing AndAlso d.VAlign.HasValue Then va = d.VAlign.Value Else va = s.ColumnList(c).VerticalAlignment
-                        Select Case va
+                        Select Case s.ColumnList(c).VerticalAlignment
                             Case CellVerticalAlignment.Top : sf.LineAlignment = StringAlignment.Near
-                            Case CellVerticalAlignment.Bottom : sf.LineAlignment = StringAlignment.Far
                             Case Else : sf.LineAlignment = StringAlignment.Center
                         End Select
                         Dim wrap As Boolean = False
@@ -384,12 +369,7 @@ Namespace FarPoint.Win.Spread
         Private Shared Sub DrawSide(g As Graphics, side As FarPoint.Win.ComplexBorderSide, x1 As Integer, y1 As Integer, x2 As Integer, y2 As Integer)
             If side Is Nothing OrElse side.Style = FarPoint.Win.ComplexBorderSideStyle.None Then Return
             Using p As New Pen(If(side.Color.IsEmpty, Color.Black, side.Color))
-                Select Case side.Style
-                    Case FarPoint.Win.ComplexBorderSideStyle.Dotted : p.DashStyle = Drawing2D.DashStyle.Dot
-                    Case FarPoint.Win.ComplexBorderSideStyle.Dashed : p.DashStyle = Drawing2D.DashStyle.Dash
-                    Case FarPoint.Win.ComplexBorderSideStyle.MediumLine : p.Width = 2
-                    Case FarPoint.Win.ComplexBorderSideStyle.ThickLine : p.Width = 3
-                End Select
+                If side.Style = FarPoint.Win.ComplexBorderSideStyle.Dotted Then p.DashStyle = Drawing2D.DashStyle.Dot
                 g.DrawLine(p, x1, y1, x2, y2)
                 If side.Style = FarPoint.Win.ComplexBorderSideStyle.DoubleLine OrElse side.Style = FarPoint.Win.ComplexBorderSideStyle.DoubleSolid Then
                     If y1 = y2 Then g.DrawLine(p, x1, y1 - 2, x2, y2 - 2) Else g.DrawLine(p, x1 - 2, y1, x2 - 2, y2)

@@ -7,13 +7,6 @@ Namespace FarPoint.Win.Spread
         Public Property Right As Integer = 50
         Public Property Top As Integer = 50
         Public Property Bottom As Integer = 50
-        Public Property Header As Integer
-        Public Property Footer As Integer
-        Public Sub New()
-        End Sub
-        Public Sub New(left As Integer, top As Integer, right As Integer, bottom As Integer)
-            Me.Left = left : Me.Top = top : Me.Right = right : Me.Bottom = bottom
-        End Sub
     End Class
 
     Public Class PrintRule
@@ -21,15 +14,11 @@ Namespace FarPoint.Win.Spread
 
     Public Class ScaleRule
         Inherits PrintRule
-        Public Property ResetOption As ResetOption
         Public Property StartFactor As Single
         Public Property EndFactor As Single
-        Public Property Interval As Single
         Public Sub New(resetOption As ResetOption, startFactor As Single, endFactor As Single, interval As Single)
-            Me.ResetOption = resetOption
             Me.StartFactor = startFactor
             Me.EndFactor = endFactor
-            Me.Interval = interval
         End Sub
     End Class
 
@@ -47,7 +36,6 @@ Namespace FarPoint.Win.Spread
         Public Property PrintType As PrintType = PrintType.All
         Public Property Margin As New Margin()
         Public Property Header As String = ""
-        Public Property Footer As String = ""
         Public Property ShowPrintDialog As Boolean
         Public Property ShowRowHeader As PrintHeader = PrintHeader.Default
         Public Property ShowColumnHeader As PrintHeader = PrintHeader.Default
@@ -56,9 +44,6 @@ Namespace FarPoint.Win.Spread
         Public Property SmartPrintRules As New SmartPrintRulesCollection()
         Public Property SmartPrintPagesWide As Integer = 1
         Public Property SmartPrintPagesTall As Integer = 1
-        Public Property JobName As String = ""
-        Public Property Preview As Boolean
-        Public Property ZoomFactor As Single = 1.0F
     End Class
 
 End Namespace
@@ -113,7 +98,7 @@ Namespace FarPoint.Win.Spread
             Me.sheet = sheet
             Me.baseFont = font
             Me.info = If(sheet.PrintInfo, New PrintInfo())
-            Document.DocumentName = If(info.JobName <> "", info.JobName, sheet.SheetName)
+            Document.DocumentName = sheet.SheetName
             Document.PrintController = New Printing.StandardPrintController()
             If info.Orientation = PrintOrientation.Landscape Then Document.DefaultPageSettings.Landscape = True
             If info.Orientation = PrintOrientation.Portrait Then Document.DefaultPageSettings.Landscape = False
@@ -123,13 +108,11 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Private Function RowHeaderShown() As Boolean
-            If info.ShowRowHeader = PrintHeader.Default Then Return sheet.RowHeader.Visible AndAlso sheet.RowHeaderVisible
-            Return info.ShowRowHeader = PrintHeader.Show
+            Return info.ShowRowHeader <> PrintHeader.Hide
         End Function
 
         Private Function ColumnHeaderShown() As Boolean
-            If info.ShowColumnHeader = PrintHeader.Default Then Return sheet.ColumnHeader.Visible AndAlso sheet.ColumnHeaderVisible
-            Return info.ShowColumnHeader = PrintHeader.Show
+            Return info.ShowColumnHeader <> PrintHeader.Hide
         End Function
 
         ' ---- header text with layout codes ----
@@ -340,7 +323,7 @@ Namespace FarPoint.Win.Spread
                         If sheet.RowList(r).Visible Then h += CInt(sheet.RowList(r).Height)
                     Next
                     Dim x As Single = 0
-                    If info.Centering = Centering.Horizontal OrElse info.Centering = Centering.Both Then x = Math.Max(0, (pw - w * scale) / 2)
+                    If info.Centering = Centering.Horizontal Then x = Math.Max(0, (pw - w * scale) / 2)
                     bg.TranslateTransform(x, headerSpace)
                     bg.ScaleTransform(scale, scale)
                     Dim p As New GridPainter() With {.Sheet = sheet, .Bounds = New Rectangle(0, 0, w, h), .TopRow = pg(0), .LeftCol = pg(2), .Frozen = 0,

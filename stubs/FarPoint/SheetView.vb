@@ -9,17 +9,13 @@ Namespace FarPoint.Win.Spread
     Friend Class CellData
         Public Value As Object
         Public Tag As Object
-        Public Note As String
         Public ForeColor As Color = Color.Empty
         Public BackColor As Color = Color.Empty
         Public CellType As ICellType
-        Public Locked As Boolean?
         Public HAlign As CellHorizontalAlignment?
-        Public VAlign As CellVerticalAlignment?
         Public ColumnSpan As Integer = 1
         Public RowSpan As Integer = 1
         Public Border As FarPoint.Win.ComplexBorder
-        Public Font As Font
         Public Function Copy() As CellData
             Return DirectCast(MemberwiseClone(), CellData)
         End Function
@@ -114,7 +110,6 @@ Namespace FarPoint.Win.Spread
         End Function
         Public Overrides Function DefaultText(row As Integer, column As Integer) As String
             If column = Sheet.RowHeader.ColumnCount - 1 Then
-                If row < Sheet.RowList.Count AndAlso Sheet.RowList(row).Label IsNot Nothing Then Return Sheet.RowList(row).Label
                 Return CStr(row + 1)
             End If
             Return ""
@@ -131,17 +126,6 @@ Namespace FarPoint.Win.Spread
             r1 = Math.Min(row, row2) : c1 = Math.Min(column, column2)
             r2 = Math.Max(row, row2) : c2 = Math.Max(column, column2)
         End Sub
-
-        Public ReadOnly Property Row As Integer
-            Get
-                Return r1
-            End Get
-        End Property
-        Public ReadOnly Property Column As Integer
-            Get
-                Return c1
-            End Get
-        End Property
 
         Private Function First() As CellData
             Return Area.GetData(r1, c1, False)
@@ -203,16 +187,6 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property Note As String
-            Get
-                Dim d = First()
-                Return If(d Is Nothing, Nothing, d.Note)
-            End Get
-            Set(value As String)
-                SetAll(Sub(d) d.Note = value)
-            End Set
-        End Property
-
         Public Property ForeColor As Color
             Get
                 Dim d = First()
@@ -242,17 +216,6 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property Locked As Boolean
-            Get
-                If TypeOf Area Is DataArea Then Return Area.Sheet.IsLocked(r1, c1)
-                Dim d = First()
-                Return d IsNot Nothing AndAlso d.Locked.HasValue AndAlso d.Locked.Value
-            End Get
-            Set(value As Boolean)
-                SetAll(Sub(d) d.Locked = value)
-            End Set
-        End Property
-
         Public Property HorizontalAlignment As CellHorizontalAlignment
             Get
                 Dim d = First()
@@ -261,17 +224,6 @@ Namespace FarPoint.Win.Spread
             End Get
             Set(value As CellHorizontalAlignment)
                 SetAll(Sub(d) d.HAlign = value)
-            End Set
-        End Property
-
-        Public Property VerticalAlignment As CellVerticalAlignment
-            Get
-                Dim d = First()
-                If d IsNot Nothing AndAlso d.VAlign.HasValue Then Return d.VAlign.Value
-                Return CellVerticalAlignment.General
-            End Get
-            Set(value As CellVerticalAlignment)
-                SetAll(Sub(d) d.VAlign = value)
             End Set
         End Property
 
@@ -307,18 +259,7 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property Font As Font
-            Get
-                Dim d = First()
-                Return If(d Is Nothing, Nothing, d.Font)
-            End Get
-            Set(value As Font)
-                SetAll(Sub(d) d.Font = value)
-            End Set
-        End Property
-
         Public Property VisualStyles As FarPoint.Win.VisualStyles
-        Public Property Formula As String
     End Class
 
     Public Class Cells
@@ -338,9 +279,6 @@ Namespace FarPoint.Win.Spread
         End Property
         Public Function [Get](row As Integer, column As Integer) As Cell
             Return Item(row, column)
-        End Function
-        Public Function [Get](row As Integer, column As Integer, row2 As Integer, column2 As Integer) As Cell
-            Return Item(row, column, row2, column2)
         End Function
     End Class
 
@@ -373,34 +311,18 @@ Namespace FarPoint.Win.Spread
         Public Property CellType As ICellType
         Public Property Locked As Boolean?
         Public Property BackColor As Color = Color.Empty
-        Public Property ForeColor As Color = Color.Empty
         Public Property HorizontalAlignment As CellHorizontalAlignment = CellHorizontalAlignment.General
         Public Property VerticalAlignment As CellVerticalAlignment = CellVerticalAlignment.General
         Public Property Border As FarPoint.Win.ComplexBorder
         Public Property VisualStyles As FarPoint.Win.VisualStyles
         Public Property Resizable As Boolean = True
         Public Property SortIndicator As SortIndicator
-        Public Property ShowSortIndicator As Boolean
-        Public Property AllowAutoSort As Boolean
-        Public Property Font As Font
-        Public Property DataField As String
-        Public Property StyleName As String
-        Public Property Note As String
 
         Public ReadOnly Property Index As Integer
             Get
                 If Owner Is Nothing Then Return -1
                 Return Owner.List.IndexOf(Me)
             End Get
-        End Property
-
-        Public Property MergePolicy As MergePolicy
-            Get
-                Return MergeValue
-            End Get
-            Set(value As MergePolicy)
-                MergeValue = value
-            End Set
         End Property
 
         Friend Function Copy() As Column
@@ -425,15 +347,7 @@ Namespace FarPoint.Win.Spread
         Public Property ForeColor As Color = Color.Empty
         Public Property Visible As Boolean = True
         Public Property Tag As Object
-        Public Property Locked As Boolean?
-        Public Property Label As String
-        Public Property CellType As ICellType
-        Public Property Resizable As Boolean = True
         Public Property VisualStyles As FarPoint.Win.VisualStyles
-        Public Property HorizontalAlignment As CellHorizontalAlignment = CellHorizontalAlignment.General
-        Public Property VerticalAlignment As CellVerticalAlignment = CellVerticalAlignment.General
-        Public Property Font As Font
-        Public Property Border As FarPoint.Win.ComplexBorder
 
         Public ReadOnly Property Index As Integer
             Get
@@ -504,10 +418,6 @@ Namespace FarPoint.Win.Spread
             Return List(index)
         End Function
 
-        Public Function [Get](tag As String) As Column
-            Return Item(tag)
-        End Function
-
         Public ReadOnly Property [Default] As Column
             Get
                 Return defaultColumn
@@ -521,13 +431,8 @@ Namespace FarPoint.Win.Spread
 
     Public Class Rows
         Implements IEnumerable
-        Friend ReadOnly Sheet As SheetView
         Friend List As New List(Of Row)
         Private ReadOnly defaultRow As New Row()
-
-        Friend Sub New(sheet As SheetView)
-            Me.Sheet = sheet
-        End Sub
 
         Public ReadOnly Property Count As Integer
             Get
@@ -590,7 +495,7 @@ Namespace FarPoint.Win.Spread
         Friend Sub New(sheet As SheetView, kind As Integer)
             Me.sheet = sheet
             Me.kind = kind
-            ownRows = New Rows(sheet)
+            ownRows = New Rows()
             ownColumns = New Columns(sheet, False)
             Select Case kind
                 Case 0
@@ -605,10 +510,7 @@ Namespace FarPoint.Win.Spread
             End Select
         End Sub
 
-        Public Property Visible As Boolean = True
         Public Property DefaultStyle As New StyleInfo()
-        Public Property AutoText As Integer
-        Public Property AutoSortIndex As Integer
 
         Public ReadOnly Property Cells As Cells
             Get
@@ -653,7 +555,6 @@ Namespace FarPoint.Win.Spread
         End Property
 
         Friend Function CopyTo(target As SheetHeader) As SheetHeader
-            target.Visible = Visible
             target.DefaultStyle = DefaultStyle
             target.ownRows.List.Clear()
             For Each r As Row In ownRows.List
@@ -687,7 +588,7 @@ Namespace FarPoint.Win.Spread
         Friend ReadOnly FilterBarObj As SheetHeader
 
         Public Sub New()
-            rowsObj = New Rows(Me)
+            rowsObj = New Rows()
             columnsObj = New Columns(Me, True)
             cellsObj = New Cells(New DataArea() With {.Sheet = Me})
             columnHeaderObj = New SheetHeader(Me, 0)
@@ -700,7 +601,7 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         Private Sub New(blank As Boolean)
-            rowsObj = New Rows(Me)
+            rowsObj = New Rows()
             columnsObj = New Columns(Me, True)
         End Sub
 
@@ -740,20 +641,9 @@ Namespace FarPoint.Win.Spread
         Public Property HorizontalGridLine As New GridLine()
         Public Property VerticalGridLine As New GridLine()
         Public Property FrozenColumnCount As Integer
-        Public Property FrozenRowCount As Integer
-        Public Property GrayAreaBackColor As Color = SystemColors.Control
-        Public Property Visible As Boolean = True
-        Public Property Protect As Boolean = True
-        Public Property AutoGenerateColumns As Boolean
         Public Property DataAutoSizeColumns As Boolean
-        Public Property ColumnHeaderVisible As Boolean = True
-        Public Property RowHeaderVisible As Boolean = True
         Public Property PrintInfo As New PrintInfo()
-        Public Property LockForeColor As Color = Color.Empty
-        Public Property LockBackColor As Color = Color.Empty
-        Public Property SelectionBackColor As Color = Color.Empty
         Public Property ActiveSkin As SpreadSkin
-        Public Property Tag As Object
 
         Public ReadOnly Property ColumnFooter As SheetHeader
             Get
@@ -850,18 +740,12 @@ Namespace FarPoint.Win.Spread
             If row >= 0 AndAlso row < RowCount Then
                 Dim d As CellData = Nothing
                 If rowsObj.List(row).Data.TryGetValue(column, d) AndAlso d.CellType IsNot Nothing Then Return d.CellType
-                If rowsObj.List(row).CellType IsNot Nothing Then Return rowsObj.List(row).CellType
             End If
             If column >= 0 AndAlso column < ColumnCount AndAlso columnsObj.List(column).CellType IsNot Nothing Then Return columnsObj.List(column).CellType
             Return DefaultStyle.CellType
         End Function
 
         Friend Function IsLocked(row As Integer, column As Integer) As Boolean
-            If row >= 0 AndAlso row < RowCount Then
-                Dim d As CellData = Nothing
-                If rowsObj.List(row).Data.TryGetValue(column, d) AndAlso d.Locked.HasValue Then Return d.Locked.Value
-                If rowsObj.List(row).Locked.HasValue Then Return rowsObj.List(row).Locked.Value
-            End If
             If column >= 0 AndAlso column < ColumnCount AndAlso columnsObj.List(column).Locked.HasValue Then Return columnsObj.List(column).Locked.Value
             Return DefaultStyle.Locked
         End Function
@@ -889,26 +773,9 @@ Namespace FarPoint.Win.Spread
             Dim d As CellData = cellsObj.Area.GetData(row, column, False)
             If d IsNot Nothing AndAlso Not d.ForeColor.IsEmpty Then Return d.ForeColor
             If Not rowsObj.List(row).ForeColor.IsEmpty Then Return rowsObj.List(row).ForeColor
-            If Not columnsObj.List(column).ForeColor.IsEmpty Then Return columnsObj.List(column).ForeColor
             If Not DefaultStyle.ForeColor.IsEmpty Then Return DefaultStyle.ForeColor
             Return Color.Black
         End Function
-
-        Public Function GetValue(row As Integer, column As Integer) As Object
-            Return Cells(row, column).Value
-        End Function
-
-        Public Sub SetValue(row As Integer, column As Integer, value As Object)
-            Cells(row, column).Value = value
-        End Sub
-
-        Public Function GetText(row As Integer, column As Integer) As String
-            Return Cells(row, column).Text
-        End Function
-
-        Public Sub SetText(row As Integer, column As Integer, value As String)
-            Cells(row, column).Text = value
-        End Sub
 
         ' ---- rows and ranges ----
         Public Sub AddRows(row As Integer, count As Integer)
@@ -922,40 +789,6 @@ Namespace FarPoint.Win.Spread
         Public Sub RemoveRows(row As Integer, count As Integer)
             If row < 0 OrElse row >= RowCount Then Return
             rowsObj.List.RemoveRange(row, Math.Min(count, RowCount - row))
-            ClampActive()
-            NotifyChanged()
-        End Sub
-
-        Public Sub AddColumns(column As Integer, count As Integer)
-            Dim at As Integer = Math.Max(0, Math.Min(column, ColumnCount))
-            For Each r As Row In rowsObj.List
-                Dim moved As New Dictionary(Of Integer, CellData)
-                For Each kv In r.Data
-                    moved(If(kv.Key >= at, kv.Key + count, kv.Key)) = kv.Value
-                Next
-                r.Data = moved
-            Next
-            For i As Integer = 0 To count - 1
-                columnsObj.List.Insert(at, New Column() With {.Owner = columnsObj})
-            Next
-            NotifyChanged()
-        End Sub
-
-        Public Sub RemoveColumns(column As Integer, count As Integer)
-            If column < 0 OrElse column >= ColumnCount Then Return
-            count = Math.Min(count, ColumnCount - column)
-            For Each r As Row In rowsObj.List
-                Dim moved As New Dictionary(Of Integer, CellData)
-                For Each kv In r.Data
-                    If kv.Key < column Then
-                        moved(kv.Key) = kv.Value
-                    ElseIf kv.Key >= column + count Then
-                        moved(kv.Key - count) = kv.Value
-                    End If
-                Next
-                r.Data = moved
-            Next
-            columnsObj.List.RemoveRange(column, count)
             ClampActive()
             NotifyChanged()
         End Sub
@@ -995,9 +828,6 @@ Namespace FarPoint.Win.Spread
 
         Private Shared Function HasItem(d As CellData, flags As NonEmptyItemFlag) As Boolean
             If (flags And NonEmptyItemFlag.Data) <> 0 AndAlso Not d.IsEmptyData() Then Return True
-            If (flags And NonEmptyItemFlag.Tag) <> 0 AndAlso d.Tag IsNot Nothing Then Return True
-            If (flags And NonEmptyItemFlag.Note) <> 0 AndAlso Not String.IsNullOrEmpty(d.Note) Then Return True
-            If (flags And NonEmptyItemFlag.Style) <> 0 AndAlso (Not d.BackColor.IsEmpty OrElse Not d.ForeColor.IsEmpty OrElse d.CellType IsNot Nothing) Then Return True
             Return False
         End Function
 
@@ -1034,7 +864,6 @@ Namespace FarPoint.Win.Spread
             For Each c As Column In columnsObj.List
                 c.SortIndicator = SortIndicator.None
             Next
-            If showIndicator Then columnsObj.List(column).SortIndicator = If(ascending, SortIndicator.Ascending, SortIndicator.Descending)
             NotifyChanged()
             Return True
         End Function
@@ -1063,10 +892,6 @@ Namespace FarPoint.Win.Spread
             NotifyChanged()
         End Sub
 
-        Public Function GetColumnMerge(column As Integer) As MergePolicy
-            Return columnsObj.List(column).MergeValue
-        End Function
-
         ' ---- active cell and selection ----
         Public Property ActiveRowIndex As Integer
             Get
@@ -1088,26 +913,6 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public ReadOnly Property ActiveCell As Cell
-            Get
-                Return Cells(actRow, actCol)
-            End Get
-        End Property
-
-        Public ReadOnly Property ActiveRow As Row
-            Get
-                If actRow < 0 OrElse actRow >= RowCount Then Return Nothing
-                Return rowsObj.List(actRow)
-            End Get
-        End Property
-
-        Public ReadOnly Property ActiveColumn As Column
-            Get
-                If actCol < 0 OrElse actCol >= ColumnCount Then Return Nothing
-                Return columnsObj.List(actCol)
-            End Get
-        End Property
-
         Public Sub SetActiveCell(row As Integer, column As Integer)
             actRow = row
             actCol = column
@@ -1121,11 +926,6 @@ Namespace FarPoint.Win.Spread
 
         Public Sub AddSelection(row As Integer, column As Integer, rowCount As Integer, columnCount As Integer)
             selections.Add(New CellRange(row, column, rowCount, columnCount))
-            NotifyChanged()
-        End Sub
-
-        Public Sub ClearSelection()
-            selections.Clear()
             NotifyChanged()
         End Sub
 
@@ -1151,10 +951,6 @@ Namespace FarPoint.Win.Spread
             Return selections(index)
         End Function
 
-        Public Function GetSelections() As CellRange()
-            Return selections.ToArray()
-        End Function
-
         ''' <summary>Whether the cell lies in a selected block (row -1 / column -1 blocks mean whole columns / rows).</summary>
         Public Function IsSelected(row As Integer, column As Integer) As Boolean
             For Each s As CellRange In selections
@@ -1172,12 +968,9 @@ Namespace FarPoint.Win.Spread
             s.DefaultStyle = DefaultStyle
             s.OperationMode = OperationMode
             s.FrozenColumnCount = FrozenColumnCount
-            s.FrozenRowCount = FrozenRowCount
             s.PrintInfo = PrintInfo
             s.SelectionUnit = SelectionUnit
             s.SelectionPolicy = SelectionPolicy
-            s.ColumnHeaderVisible = ColumnHeaderVisible
-            s.RowHeaderVisible = RowHeaderVisible
             s.rowsObj.List.Clear()
             For Each r As Row In rowsObj.List
                 Dim n As Row = r.Copy()

@@ -6,19 +6,13 @@ Namespace FarPoint.Win
 
     Public Enum ComplexBorderSideStyle
         None = 0
-        ThinLine = 1
-        MediumLine = 2
-        ThickLine = 3
         DoubleLine = 4
         Dotted = 5
         DoubleSolid = 6
-        Dashed = 7
     End Enum
 
     Public Enum VisualStyles
         Auto
-        [On]
-        [Off]
     End Enum
 
     Public Class ComplexBorderSide
@@ -31,10 +25,6 @@ Namespace FarPoint.Win
             Me.Style = style
             Me.Color = color
         End Sub
-        Public Sub New(color As Color)
-            Me.Style = ComplexBorderSideStyle.ThinLine
-            Me.Color = color
-        End Sub
     End Class
 
     Public Class ComplexBorder
@@ -42,9 +32,6 @@ Namespace FarPoint.Win
         Public Property Top As ComplexBorderSide
         Public Property Right As ComplexBorderSide
         Public Property Bottom As ComplexBorderSide
-        Public Sub New(side As ComplexBorderSide)
-            Left = side : Top = side : Right = side : Bottom = side
-        End Sub
         Public Sub New(left As ComplexBorderSide, top As ComplexBorderSide, right As ComplexBorderSide, bottom As ComplexBorderSide)
             Me.Left = left : Me.Top = top : Me.Right = right : Me.Bottom = bottom
         End Sub
@@ -62,8 +49,6 @@ Namespace FarPoint.Win.Spread
         Left
         Center
         Right
-        Distributed
-        Justify
     End Enum
 
     Public Enum CellVerticalAlignment
@@ -94,49 +79,36 @@ Namespace FarPoint.Win.Spread
     Public Enum TabStripPolicy
         AsNeeded
         Always
-        Never
     End Enum
 
     Public Enum TabStripButtonPolicy
         AsNeeded
-        Always
-        Never
     End Enum
 
     Public Enum TextTipPolicy
         Off
         Fixed
         Floating
-        FixedFocusOnly
-        FloatingFocusOnly
     End Enum
 
     Public Enum GridLineType
         None
         Flat
-        Raised
-        Lowered
     End Enum
 
     Public Enum NonEmptyItemFlag
         Data = 1
-        Style = 2
-        Tag = 4
-        Note = 8
     End Enum
 
     Public Enum VerticalPosition
         Nearest
         Top
         Center
-        Bottom
     End Enum
 
     Public Enum HorizontalPosition
         Nearest
         Left
-        Center
-        Right
     End Enum
 
     Public Enum PrintHeader
@@ -153,16 +125,11 @@ Namespace FarPoint.Win.Spread
 
     Public Enum PrintType
         All
-        CellRange
-        CurrentPage
-        PageRange
     End Enum
 
     Public Enum Centering
         None
         Horizontal
-        Vertical
-        Both
     End Enum
 
     Public Enum ResetOption
@@ -172,19 +139,13 @@ Namespace FarPoint.Win.Spread
 
     Public Class GridLine
         Public Property Type As GridLineType = GridLineType.Flat
-        Public Property Color As Color = Color.LightGray
         Public Sub New()
         End Sub
         Public Sub New(type As GridLineType)
             Me.Type = type
         End Sub
-        Public Sub New(type As GridLineType, color As Color)
-            Me.Type = type
-            Me.Color = color
-        End Sub
         Public Sub New(type As GridLineType, color As Color, highlight As Color, shadow As Color)
             Me.Type = type
-            Me.Color = color
         End Sub
     End Class
 
@@ -196,12 +157,10 @@ Namespace FarPoint.Win.Spread
         Public Property VerticalAlignment As CellVerticalAlignment = CellVerticalAlignment.General
         Public Property Locked As Boolean
         Public Property Parent As String
-        Public Property Name As String
         Public Property VisualStyles As FarPoint.Win.VisualStyles
         Public Property NoteIndicatorColor As Color
         Public Property Font As Font
         Public Property CellType As FarPoint.Win.Spread.CellType.ICellType
-        Public Property Border As FarPoint.Win.ComplexBorder
         Public Property Renderer As Object
     End Class
 
@@ -210,10 +169,8 @@ Namespace FarPoint.Win.Spread
         Public Sub New()
         End Sub
         Public Sub New(name As String)
-            Me.Name = name
         End Sub
         Public Sub New(name As String, parent As String)
-            Me.Name = name
             Me.Parent = parent
         End Sub
     End Class
@@ -228,34 +185,14 @@ Namespace FarPoint.Win.Spread
     Public Class FlatScrollBarRenderer
         Public Property ArrowColor As Color
         Public Property BackColor As Color
-        Public Property ArrowHoveredColor As Color
-        Public Property ArrowSelectedColor As Color
-        Public Property ButtonBackColor As Color
-        Public Property ButtonBorderColor As Color
-        Public Property ButtonHoveredBackColor As Color
-        Public Property ButtonHoveredBorderColor As Color
-        Public Property ButtonSelectedBackColor As Color
-        Public Property ButtonSelectedBorderColor As Color
         Public Property TrackBarBackColor As Color
-        Public Property TrackBarSelectedBackColor As Color
     End Class
 
     Public Class FlatFocusIndicatorRenderer
-        Public Property Thickness As Integer
-        Public Property Color As Color
-        Public Sub New()
-        End Sub
-        Public Sub New(thickness As Integer)
-            Me.Thickness = thickness
-        End Sub
     End Class
 
     Public Class FpScrollBarButtonCollection
-        Public Property Text As String
-        Public Sub New()
-        End Sub
         Public Sub New(buttons As String)
-            Text = buttons
         End Sub
     End Class
 
@@ -270,33 +207,18 @@ Namespace FarPoint.Win.Spread
         Public Property BackColor As Color
         Public Property ForeColor As Color
         Public Property Font As Font
-        Public Sub New()
-        End Sub
-        Public Sub New(backColor As Color, foreColor As Color, font As Font)
-            Me.BackColor = backColor
-            Me.ForeColor = foreColor
-            Me.Font = font
-        End Sub
     End Class
 
     Public Class SpreadSkin
-        Public Property Name As String
-        Public Sub New(name As String)
-            Me.Name = name
-        End Sub
-        Public Sub Apply(target As Object)
-        End Sub
     End Class
 
     Public NotInheritable Class DefaultSpreadSkins
-        Public Shared ReadOnly Property Office2016White As New SpreadSkin("Office2016White")
-        Public Shared ReadOnly Property Office2016Colorful As New SpreadSkin("Office2016Colorful")
-        Public Shared ReadOnly Property [Default] As New SpreadSkin("Default")
+        Public Shared ReadOnly Property Office2016White As New SpreadSkin()
+        Public Shared ReadOnly Property Office2016Colorful As New SpreadSkin()
     End Class
 
     Public NotInheritable Class DefaultSkins
-        Public Shared ReadOnly Property [Default] As New SpreadSkin("Default")
-        Public Shared ReadOnly Property Office2016White As New SpreadSkin("Office2016White")
+        Public Shared ReadOnly Property [Default] As New SpreadSkin()
     End Class
 
     Public Class SheetTabInfo
@@ -323,7 +245,6 @@ Namespace FarPoint.Win.Spread.Model
     Public Enum SortIndicator
         None
         Ascending
-        Descending
     End Enum
 
     Public Enum MergePolicy
@@ -335,7 +256,6 @@ Namespace FarPoint.Win.Spread.Model
     Public Enum SelectionUnit
         Cell
         Row
-        Column
     End Enum
 
     Public Enum SelectionPolicy

@@ -69,7 +69,6 @@ Namespace FarPoint.Win.Spread
 
         ' ---------------- layout ----------------
         Private Function ShowTabs() As Boolean
-            If TabStripPolicy = TabStripPolicy.Never Then Return False
             Return TabStripPolicy = TabStripPolicy.Always OrElse sheetsObj.Count > 1
         End Function
 
@@ -88,7 +87,7 @@ Namespace FarPoint.Win.Spread
                 Dim tabH As Integer = If(ShowTabs(), 22, 0)
                 Dim sbW As Integer = SystemInformation.VerticalScrollBarWidth
                 Dim sbH As Integer = SystemInformation.HorizontalScrollBarHeight
-                Dim needV As Boolean = VerticalScrollBarPolicy = ScrollBarPolicy.Always
+                Dim needV As Boolean = False
                 Dim needH As Boolean = HorizontalScrollBarPolicy = ScrollBarPolicy.Always
                 Dim lastTop As Integer = 0, lastLeft As Integer = 0
                 Dim area As Rectangle
@@ -102,7 +101,7 @@ Namespace FarPoint.Win.Spread
                     p.Compute()
                     lastTop = LastTopRow(s, area.Bottom - p.DataTop)
                     lastLeft = LastLeftColumn(s, area.Right - p.FrozenRight, FrozenCount())
-                    Dim v As Boolean = VerticalScrollBarPolicy = ScrollBarPolicy.Always OrElse (VerticalScrollBarPolicy = ScrollBarPolicy.AsNeeded AndAlso lastTop > 0)
+                    Dim v As Boolean = lastTop > 0
                     Dim h As Boolean = HorizontalScrollBarPolicy = ScrollBarPolicy.Always OrElse (HorizontalScrollBarPolicy = ScrollBarPolicy.AsNeeded AndAlso lastLeft > FrozenCount())
                     If v = needV AndAlso h = needH Then Exit For
                     needV = v : needH = h
@@ -217,7 +216,6 @@ Namespace FarPoint.Win.Spread
             Select Case verticalPosition
                 Case VerticalPosition.Top : topRow = row
                 Case VerticalPosition.Center : topRow = row - rowsShown \ 2
-                Case VerticalPosition.Bottom : topRow = row - rowsShown + 1
                 Case Else
                     If row < topRow Then
                         topRow = row
@@ -344,7 +342,6 @@ Namespace FarPoint.Win.Spread
             Dim ct As ICellType = s.GetCellType(row, col)
             If TypeOf ct Is CheckBoxCellType Then Return False
             If TypeOf ct Is TextCellType AndAlso DirectCast(ct, TextCellType).Static Then Return False
-            If TypeOf ct Is BaseCellType AndAlso DirectCast(ct, BaseCellType).ReadOnly Then Return False
             Return True
         End Function
 
@@ -385,11 +382,10 @@ Namespace FarPoint.Win.Spread
             tipKey = k
             tip.Hide(Me)
             If kind <> 1 AndAlso kind <> 2 AndAlso kind <> 3 Then Return
-            Dim args As New TextTipFetchEventArgs(s, row, col, kind = 2, kind = 3)
+            Dim args As New TextTipFetchEventArgs(row, col, kind = 2)
             OnTextTipFetch(args)
             If args.ShowTip Then
-                Dim text As String = args.TipText
-                If String.IsNullOrEmpty(text) Then text = If(kind = 2, s.ColumnHeader.Cells(row, col).Text, s.Cells(row, col).Text)
+                Dim text As String = If(kind = 2, s.ColumnHeader.Cells(row, col).Text, s.Cells(row, col).Text)
                 If Not String.IsNullOrEmpty(text) Then tip.Show(text, Me, e.X + 12, e.Y + 18)
             End If
         End Sub

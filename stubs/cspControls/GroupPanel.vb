@@ -3,8 +3,6 @@ Namespace cspControls.Common.Model
 
     Public Enum HorizontalAlginment
         Left = 0
-        Center = 1
-        Right = 2
     End Enum
 
 End Namespace
@@ -17,7 +15,6 @@ Namespace cspControls.Common.View
 
         Private _borderColor As Color = Color.SteelBlue
         Private _title As String = ""
-        Private _titleAlignment As Common.Model.HorizontalAlginment = Common.Model.HorizontalAlginment.Left
         Private _titleLeft As Integer = 5
 
         Public Sub New()
@@ -46,14 +43,6 @@ Namespace cspControls.Common.View
         End Property
 
         Public Property TitleAlignment As Common.Model.HorizontalAlginment
-            Get
-                Return _titleAlignment
-            End Get
-            Set(value As Common.Model.HorizontalAlginment)
-                _titleAlignment = value
-                Invalidate()
-            End Set
-        End Property
 
         Public Property TitleLeft As Integer
             Get
@@ -74,16 +63,7 @@ Namespace cspControls.Common.View
                 g.DrawRectangle(p, 0, top, Me.Width - 1, Me.Height - top - 1)
             End Using
             If _title <> "" Then
-                Dim x As Integer
-                Select Case _titleAlignment
-                    Case Common.Model.HorizontalAlginment.Center
-                        x = (Me.Width - ts.Width) \ 2
-                    Case Common.Model.HorizontalAlginment.Right
-                        x = Me.Width - ts.Width - _titleLeft
-                    Case Else
-                        x = _titleLeft
-                End Select
-                Dim r As New Rectangle(x, 0, ts.Width, ts.Height)
+                Dim r As New Rectangle(_titleLeft, 0, ts.Width, ts.Height)
                 Using b As New SolidBrush(Me.BackColor)
                     g.FillRectangle(b, r)
                 End Using
