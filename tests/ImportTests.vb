@@ -29,6 +29,17 @@ Public Class ImportTests
         Return Enumerable.Range(0, sheet.RowCount).First(Function(r) CStr(sheet.Cells(r, sheet.Columns("차트번호").Index).Value) = chart)
     End Function
 
+    ' Types keys as the keyboard does: each goes to the focused window through the message loop,
+    ' a character as WM_CHAR and Enter as WM_KEYDOWN.
+    Private Shared Sub TypeKeys(keys As String)
+        Dim xplat = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim post = xplat.GetMethods(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static).First(Function(m) m.Name = "PostMessage" AndAlso m.GetParameters().Length = 4)
+        For Each key In keys
+            post.Invoke(Nothing, {Invoke(xplat, "GetFocus"), If(key = vbCr, &H100, &H102), New IntPtr(AscW(key)), IntPtr.Zero})
+            Application.DoEvents()
+        Next
+    End Sub
+
     <Fact>
     Public Sub PaymentAddVenderRegistersTickedPatientsRefusesCalculatedMonthExportsAndOpensHistory()
         Dim itAuto = AddPatient("M9000001", "거래환자")
@@ -76,16 +87,20 @@ Public Class ImportTests
         AddPatient("M9000002", "엑셀환자")
         Exec("DELETE FROM snbaseinfo WHERE sinfo_chart = 'M9000002'")
         Dim good = IO.Path.Combine(IO.Path.GetTempPath(), "환자별정보.csv")
-        IO.File.WriteAllLines(good, {"차트,입원일,마감,수납일,간병비", "M9000002," & Ibymd & ",1,10,900000"}, Text.Encoding.UTF8)
+        IO.File.WriteAllLines(good, {"차트,입원일,마감,수납일,,,,,,간병비", "M9000002," & Ibymd & ",1,10,,,,,,900000"}, Text.Encoding.UTF8)
         Dim bad = IO.Path.Combine(IO.Path.GetTempPath(), "없는차트.csv")
-        IO.File.WriteAllLines(bad, {"차트,입원일,마감,수납일,간병비", "M9999999," & Ibymd & ",1,10,900000"}, Text.Encoding.UTF8)
+        IO.File.WriteAllLines(bad, {"차트,입원일,마감,수납일,,,,,,간병비", "M9999999," & Ibymd & ",1,10,,,,,,900000"}, Text.Encoding.UTF8)
         Dim rows As Integer
-        ' Maps the file's columns 1-5 to the fields and skips the heading row.
+        ' Maps the file's columns 1-4 and 10 (typed into the combo cell) to the fields and skips
+        ' the heading row.
         Dim map = Sub(x As frmCareExcelLoad)
                       With x.sprField.Sheets(0)
-                          For Each m In {("차트번호", "1"), ("입원일자", "2"), ("마감구분", "3"), ("수납예정일자", "4"), ("간병비약정금액", "5")}
+                          For Each m In {("차트번호", "1"), ("입원일자", "2"), ("마감구분", "3"), ("수납예정일자", "4")}
                               .Cells(.Rows(m.Item1).Index, 1).Value = m.Item2
                           Next
+                          x.sprField.Focus()
+                          .SetActiveCell(.Rows("간병비약정금액").Index, 1)
+                          TypeKeys("10" & vbCr)
                       End With
                       x.iiRowH.Value = 1
                   End Sub

@@ -71,6 +71,8 @@ Public Class ListTests
                                           f.StampPictureBox.Image = New Bitmap(8, 8)
                                           f.pbox2.Image = New Bitmap(16, 8)
                                           f.btnSave.PerformClick()
+                                          ' Saved with its default end date, it stays in the vendor lists (vender_endymd >= today) tomorrow.
+                                          Assert.Equal(1, Sql("SELECT * FROM vender WHERE vender_auto = '0012' AND vender_endymd >= '" & Format(Today.AddDays(1), "yyyyMMdd") & "'").Rows.Count)
                                           f.txtCode.Text = "12"
                                           Raise(f.txtCode, "Leave", EventArgs.Empty)
                                           f.btnSave.PerformClick()
@@ -142,13 +144,14 @@ Public Class ListTests
                                      f.txtPass.Text = "Care!2345"
                                      f.cmbVender.SelectedItem = "0021 | 서울지점"
                                      f.chk1.Checked = True
-                                     f.dtpJungji.Text = "2030-12-31"
                                      f.btnSave.PerformClick()
+                                     ' Saved with the screen's default 중지일자, the user can still log in tomorrow (refused from 중지일자 on).
+                                     Assert.True(Format(Today.AddDays(1), "yyyyMMdd") < CStr(Sql("SELECT user_jungji FROM member WHERE user_id = 'clerk1'").Rows(0)(0)))
                                      Dim sh = f.sprUserList1.ActiveSheet
                                      Dim row = Enumerable.Range(0, sh.RowCount).First(Function(r) sh.Cells(r, 0).Text = "clerk1")
                                      Assert.Equal("서울지점", sh.Cells(row, sh.Columns("거래처명").Index).Text)
                                      Raise(f.sprUserList1, "CellDoubleClick", Click(row))
-                                     f.txtName.Text = "직원하나"
+                                     f.txtName.Text = "직원하나" : f.dtpJungji.Text = "2030-12-31"
                                      f.btnSave.PerformClick()
                                      f.btnChange.PerformClick()
                                  End Sub),

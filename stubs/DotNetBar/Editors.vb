@@ -104,6 +104,8 @@ Namespace DevComponents.Editors.DateTimeAdv
         Inherits DateTimePicker
         Implements ISupportInitialize
 
+        Private _value As Date
+
         Public ReadOnly Property BackgroundStyle As New ElementStyle
         Public ReadOnly Property ButtonDropDown As New InputButtonSettings
         Public ReadOnly Property MonthCalendar As New MonthCalendarSettings
@@ -113,23 +115,35 @@ Namespace DevComponents.Editors.DateTimeAdv
         Public Property Style As eDotNetBarStyle
 
         Public Sub New()
-            Format = DateTimePickerFormat.Short
+            Value = Nothing
         End Sub
 
-        ''' <summary>A date outside the picker's range (designers assign 0001-01-01) becomes today.</summary>
+        ''' <summary>
+        ''' Starts empty (Nothing, as 0001-01-01 also is) and holds any date the program sets, up to
+        ''' 9999-12-31. The picker takes the dates its range holds; the others it shows as text.
+        ''' </summary>
         Public Shadows Property Value As Date
             Get
-                Return MyBase.Value
+                Return _value
             End Get
             Set(value As Date)
-                If value < MinDate OrElse value > MaxDate Then value = Today
-                MyBase.Value = value
+                _value = value
+                Dim inRange As Boolean = value >= MinDate AndAlso value <= MaxDate
+                Format = If(inRange, DateTimePickerFormat.Short, DateTimePickerFormat.Custom)
+                CustomFormat = "'" & Text & "'"
+                If inRange Then MyBase.Value = value
             End Set
         End Property
 
+        ''' <summary>A date picked in the picker becomes the value.</summary>
+        Protected Overrides Sub OnValueChanged(e As EventArgs)
+            If MyBase.Value <> _value Then Value = MyBase.Value
+            MyBase.OnValueChanged(e)
+        End Sub
+
         Public Overrides Property Text As String
             Get
-                Return MyBase.Value.ToString("d")
+                Return If(_value = Nothing, "", _value.ToString("d"))
             End Get
             Set(value As String)
                 If IsDate(value) Then Me.Value = CDate(value)

@@ -525,8 +525,11 @@ Namespace FarPoint.Win.Spread
             Controls.Add(editor)
             PlaceEditor()
             editor.Focus()
+            ' Typing goes on at the end of the text, in a combo cell as in a text cell.
             If TypeOf editor Is TextBox Then
                 DirectCast(editor, TextBox).SelectionStart = editor.Text.Length
+            ElseIf DirectCast(editor, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then
+                DirectCast(editor, ComboBox).Select(editor.Text.Length, 0)
             End If
         End Sub
 
