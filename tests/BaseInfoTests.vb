@@ -1,6 +1,6 @@
 Imports FarPoint.Win.Spread
 
-' Issue 9: 기초 (patients' agreements, initial unpaid amounts, Excel input, vendors) and 일괄계산.
+' Issue 9: 기초 (patients' agreements, initial unpaid amounts, vendors) and 일괄계산.
 <Collection("program")>
 Public Class BaseInfoTests
     ' A host patient admitted on ibymd (still in hospital), insured from the admission, in room 0101.
@@ -21,12 +21,6 @@ Public Class BaseInfoTests
             Exec("DELETE FROM " & t & " WHERE " & If(t.StartsWith("snbatch"), "snb_itauto", "sinfo_itauto") & " = " & itAuto)
         Next
         Exec("DELETE FROM bohojalist WHERE bo_chart = '" & chart & "'")
-    End Sub
-
-    Private Shared Sub AddVender()
-        Exec("DELETE FROM vender WHERE vender_auto = '0001'")
-        Exec("INSERT INTO vender (vender_auto, vender_nm, vender_nm2, vender_saup, vender_ceo, vender_tel, vender_fax, vender_email, vender_upcode, " &
-             "vender_uptae, vender_upjong, vender_startymd, vender_endymd, vender_address) VALUES ('0001', '한빛간병', '', '', '', '', '', '', '', '', '', '20200101', '99991231', '')")
     End Sub
 
     ' A step taken when the topmost window is a T whose Load has finished (its FormLoadChk is set).
@@ -88,45 +82,6 @@ Public Class BaseInfoTests
         Assert.Equal("김보호", info(0)("sinfo_guardianname"))
         Assert.Equal("010-1111-2222", Sql("SELECT bo_tel FROM bohojalist WHERE bo_chart = '91010001'").Rows(0)(0))
         Assert.Equal("A", Sql("SELECT sbil_type FROM snbaseinfolog WHERE sinfo_itauto = 9101").Rows(0)(0))
-    End Sub
-
-    <Fact>
-    Public Sub ExcelFileOfAgreementsIsSavedAndUnknownChartRefused()
-        Dim ibymd = Format(Today.AddDays(-5), "yyyyMMdd")
-        AddAdmission(9401, "94010001", "정엑셀", ibymd)
-        AddVender()
-        StartTests.AddMember("clerk9", "Care!2345")
-        Dim bad = IO.Path.Combine(IO.Path.GetTempPath(), "wt9_bad.csv"), good = IO.Path.Combine(IO.Path.GetTempPath(), "wt9_good.csv")
-        IO.File.WriteAllLines(bad, {"차트,입원일,마감,수납일,간병비", "99999999," & ibymd & ",1,10,600000"}, Text.Encoding.UTF8)
-        IO.File.WriteAllLines(good, {"차트,입원일,마감,수납일,간병비", "94010001," & ibymd & ",1,10,600000"}, Text.Encoding.UTF8)
-        Assert.True(StartProgram(Login("clerk9", "Care!2345"),
-            Upon(Of frmCareMain)(Sub(f) f.btnExcel.PerformClick()),
-            Loaded(Of frmCareExcelLoad)(
-                Sub(g)
-                    Try
-                        g.cmbVender.SelectedItem = "0001 | 한빛간병"
-                        For Each file In {bad, good}
-                            Raise(g.sprExcel, "DragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {file}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
-                            g.iiRowH.Value = 1
-                            With g.sprField.Sheets(0)
-                                For Each m In {"차트번호|1", "입원일자|2", "마감구분|3", "수납예정일자|4", "간병비약정금액|5"}
-                                    .Cells(.Rows(m.Split("|"c)(0)).Index, 1).Value = m.Split("|"c)(1)
-                                Next
-                            End With
-                            g.btnSave.PerformClick()
-                        Next
-                    Finally
-                        g.Close()
-                    End Try
-                End Sub),
-            Upon(Of frmCareMain)(Sub(f) f.Close())))
-        Assert.Contains(Messages, Function(m) m.Contains("차트번호:99999999는(은) 인적사항이 존재하지 않습니다"))
-        Assert.Contains(Messages, Function(m) m.Contains("환자정보가 저장되었습니다"))
-        Dim rows = Sql("SELECT * FROM snbaseinfo WHERE sinfo_itauto = 9401").Rows
-        Assert.Equal(1, rows.Count)
-        Assert.Equal(600000.0, CDbl(rows(0)("sinfo_carekumak")))
-        Assert.Equal(20000.0, CDbl(rows(0)("sinfo_caredaykumak")))
-        Assert.Equal("0001", rows(0)("sinfo_vender"))
     End Sub
 
     <Fact>

@@ -90,6 +90,7 @@ Public Class ImportTests
         IO.File.WriteAllLines(good, {"차트,입원일,마감,수납일,,,,,,간병비", "M9000002," & Ibymd & ",1,10,,,,,,900000"}, Text.Encoding.UTF8)
         Dim bad = IO.Path.Combine(IO.Path.GetTempPath(), "없는차트.csv")
         IO.File.WriteAllLines(bad, {"차트,입원일,마감,수납일,,,,,,간병비", "M9999999," & Ibymd & ",1,10,,,,,,900000"}, Text.Encoding.UTF8)
+        StartTests.AddMember("clerk9", "Care!2345")
         Dim rows As Integer
         ' Maps the file's columns 1-4 and 10 (typed into the combo cell) to the fields and skips
         ' the heading row.
@@ -104,9 +105,12 @@ Public Class ImportTests
                       End With
                       x.iiRowH.Value = 1
                   End Sub
-        Assert.True(StartProgram(Login("ADMIN", SitePassword),
+        Assert.True(StartProgram(Login("clerk9", "Care!2345"),
             Upon(Of frmCareMain)(Sub(f) f.btnExcel.PerformClick()),
-            Upon(Of frmCareExcelLoad)(Sub(x) x.btnLoad.PerformClick()),
+            Upon(Of frmCareExcelLoad)(Sub(x)
+                                          x.cmbVender.SelectedItem = "0031 | 강남지점"
+                                          x.btnLoad.PerformClick()
+                                      End Sub),
             New UiStep With {.Matches = Function(w) w.GetType().Name = "DialogForm", .Act = Sub(w) AnswerFileDialog(w, good)},
             Upon(Of frmCareExcelLoad)(Sub(x)
                                           rows = x.sprExcel.Sheets(0).RowCount
@@ -130,6 +134,7 @@ Public Class ImportTests
             Assert.Equal("10", .Item("sinfo_snday"))
             Assert.Equal(900000.0, CDbl(.Item("sinfo_carekumak")))
             Assert.Equal(30000.0, CDbl(.Item("sinfo_caredaykumak")))
+            Assert.Equal("0031", .Item("sinfo_vender"))
         End With
     End Sub
 
