@@ -241,6 +241,26 @@ Namespace FarPoint.Win.Spread
             Return total
         End Function
 
+        ' Lines 0 to count - 1 in runs {first, last} whose sizes fit in limit, one line a run at the
+        ' least; {0, -1} when there are none.
+        Private Shared Function SplitBands(count As Integer, size As Func(Of Integer, Single), limit As Single) As List(Of Integer())
+            Dim result As New List(Of Integer())
+            Dim i0 As Integer = 0
+            While i0 < count
+                Dim total As Single = 0
+                Dim i1 As Integer = i0
+                While i1 < count
+                    If total + size(i1) > limit AndAlso i1 > i0 Then Exit While
+                    total += size(i1)
+                    i1 += 1
+                End While
+                result.Add(New Integer() {i0, i1 - 1})
+                i0 = i1
+            End While
+            If result.Count = 0 Then result.Add(New Integer() {0, -1})
+            Return result
+        End Function
+
         Private Sub Paginate(pageW As Single, pageH As Single)
             pages.Clear()
             Dim rhW, chH As Integer
@@ -255,36 +275,8 @@ Namespace FarPoint.Win.Spread
             End If
             Dim bandW As Single = pageW / scale - rhW
             Dim bandH As Single = pageH / scale - chH
-            Dim bands As New List(Of Integer())
-            Dim c0 As Integer = 0
-            While c0 < sheet.ColumnCount
-                Dim w As Single = 0
-                Dim c1 As Integer = c0
-                While c1 < sheet.ColumnCount
-                    Dim cw As Single = If(sheet.ColumnList(c1).Visible, sheet.ColumnList(c1).Width, 0)
-                    If w + cw > bandW AndAlso c1 > c0 Then Exit While
-                    w += cw
-                    c1 += 1
-                End While
-                bands.Add(New Integer() {c0, c1 - 1})
-                c0 = c1
-            End While
-            If bands.Count = 0 Then bands.Add(New Integer() {0, -1})
-            Dim rowBands As New List(Of Integer())
-            Dim r0 As Integer = 0
-            While r0 < sheet.RowCount
-                Dim h As Single = 0
-                Dim r1 As Integer = r0
-                While r1 < sheet.RowCount
-                    Dim rh As Single = If(sheet.RowList(r1).Visible, sheet.RowList(r1).Height, 0)
-                    If h + rh > bandH AndAlso r1 > r0 Then Exit While
-                    h += rh
-                    r1 += 1
-                End While
-                rowBands.Add(New Integer() {r0, r1 - 1})
-                r0 = r1
-            End While
-            If rowBands.Count = 0 Then rowBands.Add(New Integer() {0, -1})
+            Dim bands = SplitBands(sheet.ColumnCount, Function(c) If(sheet.ColumnList(c).Visible, sheet.ColumnList(c).Width, 0), bandW)
+            Dim rowBands = SplitBands(sheet.RowCount, Function(r) If(sheet.RowList(r).Visible, sheet.RowList(r).Height, 0), bandH)
             For Each cb In bands
                 For Each rb In rowBands
                     pages.Add(New Integer() {rb(0), rb(1), cb(0), cb(1)})
