@@ -278,11 +278,7 @@ Public Class ListTests
         Dim cells As New List(Of String)
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
             Upon(Of frmCareMain)(Sub(m)
-                                     m.cmbSection.SelectedIndex = 4
-                                     Dim l = m.sprList.Sheets(0)
-                                     Dim row = Enumerable.Range(0, l.RowCount).First(Function(r) CStr(l.Cells(r, l.Columns("차트번호").Index).Value) = "00000903")
-                                     l.SetActiveCell(row, 0)
-                                     Raise(m.sprList, "CellClick", Click(row))
+                                     MainMenuTests.SelectPatient(m, "00000903")
                                      m.btnPSunap.PerformClick()
                                      Answers.Enqueue(DialogResult.Yes)
                                      m.btnPSunapDel.PerformClick()

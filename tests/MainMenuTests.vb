@@ -44,7 +44,7 @@ Public Class MainMenuTests
     End Sub
 
     ' Chooses "4 입원환자리스트" and clicks the patient's row.
-    Private Shared Sub SelectPatient(f As frmCareMain, chart As String, Optional section As Integer = 4)
+    Friend Shared Sub SelectPatient(f As frmCareMain, chart As String, Optional section As Integer = 4)
         f.cmbSection.SelectedIndex = section
         With f.sprList.ActiveSheet
             Dim row = Enumerable.Range(0, .RowCount).First(Function(r) CStr(.Cells(r, .Columns("차트번호").Index).Value) = chart)
