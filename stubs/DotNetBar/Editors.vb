@@ -116,6 +116,14 @@ Namespace DevComponents.Editors.DateTimeAdv
 
         Public Sub New()
             Value = Nothing
+            ' Mono's picker keeps its drop-down calendar in month_calendar and takes only a day that
+            ' differs from its own; a pick of that day is taken here when the input shows another.
+            Dim calendar = TryCast(GetType(DateTimePicker).GetField("month_calendar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Me), MonthCalendar)
+            If calendar IsNot Nothing Then AddHandler calendar.DateSelected, AddressOf CalendarDateSelected
+        End Sub
+
+        Private Sub CalendarDateSelected(sender As Object, e As DateRangeEventArgs)
+            If MyBase.Value <> _value Then OnValueChanged(EventArgs.Empty)
         End Sub
 
         ''' <summary>

@@ -94,7 +94,18 @@ Namespace cspDrawPrint
             If _g Is Nothing OrElse s = "" Then Exit Sub
             Dim l As Single = PX(Math.Min(x1, x2)), r As Single = PX(Math.Max(x1, x2))
             Dim t As Single = PY(Math.Min(y1, y2)), b As Single = PY(Math.Max(y1, y2))
-            Dim sz As SizeF = _g.MeasureString(s, _font)
+            ' A text wider than its box, whose wrapped lines would not fit the box's height, is drawn
+            ' on one line in the font made just small enough to fit the width.
+            Dim font As Drawing.Font = _font
+            Dim sz As SizeF = _g.MeasureString(s, font)
+            If r - l >= 1 AndAlso sz.Width > r - l AndAlso _g.MeasureString(s, font, CInt(r - l)).Height > b - t Then
+                While sz.Width > r - l AndAlso font.Size > 1
+                    Dim smaller As New Drawing.Font(_font.FontFamily, font.Size * Math.Min((r - l) / sz.Width, 0.98F), _font.Style)
+                    If font IsNot _font Then font.Dispose()
+                    font = smaller
+                    sz = _g.MeasureString(s, font)
+                End While
+            End If
             ' A box lower or narrower than the text grows around its centre.
             If b - t < sz.Height Then
                 Dim m As Single = (t + b) / 2
@@ -112,8 +123,10 @@ Namespace cspDrawPrint
                 End Select
                 sf.LineAlignment = StringAlignment.Center
                 sf.FormatFlags = StringFormatFlags.NoClip
-                _g.DrawString(s, _font, Brushes.Black, New RectangleF(l, t, r - l, b - t), sf)
+                If font IsNot _font Then sf.FormatFlags = sf.FormatFlags Or StringFormatFlags.NoWrap
+                _g.DrawString(s, font, Brushes.Black, New RectangleF(l, t, r - l, b - t), sf)
             End Using
+            If font IsNot _font Then font.Dispose()
         End Sub
 
     End Class

@@ -105,10 +105,22 @@ Namespace cspModComSpread
                 Dim ws = wb.CreateSheet(sn)
                 Dim n As Integer = 0
                 If withHeader Then
+                    ' A header cell covered by another's span is written empty.
+                    Dim covered As New HashSet(Of String)
+                    For h As Integer = 0 To sv.ColumnHeader.RowCount - 1
+                        For c As Integer = 0 To sv.ColumnCount - 1
+                            Dim cell = sv.ColumnHeader.Cells(h, c)
+                            For hh As Integer = h To h + cell.RowSpan - 1
+                                For cc As Integer = c To c + cell.ColumnSpan - 1
+                                    If hh <> h OrElse cc <> c Then covered.Add(hh & "," & cc)
+                                Next
+                            Next
+                        Next
+                    Next
                     For h As Integer = 0 To sv.ColumnHeader.RowCount - 1
                         Dim xr = ws.CreateRow(n)
                         For i As Integer = 0 To cols.Count - 1
-                            xr.CreateCell(i).SetCellValue(sv.ColumnHeader.Cells(h, cols(i)).Text & "")
+                            xr.CreateCell(i).SetCellValue(If(covered.Contains(h & "," & cols(i)), "", sv.ColumnHeader.Cells(h, cols(i)).Text & ""))
                         Next
                         n += 1
                     Next
