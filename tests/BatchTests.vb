@@ -7,19 +7,6 @@ Public Class BatchTests
     Private Shared ReadOnly Ibymd As String = Format(Today.AddMonths(-1), "yyyyMM") & "01"
     Private Shared ReadOnly Ym As String = Format(Today, "yyyyMM")
 
-    ' A patient admitted on the first of last month, in the host tables, with an agreement of
-    ' 1,500,000 care and 100,000 diapers a month closing on the last day. Returns it_auto.
-    Private Shared Function AddPatient(chart As String, name As String) As Long
-        StartDb()
-        For Each t In {"snbaseinfo WHERE sinfo_chart", "snbatch WHERE snb_chart", "snbatchlog WHERE snb_chart"}
-            Exec("DELETE FROM " & t & " = '" & chart & "'")
-        Next
-        Dim itAuto = AddHostPatient(chart, name, Ibymd)
-        Exec("INSERT INTO snbaseinfo (sinfo_itauto, sinfo_chart, sinfo_ibymd, sinfo_ymd, sinfo_kind, sinfo_calday, sinfo_snday, sinfo_carekumak, sinfo_caredaykumak, sinfo_daiperkumak, sinfo_daiperdaykumak, sinfo_etckumak, sinfo_etcdaykumak, sinfo_chamgo) " &
-             "VALUES (" & itAuto & ", '" & chart & "', '" & Ibymd & "', '" & Ibymd & "', '1', '31', '31', 1500000, 50000, 100000, 4000, 0, 0, '')")
-        Return itAuto
-    End Function
-
     Private Shared Function Click(row As Integer, Optional column As Integer = 1, Optional button As MouseButtons = MouseButtons.Left) As CellClickEventArgs
         Return New CellClickEventArgs(Nothing, row, column, 0, 0, button, False, False)
     End Function
@@ -32,7 +19,7 @@ Public Class BatchTests
     ' menu edits it (계산내역수정), shows the patient's history, ticks rows and cancels the bill.
     <Fact>
     Public Sub BatchCalculateListsSavesEditsAndCancels()
-        AddPatient("B9000001", "일괄환자")
+        MainMenuTests.AddPatient("B9000001", "일괄환자")
         Dim listed As String = "", saved As String = "", afterReset As String = "", checks As New List(Of String), yearRows As String = ""
         Dim chartShown As Boolean
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
@@ -134,7 +121,7 @@ Public Class BatchTests
     ' Vendors are offered to part-9 staff (the built-in ADMIN has no vendor part).
     <Fact>
     Public Sub InitialUnpaidAmountsAddedTypedAndSaved()
-        Dim itAuto = AddPatient("B9000002", "초기환자")
+        Dim itAuto = MainMenuTests.AddPatient("B9000002", "초기환자")
         Exec("REPLACE vender SET vender_auto = '0021', vender_nm = '서울지점', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
         StartTests.AddMember("clerk9", "Care!2345")
         Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")

@@ -8,9 +8,9 @@ Public Class MainMenuTests
 
     ' A patient admitted on the first of last month, in the host tables, with an agreement of
     ' 1,500,000 care and 100,000 diapers a month closing on the last day. Returns it_auto.
-    Private Shared Function AddPatient(chart As String, name As String) As Long
+    Friend Shared Function AddPatient(chart As String, name As String) As Long
         StartDb()
-        For Each t In {"snbaseinfo WHERE sinfo_chart", "snbatch WHERE snb_chart", "caresunap WHERE cs_chart", "tongjangcare WHERE tj_chart"}
+        For Each t In {"snbaseinfo WHERE sinfo_chart", "snbatch WHERE snb_chart", "snbatchlog WHERE snb_chart", "caresunap WHERE cs_chart", "tongjangcare WHERE tj_chart"}
             Exec("DELETE FROM " & t & " = '" & chart & "'")
         Next
         Dim itAuto = AddHostPatient(chart, name, Ibymd)
