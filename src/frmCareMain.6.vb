@@ -544,9 +544,9 @@ Partial Public Class frmCareMain
 
         PrintDrawBaseCare(e, 44, 1)
 
-        ' Pages continue while both counters are below the last index of Kind. Both are reset on
+        ' Pages continue while either copy's cursor still points at an item of Kind. Both are reset on
         ' the last page so the next print starts from the first item.
-        If _printRecordCare.Kind.Length - 1 > YoungSuCnt And _printRecordCare.Kind.Length - 1 > YoungSuCnt2 Then
+        If _printRecordCare.Kind.Length - 1 >= YoungSuCnt Or _printRecordCare.Kind.Length - 1 >= YoungSuCnt2 Then
             e.HasMorePages = True
             PageCnt += 1
         Else

@@ -37,15 +37,16 @@ Public Class MainWindowTests
         End If
     End Sub
 
-    ' A bill (care.snbatch) due today under vendor 9999; check "2" is a paid one.
+    ' A bill (care.snbatch) due today, under vendor 9999 unless another is given; check "2" is a paid one.
     Private Shared Sub AddBill(itAuto As Integer, chart As String, name As String, sex As String, age As String, room As String,
-                               fymd As String, lymd As String, care As Double, daiper As Double, check As String)
+                               fymd As String, lymd As String, care As Double, daiper As Double, check As String,
+                               Optional etc As Double = 0, Optional vender As String = "9999")
         Dim rest = If(check = "2", 0, 1)
         Exec("INSERT INTO snbatch (snb_itauto, snb_carecheck, snb_vender, snb_saup, snb_weibgu, snb_chart, snb_yuhyung, snb_jinchal, snb_ymd, snb_ibymd, " &
              "snb_ym, snb_fymd, snb_lymd, snb_suname, snb_sex, snb_age, snb_bscode, snb_jongbl, snb_kind, snb_carekumak, snb_daiperkumak, snb_etckumak, " &
-             "snb_caretotal, snb_carerest, snb_daiperrest, snb_etcrest, snb_carelast) VALUES (" & itAuto & ", '" & check & "', '9999', '1', '1', '" & chart & "', '04', '01', '" &
+             "snb_caretotal, snb_carerest, snb_daiperrest, snb_etcrest, snb_carelast) VALUES (" & itAuto & ", '" & check & "', '" & vender & "', '1', '1', '" & chart & "', '04', '01', '" &
              Today8 & "', '" & Ib8 & "', '" & Left(fymd, 6) & "', '" & fymd & "', '" & lymd & "', '" & name & "', '" & sex & "', '" & age & "', '" & room & "', '1', '1', " &
-             care & ", " & daiper & ", 0, " & (care + daiper) & ", " & care * rest & ", " & daiper * rest & ", 0, '')")
+             care & ", " & daiper & ", " & etc & ", " & (care + daiper + etc) & ", " & care * rest & ", " & daiper * rest & ", " & etc * rest & ", '')")
     End Sub
 
     Private Shared Function Click(row As Integer, Optional column As Integer = 1, Optional button As MouseButtons = MouseButtons.Left,
@@ -191,12 +192,18 @@ Public Class MainWindowTests
         Assert.Equal(50000.0, CDbl(Sql("SELECT cs_intongjang FROM caresunap").Rows(0)(0)))
         Assert.Equal("1,50000,박보호", String.Join(",", Sql("SELECT tj_gubun, tj_inkumak, tj_inname FROM tongjangcare").Rows(0).ItemArray))
         Assert.Equal("300000,0", String.Join(",", Sql("SELECT snb_carerest, snb_daiperrest FROM snbatch WHERE snb_fymd = '" & Ib8 & "' AND snb_chart = '00009001'").Rows(0).ItemArray))
+        ' The receipt prints whole: its last line, the hospital's name, lies on the landscape page.
+        Assert.Contains("테스트요양병원", PrintedReceipt(before))
+    End Sub
+
+    ' The text of the receipt printed to ~/PDF (cups-pdf) after the folder held `before` files.
+    Private Shared Function PrintedReceipt(before As Integer) As String
+        Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim clock = Stopwatch.StartNew()
         While clock.Elapsed.TotalSeconds < 20 AndAlso If(IO.Directory.Exists(pdfDir), IO.Directory.GetFiles(pdfDir).Length, 0) <= before
             Threading.Thread.Sleep(250)
         End While
         Assert.True(IO.Directory.GetFiles(pdfDir).Length > before, "no receipt printed")
-        ' The receipt prints whole: its last line, the hospital's name, lies on the landscape page.
         Dim receipt = New IO.DirectoryInfo(pdfDir).GetFiles().OrderBy(Function(p) p.LastWriteTime).Last().FullName
         Dim printed As String = ""
         While clock.Elapsed.TotalSeconds < 30 AndAlso Not printed.Contains("영수증")
@@ -204,7 +211,42 @@ Public Class MainWindowTests
             printed = Process.Start(New ProcessStartInfo("pdftotext", "-q """ & receipt & """ -") With {
                 .UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}).StandardOutput.ReadToEnd()
         End While
-        Assert.Contains("테스트요양병원", printed)
+        Return printed
+    End Function
+
+    ' Receipt type 2 (프로그램 설정 2번) lists 8 items a page: one 수납 of three bills that each owe
+    ' 간병비, 위생소모품 and 기타 prints the ninth item, the last bill's 기타, on a second page.
+    <Fact>
+    Public Sub NineItemReceiptPrintsTheNinthOnASecondPage()
+        Seed()
+        Exec("DELETE FROM snbatch WHERE snb_chart = '00009001'")
+        Exec("INSERT INTO vender (vender_auto, vender_nm, vender_endymd, vender_dc) VALUES ('0001', '행복간병', '99991231', '0')")
+        For m = 3 To 1 Step -1
+            AddBill(9001, "00009001", "박순자", "F", "85", "030102001", Format(Now.AddDays(-10 * m - 9), "yyyyMMdd"), Format(Now.AddDays(-10 * m), "yyyyMMdd"), 500000, 50000, "0", 30000, "0001")
+        Next
+        Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before = If(IO.Directory.Exists(pdfDir), IO.Directory.GetFiles(pdfDir).Length, 0)
+        StartTests.AddMember("clerk9", "Care!2345")
+        Dim kept = New galriVan.My.MySettings().YoungSuSet
+        Dim setting As New galriVan.My.MySettings With {.YoungSuSet = "2"}
+        setting.Save()
+        Try
+            Assert.True(StartProgram(Login("clerk9", "Care!2345"),
+                Upon(Of frmCareMain)(Sub(f)
+                                         PickPatient(f)
+                                         f.txtCareKumak0.Text = "1,500,000" : Leave(f.txtCareKumak0)
+                                         f.txtDaiperKumak0.Text = "150,000" : Leave(f.txtDaiperKumak0)
+                                         f.txtEtcKumak0.Text = "90,000" : Leave(f.txtEtcKumak0)
+                                         f.btnSunapPrt.PerformClick()
+                                         f.Close()
+                                     End Sub)))
+        Finally
+            Dim back As New galriVan.My.MySettings With {.YoungSuSet = kept}
+            back.Save()
+        End Try
+        Assert.Equal(1740000.0, CDbl(Sql("SELECT cs_inkumak FROM caresunap").Rows(0)(0)))
+        Dim pages = PrintedReceipt(before).Split(ChrW(12))
+        Assert.Contains("기타", pages(1))
     End Sub
 
     ' Job 4: 선납금추가 (cash and card), the 선납금액 box and its list, then 선납금환불.
