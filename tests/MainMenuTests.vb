@@ -255,8 +255,10 @@ Public Class MainMenuTests
                                            .Act = Sub(w) AnswerFileDialog(w, doc)}
         StartDb()
         Exec("UPDATE conversion SET cv_dc = '0'")
+        ' Settings load on first read, so the values are read before the program saves new ones.
         Dim before As New galriVan.My.MySettings
-        Dim saved As galriVan.My.MySettings
+        Dim keptSet = before.YoungSuSet, keptLogo = before.YoungLogoSet
+        Dim savedSet As String = "", savedLogo As Boolean
         Try
             Assert.True(StartProgram(Login("ADMIN", SitePassword),
                 Upon(Of frmCareMain)(Sub(f) f.btnPgSet.PerformClick()),
@@ -279,15 +281,16 @@ Public Class MainMenuTests
                                         End Sub},
                 Upon(Of frmCareMain)(Sub(f) f.Close())))
             ' A new settings object reads what was saved to disk.
-            saved = New galriVan.My.MySettings
+            Dim saved As New galriVan.My.MySettings
+            savedSet = saved.YoungSuSet : savedLogo = saved.YoungLogoSet
         Finally
             Exec("UPDATE conversion SET cv_dc = '0'")
             ' The saved settings are shared with other runs of the program: put them back.
-            Dim back As New galriVan.My.MySettings With {.YoungSuSet = before.YoungSuSet, .YoungLogoSet = before.YoungLogoSet}
+            Dim back As New galriVan.My.MySettings With {.YoungSuSet = keptSet, .YoungLogoSet = keptLogo}
             back.Save()
         End Try
-        Assert.Equal("2", saved.YoungSuSet)
-        Assert.True(saved.YoungLogoSet)
+        Assert.Equal("2", savedSet)
+        Assert.True(savedLogo)
         Assert.Contains(Messages, Function(m) m.Contains("변환 작업이 완료되었습니다"))
         Assert.True(IO.File.Exists(IO.Path.Combine(folder, "입원약정서.txt")))
         Assert.Equal({"입원약정서.txt"}, listed)
