@@ -124,8 +124,7 @@ Public Class BatchTests
         Dim itAuto = MainMenuTests.AddPatient("B9000002", "초기환자")
         Exec("REPLACE vender SET vender_auto = '0021', vender_nm = '서울지점', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
         StartTests.AddMember("clerk9", "Care!2345")
-        Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim before = If(IO.Directory.Exists(pdfDir), IO.Directory.GetFiles(pdfDir).Length, 0)
+        Dim before = PdfCount()
         Dim added As String = "", saved As String = "", excel As Boolean
         Assert.True(StartProgram(Login("clerk9", "Care!2345"),
             Upon(Of frmCareMain)(Sub(f) f.btnInitial.PerformClick()),
@@ -166,10 +165,6 @@ Public Class BatchTests
         End With
         Assert.Contains("출력하시겠습니까?", Messages)
         Assert.True(excel)
-        Dim clock = Stopwatch.StartNew()
-        While clock.Elapsed.TotalSeconds < 20 AndAlso If(IO.Directory.Exists(pdfDir), IO.Directory.GetFiles(pdfDir).Length, 0) <= before
-            Threading.Thread.Sleep(250)
-        End While
-        Assert.True(IO.Directory.GetFiles(pdfDir).Length > before, "nothing printed")
+        WaitForPdf(before)
     End Sub
 End Class

@@ -81,6 +81,23 @@ Public Module Harness
         Return itAuto
     End Function
 
+    ' Printing lands in ~/PDF through cups-pdf: the files there now, and the newest file once
+    ' there are more than before (waiting up to `seconds`).
+    Private ReadOnly PdfDir As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+
+    Public Function PdfCount() As Integer
+        Return If(IO.Directory.Exists(PdfDir), IO.Directory.GetFiles(PdfDir).Length, 0)
+    End Function
+
+    Public Function WaitForPdf(before As Integer, Optional seconds As Integer = 20) As String
+        Dim clock = Stopwatch.StartNew()
+        While clock.Elapsed.TotalSeconds < seconds AndAlso PdfCount() <= before
+            Threading.Thread.Sleep(250)
+        End While
+        Assert.True(PdfCount() > before, "nothing printed")
+        Return New IO.DirectoryInfo(PdfDir).GetFiles().OrderBy(Function(p) p.LastWriteTime).Last().FullName
+    End Function
+
     ' Mono's file dialogs are forms of their own: type the file's full path in the name box and
     ' press Open or Save.
     Public Sub AnswerFileDialog(w As Form, path As String)

@@ -120,8 +120,7 @@ Public Class MainMenuTests
         Dim deposits, listRows As Integer, depositNow As String = ""
         Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "환자내역.xlsx")
         IO.File.Delete(xlsx)
-        Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim pdfs = If(IO.Directory.Exists(pdfDir), IO.Directory.GetFiles(pdfDir).Length, 0)
+        Dim pdfs = PdfCount()
         Answers.Enqueue(DialogResult.Yes)
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
             Upon(Of frmCareMain)(Sub(f)
@@ -194,11 +193,7 @@ Public Class MainMenuTests
         Assert.Equal("300,000", depositNow)
         Assert.True(IO.File.Exists(xlsx))
         Assert.DoesNotContain(Messages, Function(m) m.Contains("Print"))
-        For i = 1 To 40
-            If IO.Directory.Exists(pdfDir) AndAlso IO.Directory.GetFiles(pdfDir).Length > pdfs Then Exit For
-            Threading.Thread.Sleep(250)
-        Next
-        Assert.True(IO.Directory.GetFiles(pdfDir).Length > pdfs)
+        WaitForPdf(pdfs, 10)
     End Sub
 
     <Fact>

@@ -161,8 +161,7 @@ Public Class MainWindowTests
     Public Sub PerBillPaymentByTransferPrintsReceipt()
         Seed()
         Exec("INSERT INTO br (br_code, br_myung, br_username, br_toyak) VALUES ('0000001', '국민은행', '요양원', '123-456-789')")
-        Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim before = If(IO.Directory.Exists(pdfDir), IO.Directory.GetFiles(pdfDir).Length, 0)
+        Dim before = PdfCount()
         Dim printDialog As String = ""
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
             Upon(Of frmCareMain)(Sub(f)
@@ -198,13 +197,8 @@ Public Class MainWindowTests
 
     ' The text of the receipt printed to ~/PDF (cups-pdf) after the folder held `before` files.
     Private Shared Function PrintedReceipt(before As Integer) As String
-        Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim clock = Stopwatch.StartNew()
-        While clock.Elapsed.TotalSeconds < 20 AndAlso If(IO.Directory.Exists(pdfDir), IO.Directory.GetFiles(pdfDir).Length, 0) <= before
-            Threading.Thread.Sleep(250)
-        End While
-        Assert.True(IO.Directory.GetFiles(pdfDir).Length > before, "no receipt printed")
-        Dim receipt = New IO.DirectoryInfo(pdfDir).GetFiles().OrderBy(Function(p) p.LastWriteTime).Last().FullName
+        Dim receipt = WaitForPdf(before)
         Dim printed As String = ""
         While clock.Elapsed.TotalSeconds < 30 AndAlso Not printed.Contains("영수증")
             Threading.Thread.Sleep(250)
@@ -224,8 +218,7 @@ Public Class MainWindowTests
         For m = 3 To 1 Step -1
             AddBill(9001, "00009001", "박순자", "F", "85", "030102001", Format(Now.AddDays(-10 * m - 9), "yyyyMMdd"), Format(Now.AddDays(-10 * m), "yyyyMMdd"), 500000, 50000, "0", 30000, "0001")
         Next
-        Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim before = If(IO.Directory.Exists(pdfDir), IO.Directory.GetFiles(pdfDir).Length, 0)
+        Dim before = PdfCount()
         StartTests.AddMember("clerk9", "Care!2345")
         Dim kept = New galriVan.My.MySettings().YoungSuSet
         Dim setting As New galriVan.My.MySettings With {.YoungSuSet = "2"}
