@@ -17,17 +17,18 @@ Public Class clsCareConnection
         Dim dbNmEsc As String = MySqlHelper.EscapeString(If(DbName, ""))
         Dim tbNmEsc As String = MySqlHelper.EscapeString(If(TbName, ""))
         Dim qry As String
-        qry = " SELECT * FROM ( "
+        qry = " SELECT 필드명, 타입, 인덱스명 FROM ( "
         ' FieldExist, IndexExist, FieldTypeExist and PrimaryKeyExist filter on these aliases.
         ' Column rows carry an empty index name, and index rows an empty type. An indexed column
         ' therefore appears more than once.
-        qry += " SELECT COLUMN_NAME 필드명, COLUMN_TYPE 타입, '' AS 인덱스명 "
+        qry += " SELECT COLUMN_NAME 필드명, COLUMN_TYPE 타입, '' AS 인덱스명, ORDINAL_POSITION AS 순번 "
         qry += " FROM INFORMATION_SCHEMA.COLUMNS "
         qry += " WHERE TABLE_SCHEMA = '" & dbNmEsc & "' AND TABLE_NAME = '" & tbNmEsc & "' "
         qry += " UNION ALL "
-        qry += " SELECT COLUMN_NAME, '', IFNULL(INDEX_NAME, '') "
+        qry += " SELECT COLUMN_NAME, '', IFNULL(INDEX_NAME, ''), SEQ_IN_INDEX "
         qry += " FROM INFORMATION_SCHEMA.STATISTICS "
         qry += " WHERE TABLE_SCHEMA = '" & dbNmEsc & "' AND TABLE_NAME = '" & tbNmEsc & "') SchemaInfo "
+        qry += " ORDER BY 인덱스명, 순번 "
 
         Return DB_SELECT(MyCon, qry, DbName)
     End Function
