@@ -437,6 +437,8 @@ Public Class frmCareBatchInitial
                         Exit Sub
                     End If
 
+                    snbR.Ym = Strings.Left(snbR.Lymd, 6)
+                    snbR.Ilsu = DateDiff("d", Format(Val(snbR.Fymd), "0000-00-00"), Format(Val(snbR.Lymd), "0000-00-00")) + 1
                     Call snbTableAdd(snbR)
                 End If
             Next
@@ -499,23 +501,23 @@ Public Class frmCareBatchInitial
                 Return snbR
             End If
 
-            ' careCheck is decided from the remaining amount as loaded, before the rest fields are
-            ' reset below.
+            ' careCheck is decided from the entered amounts that the rest fields are reset to
+            ' below.
             Select Case Trim(snbR.careCheck)
 
                 Case "1"
-                    If snbR.careRest = 0 Then
+                    If snbR.careKumak + snbR.daiperKumak + snbR.etcKumak = 0 Then
                         snbR.careCheck = "2"
                     End If
 
                 Case "2"
-                    If snbR.careRest <> 0 Then
+                    If snbR.careKumak + snbR.daiperKumak + snbR.etcKumak <> 0 Then
                         snbR.careCheck = "1"
 
                     End If
 
                 Case Else
-                    If snbR.careRest = 0 Then
+                    If snbR.careKumak + snbR.daiperKumak + snbR.etcKumak = 0 Then
                         snbR.careCheck = "2"
                     End If
 
@@ -552,6 +554,8 @@ Public Class frmCareBatchInitial
             SqlStr += " snb_ymd = '" & SqlEsc(snbR.Ymd) & "', "
             SqlStr += " snb_fymd = '" & SqlEsc(snbR.Fymd) & "', "
             SqlStr += " snb_lymd = '" & SqlEsc(snbR.Lymd) & "', "
+            SqlStr += " snb_ym = '" & SqlEsc(snbR.Ym) & "', "
+            SqlStr += " snb_ilsu = '" & snbR.Ilsu & "', "
             SqlStr += " snb_carekumak = " & snbR.careKumak & ", "
             SqlStr += " snb_daiperkumak = " & snbR.daiperKumak & ", "
             SqlStr += " snb_etckumak = " & snbR.etcKumak & ", "
@@ -855,12 +859,11 @@ Public Class frmCareBatchInitial
             Dim snbR As snbRecord = CType(.Cells(e.Row, 0).Tag, snbRecord)
 
             ' Only rows still marked 미등록 (9999) get a new vendor code. The vendor name is
-            ' refreshed on every edit.
+            ' refreshed together with the code.
             If snbR.Vender = "9999" Then
                 .Cells(e.Row, .Columns("거래처").Index).Value = reVender
+                .Cells(e.Row, .Columns("거래처명").Index).Value = SelectVenNM(reVender)
             End If
-
-            .Cells(e.Row, .Columns("거래처명").Index).Value = SelectVenNM(reVender)
 
         End With
 
@@ -874,11 +877,20 @@ Public Class frmCareBatchInitial
     End Sub
 
     ''' <summary>
-    ''' The vendor list is rebuilt each time the combo gets focus, which resets the selection and
-    ''' reloads the right grid.
+    ''' The vendor list is rebuilt each time the combo gets focus. The previous selection is kept
+    ''' when it is still listed, and the right grid is reloaded only when the selection changes.
     ''' </summary>
     Private Sub cmbVender_Enter(sender As Object, e As EventArgs) Handles cmbVender.Enter
+        Dim PrevText As String = cmbVender.Text
+        RemoveHandler cmbVender.SelectedIndexChanged, AddressOf cmbVender_SelectedIndexChanged
         Call LoadVenCombo()
+        If cmbVender.Items.Contains(PrevText) Then
+            cmbVender.SelectedItem = PrevText
+        End If
+        AddHandler cmbVender.SelectedIndexChanged, AddressOf cmbVender_SelectedIndexChanged
+        If cmbVender.Text <> PrevText Then
+            Call initialList()
+        End If
     End Sub
 
 End Class
