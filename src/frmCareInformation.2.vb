@@ -49,7 +49,8 @@ Partial Public Class frmCareInformation
         modCommon.USERNAME = pUsrR.ID
         If Rights.Etc1 = "F" Then
             btnSave.Enabled = False
-        ElseIf Rights.Etc2 = "F" Then
+        End If
+        If Rights.Etc2 = "F" Then
             btnDelete.Enabled = False
         End If
         listLoad()
