@@ -114,7 +114,7 @@ Public Class frmCareLogin
         uPwd = Trim(txtPassword.Text)
 
         ' @SUPER 인경우의 경우 Master 로그인 조건 체크
-        If UCase(uId) = "@SUPER" And UCase(uPwd) = ("MASTER_KEY_PLACEHOLDER" & Format(Today, "yyyyMMdd")) Then
+        If UCase(uId) = "@SUPER" AndAlso Passwd_Confirm(uId, uPwd) Then
             LoginSucceeded = True
             tUsR.ID = uId.ToUpper
 
@@ -137,7 +137,7 @@ Public Class frmCareLogin
             Exit Sub
         End If
         ' Administrator 인경우의 경우 운영자 로그인 조건 체크
-        If UCase(uId) = "ADMINISTRATOR" And UCase(uPwd) = ("ADMIN_PASSWORD_PLACEHOLDER") Then
+        If UCase(uId) = "ADMINISTRATOR" AndAlso Passwd_Confirm(uId, uPwd) Then
             LoginSucceeded = True
             tUsR.ID = uId.ToUpper
 
@@ -216,8 +216,9 @@ Public Class frmCareLogin
                 txtPassword.Text = ""
                 txtPassword.Focus()
                 LoginSucceeded = False
-                tUsR.ID = ""
+                tUsR.ID = uId
                 LoginLogTableInsert(tUsR, PRONAME, "1")
+                tUsR.ID = ""
                 Exit Sub
             End If
         End If
