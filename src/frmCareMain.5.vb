@@ -172,10 +172,10 @@ Partial Public Class frmCareMain
             Sn.TongKumak = 0
             If IsNumeric(txtBankKumak.Text) Then
                 Sn.TongKumak = tVal(txtBankKumak.Text)
-                If Sn.TongKumak = 0 Then
-                    Msg("통장수납 입금금액을 입력하세요.!!", MessageBoxButtons.OK, 1, "")
-                    Return False
-                End If
+            End If
+            If Sn.TongKumak = 0 Then
+                Msg("통장수납 입금금액을 입력하세요.!!", MessageBoxButtons.OK, 1, "")
+                Return False
             End If
         End If
         R = 0
@@ -207,6 +207,7 @@ Partial Public Class frmCareMain
                         If Not spreadToSnblCare(i, snbl(R), Snb, Snymd, AvAilable, DcUSe) Then
                             R -= 1
                             ReDim Preserve snbl(R)
+                            Continue For
                         End If
                         RCnt += 1
                         If snbl(R).careCashKumak + snbl(R).careCardKumak > 0 Then
