@@ -71,7 +71,7 @@ Partial Class frmCarePassChange
         Me.txtRePassword.Border.Class = "TextBoxBorder"
         Me.txtRePassword.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
         Me.txtRePassword.Location = New System.Drawing.Point(131, 64)
-        Me.txtRePassword.Multiline = True
+        Me.txtRePassword.Multiline = False
         Me.txtRePassword.Name = "txtRePassword"
         Me.txtRePassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtRePassword.PreventEnterBeep = True
@@ -84,7 +84,7 @@ Partial Class frmCarePassChange
         Me.txtNewPassword.Border.Class = "TextBoxBorder"
         Me.txtNewPassword.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
         Me.txtNewPassword.Location = New System.Drawing.Point(131, 35)
-        Me.txtNewPassword.Multiline = True
+        Me.txtNewPassword.Multiline = False
         Me.txtNewPassword.Name = "txtNewPassword"
         Me.txtNewPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtNewPassword.PreventEnterBeep = True
@@ -97,7 +97,7 @@ Partial Class frmCarePassChange
         Me.txtOldPassword.Border.Class = "TextBoxBorder"
         Me.txtOldPassword.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
         Me.txtOldPassword.Location = New System.Drawing.Point(131, 6)
-        Me.txtOldPassword.Multiline = True
+        Me.txtOldPassword.Multiline = False
         Me.txtOldPassword.Name = "txtOldPassword"
         Me.txtOldPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtOldPassword.PreventEnterBeep = True
