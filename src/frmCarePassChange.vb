@@ -97,12 +97,16 @@ Public Class frmCarePassChange
             msg("새로운 비밀번호가 입력되지 않았습니다.")
             Exit Sub
         End If
+        If passwordValidate(newPass) = False Then
+            msg("비밀번호는 8자 이상이며, 10자 미만은 영문, 숫자, 특수문자 3가지 이상, 10자 이상은 2가지 이상 혼합해야 합니다.")
+            Exit Sub
+        End If
         Dim rePass As String = Trim(txtRePassword.Text)  ' 신규 비밀번호 confirm
         If Trim(rePass) = "" Then
             msg("비밀번호 확인이 입력되지 않았습니다.")
             Exit Sub
         End If
-        If UCase(newPass) <> UCase(rePass) Then
+        If newPass <> rePass Then
             msg("새로운 비밀번호와 비밀번호확인이 서로 다릅니다. 다시 입력해주세요.")
             Exit Sub
         End If
