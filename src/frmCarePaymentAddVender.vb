@@ -107,8 +107,8 @@ Public Class frmCarePaymentAddVender
         strSql &= " AND ( it_gubun <> '2' OR  " &
                     " ( it_gubun = '2' AND it_teymd >= '" & isYmd & "' ) ) "
 
-        ' This compare is strict, so a segment that ends exactly on the chosen day is not listed.
-        strSql &= " AND sinfo_lastymd > '" & isYmd & "' "
+        ' This compare is inclusive, so a segment that ends exactly on the chosen day is listed.
+        strSql &= " AND sinfo_lastymd >= '" & isYmd & "' "
 
         '전체가 아니면 조건 다르게
         If Not (sType = "" Or sType = "0000") Then
@@ -526,11 +526,15 @@ Public Class frmCarePaymentAddVender
     End Sub
 
     ''' <summary>
-    ''' The list is rebuilt every time either combo gets focus, which resets the selection to the
-    ''' user's vendor or the first item.
+    ''' The list is rebuilt every time either combo gets focus. A selection that is still in the
+    ''' rebuilt list is kept.
     ''' </summary>
     Private Sub cmbVender_Enter(sender As Object, e As EventArgs) Handles cmbVender.Enter, cmbVenderSearch.Enter
+        Dim venSel As Object = cmbVender.SelectedItem
+        Dim searchSel As Object = cmbVenderSearch.SelectedItem
         LoadVenCombo()
+        If venSel IsNot Nothing AndAlso cmbVender.Items.Contains(venSel) Then cmbVender.SelectedItem = venSel
+        If searchSel IsNot Nothing AndAlso cmbVenderSearch.Items.Contains(searchSel) Then cmbVenderSearch.SelectedItem = searchSel
     End Sub
     Private Sub sprList_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprList.CellDoubleClick
         If FormLoadChk = False Then Return
