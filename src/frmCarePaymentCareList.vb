@@ -54,6 +54,7 @@ Public Class frmCarePaymentCareList
                 sprList.Sheets(0).RowCount = 0
                 Exit Sub
             Case btnSearch.Name
+                If bar.Visible Then Exit Sub
                 ListLoad()
                 Exit Sub
             Case btnPrint.Name
