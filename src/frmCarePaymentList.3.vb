@@ -80,6 +80,8 @@ Partial Public Class frmCarePaymentList
             snblCareRestKumakSeek(snbR.Auto, Eymd, snbR.careKumak, snbR.daiperKumak, snbR.etcKumak, careRest, daiperRest, etcRest)
         Next
 
+        restKumak = careRest + daiperRest + etcRest
+
         dt = Nothing : Return restKumak
     End Function
 
