@@ -58,8 +58,8 @@ Public Class frmCareUser
     ''' </summary>
     Private NewID As Boolean = True
     ''' <summary>
-    ''' LogSave writes whatever this holds. It is set only when usrReadFromID finds a record, so it
-    ''' holds the last account read, not the values just saved.
+    ''' LogSave writes whatever this holds. It is set when usrReadFromID finds a record and by
+    ''' UserSave before logging, so it holds the last account read or saved.
     ''' </summary>
     Private LogUsr As clsVarSetup.userRecord = Nothing
     Private MusR As clsVarSetup.userRecord
@@ -320,7 +320,13 @@ Public Class frmCareUser
             ' must match the form CallVenCode used for the item to be selected.
             Dim mySQL As String = " SELECT vender_auto, vender_nm FROM vender WHERE vender_auto = '" & Format(Val(userInfo.Bu), "0000") & "' "
             Dim tmpTable As DataTable = modCommon.My_SELECT(myCon, mySQL, "care")
-            Dim vn As String = Trim(tmpTable.Rows(0)("vender_auto") & "") & " | " & Trim(tmpTable.Rows(0)("vender_nm") & "")
+            Dim vn As String
+            If tmpTable.Rows.Count > 0 Then
+                vn = Trim(tmpTable.Rows(0)("vender_auto") & "") & " | " & Trim(tmpTable.Rows(0)("vender_nm") & "")
+            Else
+                vn = Format(Val(userInfo.Bu), "0000") & " | "
+            End If
+            If Not Me.cmbVender.Items.Contains(vn) Then Me.cmbVender.Items.Add(vn)
             Me.cmbVender.SelectedItem = vn
         Else
             Me.cmbVender.SelectedItem = "0000 | 전체"
@@ -588,6 +594,7 @@ Public Class frmCareUser
         End If
         ' The log row is written only after the member statement has run.
         Call My_EXECUTE(myCon, userIN, "care")
+        LogUsr = userR
         If NewID = True Then
             Call LogSave("A")
             Call Popup("회원가입이 완료되었습니다.", Me, 2000)
@@ -681,10 +688,9 @@ Public Class frmCareUser
 
     Private Sub CallVenCode()
         Dim mySQL As String
-        ' Today is turned into text by the current culture, so the filter only gets eight digits
-        ' when the short date format is yyyy-MM-dd. Only vendors still open today and with
-        ' vender_dc = '0' are loaded.
-        mySQL = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Microsoft.VisualBasic.Replace(Today, "-", "") & "' AND vender_dc = '0' "
+        ' Today is formatted as yyyyMMdd, so the filter always gets eight digits. Only vendors
+        ' still open today and with vender_dc = '0' are loaded.
+        mySQL = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Format(Today, "yyyyMMdd") & "' AND vender_dc = '0' "
         Dim tmpTable As DataTable = modCommon.My_SELECT(myCon, mySQL, "care")
         ' With no open vendors the list holds only "0000 | 전체".
         If tmpTable.Rows.Count = 0 Then Return
