@@ -737,10 +737,15 @@ Module modCareList
             snbR.Etc3 = Trim(valStr("snb_etc3") & "")
             snbR.Etc4 = Trim(valStr("snb_etc4") & "")
             snbR.Etc5 = Trim(valStr("snb_etc5") & "")
+            snbR.Etc6 = Trim(valStr("snb_etc6") & "")
+            snbR.Etc7 = Trim(valStr("snb_etc7") & "")
+            snbR.Etc8 = Trim(valStr("snb_etc8") & "")
+            snbR.Etc9 = Trim(valStr("snb_etc9") & "")
+            snbR.Etc10 = Trim(valStr("snb_etc10") & "")
             snbR.Vender = Trim(valStr("snb_vender") & "")
         End With
-        ' Etc6 to Etc10 are not read here, so a record loaded by this function and saved again
-        ' through snbTableAdd stores them as empty.
+        ' Etc6 to Etc10 are read here as well, so a record loaded by this function and saved again
+        ' through snbTableAdd keeps them.
         Return snbR
 
     End Function
@@ -800,7 +805,7 @@ Module modCareList
                 If MinValue < 0 Then
                     If Left(sender.Text, 1) = "-" Then
                         sender.Text = Mid(sender.Text, 2)
-                        sender.SelectionStart = sIndex - 1
+                        sender.SelectionStart = Math.Max(sIndex - 1, 0)
                     Else
                         Dim tVal As String = e.KeyChar & sender.Text
                         ' Empty or non-numeric text takes the minus without a range check, so a
@@ -1617,9 +1622,9 @@ Module modCareList
         PrintInfo.SmartPrintPagesTall = 1000
         '=================================================================================================
 
-        With FpSpread.ActiveSheet
-            ' Shrink-to-fit is applied to the active sheet, which is the printed one only when
-            ' nSheet is active. The change stays on the cells after printing, and an existing text
+        With FpSpread.Sheets(nSheet)
+            ' Shrink-to-fit is applied to the printed sheet.
+            ' The change stays on the cells after printing, and an existing text
             ' cell type may be shared with other cells.
             For Row As Integer = 0 To .RowCount - 1
                 For Col As Integer = 0 To .ColumnCount - 1
