@@ -156,7 +156,7 @@ Module modCareLogin
     Friend Function passwordChange(uID As String, uPass As String) As Boolean
 
         With New frmCarePassChange
-            If FormActing("frmCarePassChange") Then .Dispose()
+            If FormActing("frmCarePassChange") Then Application.OpenForms("frmCarePassChange").Dispose()
             .uID = uID : .uPass = uPass
             .uChange = False
             .uInit = False
@@ -280,7 +280,7 @@ Module modCareLogin
         Else
             Vender = Trim(rs.Rows(0).Item("user_bu") & "")
 
-            If Trim(rs.Rows(0).Item("user_jungji") & "") < Replace(Today, "-", "") Then
+            If Trim(rs.Rows(0).Item("user_jungji") & "") < Format(Today, "yyyyMMdd") Then
                 IsUserActive = False
             Else
                 IsUserActive = True
@@ -307,7 +307,7 @@ Module modCareLogin
             ChkJungjiVender = False
         Else
 
-            If Trim(rs.Rows(0).Item("vender_endymd") & "") < Replace(Today, "-", "") Then
+            If Trim(rs.Rows(0).Item("vender_endymd") & "") < Format(Today, "yyyyMMdd") Then
                 ChkJungjiVender = False
             Else
                 ChkJungjiVender = True
