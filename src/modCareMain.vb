@@ -89,15 +89,18 @@ Module modCareMain
         Dim RetryCK As Boolean = False
 Retry:
         If NowVer >= "1.0.0.0" Then
-            tSql = " SELECT ef_file, ef_lastwritetime FROM eclickfiles "
+            tSql = " SELECT ef_file, ef_lastwritetime, ef_fileversion FROM eclickfiles "
             tSql += " WHERE ef_filename = 'EvraVo.exe' "
             tSql += " AND ef_path = '' "
-            tSql += " AND ef_fileversion > '" & NowVer & "' "
             MyTable = My_SELECT(svCon, tSql, "cpm")
-            If MyTable.Rows.Count > 0 Then
-                ServerFilebyte = CType(MyTable.Rows(0).Item("ef_file"), Byte())
-                DatePart = CDate(MyTable.Rows(0).Item("ef_lastwritetime"))
-            End If
+            For Each row As DataRow In MyTable.Rows
+                ServerVer = Trim(row.Item("ef_fileversion") & "")
+                If VersionNewer(ServerVer, NowVer) Then
+                    ServerFilebyte = CType(row.Item("ef_file"), Byte())
+                    DatePart = CDate(row.Item("ef_lastwritetime"))
+                    Exit For
+                End If
+            Next
             MyTable.Dispose()
             MyTable = Nothing
         End If
@@ -123,8 +126,15 @@ Retry:
                 RetryCK = True
                 GoTo Retry
             End If
+            Return False
         End Try
         Return True
+    End Function
+    Private Function VersionNewer(ServerVer As String, NowVer As String) As Boolean
+        Dim sv As Version = Nothing
+        Dim nv As Version = Nothing
+        If Version.TryParse(ServerVer, sv) AndAlso Version.TryParse(NowVer, nv) Then Return sv > nv
+        Return String.CompareOrdinal(ServerVer, NowVer) > 0
     End Function
     Private Sub DBCloseServer()
         If svCon IsNot Nothing Then
