@@ -140,9 +140,8 @@ Module modCareTranse
             ' WSREC.Setup199 being "Y". Otherwise guardian data comes only from the patient
             ' records below.
             If Left(WSREC.Setup199, 1) = "Y" Then
-                ' Any failure while reading or inserting from snbaseinfo is caught and dropped
-                ' here. The fill from the patient records below still runs, and it then covers
-                ' every chart that has guardian names.
+                ' Any failure while reading or inserting from snbaseinfo removes the guardian
+                ' table again and ends the fill, so the next start creates and fills it anew.
                 Try
                     strSQL = " SELECT sinfo_chart, sinfo_guardianname, sinfo_guardiantel, sinfo_guardianname2, sinfo_guardiantel2 "
                     strSQL += " FROM snbaseinfo "
@@ -173,6 +172,8 @@ Module modCareTranse
                     ' to the Catch.
                     dt.Dispose()
                 Catch ex As Exception
+                    My_EXECUTE(myCon, " DROP TABLE IF EXISTS `bohojalist` ", "care")
+                    Exit Sub
                 End Try
             End If
 
