@@ -349,8 +349,8 @@ Public Class frmCareAddVender
             .Upjong = Trim(txtUpjong.Text)
             ' ListLoad and VenderLead read this column back through Val and the 0000-00-00 mask,
             ' so it is expected to hold eight digits, e.g. 2019-11-01 becomes 20191101.
-            .StartDate = Replace(Trim(StartDatePicker.Value), "-", "")
-            .EndDate = Replace(Trim(EndDatePicker.Value), "-", "")
+            .StartDate = Format(StartDatePicker.Value, "yyyyMMdd")
+            .EndDate = Format(EndDatePicker.Value, "yyyyMMdd")
             .Address = Trim(txtAddress.Text)
 
         End With

@@ -791,7 +791,7 @@ Public Class frmCareBatchCalculate
         cmbVender.Items.Clear()
         If mUsrR.Part = "9" Then cmbVender.Items.Add("0000 | 전체")
         cmbVender.Items.Add("9999 | 미등록")
-        Query = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Replace(Today(), "-", "") & "' AND vender_dc = '0' "
+        Query = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Format(Today, "yyyyMMdd") & "' AND vender_dc = '0' "
         If mUsrR.Part <> "9" Then Query &= " AND vender_auto = '" & mUsrR.Bu & "' "
         dt = My_SELECT(myCon, Query, "care")
         If dt.Rows.Count = 0 Then

@@ -235,18 +235,17 @@ Public Class frmCareBatchInitial
                 End If
 
 
-                ' Today has its dashes removed to match yyyyMMdd, which assumes a yyyy-MM-dd short
-                ' date. When several colours apply, the later one wins, so a future admission
-                ' overrides the others.
-                If ibR.Ibymd = Replace(Today, "-", "") Then
+                ' Today is formatted as yyyyMMdd. When several colours apply, the later one wins, so
+                ' a future admission overrides the others.
+                If ibR.Ibymd = Format(Today, "yyyyMMdd") Then
                     .Rows(Row).BackColor = Color.FromArgb(135, 214, 153)
                 End If
 
-                If ibR.TeYmd = Replace(Today, "-", "") Then
+                If ibR.TeYmd = Format(Today, "yyyyMMdd") Then
                     .Rows(Row).BackColor = Color.FromArgb(223, 202, 145)
                 End If
 
-                If ibR.Ibymd <> "" And ibR.Ibymd > Replace(Today, "-", "") Then
+                If ibR.Ibymd <> "" And ibR.Ibymd > Format(Today, "yyyyMMdd") Then
                     .Rows(Row).BackColor = Color.FromArgb(252, 232, 184)
                 End If
 
@@ -773,7 +772,7 @@ Public Class frmCareBatchInitial
         cmbVender.Items.Add("9999 | 미등록")
 
         ' Only vendors whose end date is today or later and whose vender_dc is '0' are listed.
-        SqlStr = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Replace(Today, "-", "") & "' AND vender_dc = '0' "
+        SqlStr = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Format(Today, "yyyyMMdd") & "' AND vender_dc = '0' "
         If mUsrR.Part <> "9" Then
             SqlStr += " AND vender_auto = '" & SqlEsc(mUsrR.Bu) & "' "
         End If

@@ -70,7 +70,7 @@ Public Class frmCareChangeVender
         ' This item always sits at index 0, which the zero-row path selects.
         cmbVender.Items.Add("9999 | 미등록")
 
-        MeisterSql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Replace(Today, "-", "") & "' AND vender_dc = '0' "
+        MeisterSql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Format(Today, "yyyyMMdd") & "' AND vender_dc = '0' "
         If mUsrR.Part <> "9" Then
             ' When Part is not "9", only the user's own Bu row loads; backslashes are doubled
             ' before quotes so the value stays one literal.

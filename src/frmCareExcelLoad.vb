@@ -540,7 +540,7 @@ Public Class frmCareExcelLoad
 
         cmbVender.Items.Clear()
 
-        sql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Replace(Today, "-", "") & "' AND vender_dc = '0' "
+        sql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Format(Today, "yyyyMMdd") & "' AND vender_dc = '0' "
         ' Unless Part is "9", the list is limited to the user's own vendor.
         If (mUsrR.Part <> "9") Then
             sql = sql & " AND vender_auto = '" & mUsrR.Bu & "' "

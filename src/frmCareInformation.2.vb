@@ -305,9 +305,9 @@ Partial Public Class frmCareInformation
                 ' Age is the first three characters of AgeCalculate's result; Val stops at the
                 ' first non-digit.
                 idr.Age = Val(Strings.Left(modCommon.AgeCalculate(baseYmd, Trim(dr!it_birthday & "")), 3))
-                ' Rows admitted on the current day are shaded, comparing against today's text with
-                ' its dashes removed.
-                If idr.Ibymd = Replace(Today, "-", "") Then
+                ' Rows admitted on the current day are shaded, comparing against today as yyyyMMdd
+                ' text.
+                If idr.Ibymd = Format(Today, "yyyyMMdd") Then
                     .Rows(i).BackColor = Color.FromArgb(CType(CType(135, Byte), Integer), CType(CType(214, Byte), Integer), CType(CType(153, Byte), Integer))
                 End If
                 SpreadChartListDisp(sprList.Sheets(0), idr, i)

@@ -261,7 +261,7 @@ Partial Public Class frmCareInformation
         cmbVender.Items.Add("9999 | 미등록")
 
         '해당 사용자 거래처 콤보에 출력
-        SQL = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Replace(Today, "-", "") & "' AND vender_dc = '0' "
+        SQL = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Format(Today, "yyyyMMdd") & "' AND vender_dc = '0' "
         If mUsrR.Part <> "9" Then SQL = SQL & " AND vender_auto = '" & mUsrR.Bu & "' "
 
         Dim dt As DataTable = My_SELECT(myCon, SQL, "care")

@@ -247,7 +247,7 @@ Public Class frmCareInformationList
         cmbVender.Items.Add("9999 | 미등록")
 
         ' Only vendors with an end date on or after today and vender_dc '0' are listed.
-        Sql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Replace(Today, "-", "") & "' AND vender_dc = '0' "
+        Sql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Format(Today, "yyyyMMdd") & "' AND vender_dc = '0' "
         If mUsrR.Part <> "9" Then
             Sql += " AND vender_auto = '" & MySqlHelper.EscapeString(mUsrR.Bu & "") & "' "
         End If

@@ -7,11 +7,7 @@ Partial Public Class frmCareMain
     Private FormLoadChk As Boolean = False
     Private AutoLogout_Min As Integer = 60
     Private CareChart As String = ""
-    ''' <summary>
-    ''' This gives an 8-digit yyyyMMdd only when the current culture's short date is year-month-day
-    ''' with "-" separators. Otherwise other separators remain.
-    ''' </summary>
-    Private CareYmd As String = Replace(Today(), "-", "")
+    Private CareYmd As String = Format(Today, "yyyyMMdd")
     Private _serviceYmd As String = ""
     Private SYesNo As Boolean = False
     Private YoungSuCnt As Integer = 0

@@ -237,12 +237,11 @@ Partial Public Class frmCareMain
                 .Cells(x, .Columns("케어미납금").Index).Value = Format$(careKumak, "#,##0")
                 .Cells(x, .Columns("전체미납금").Index).Value = Format$(daiperKumak, "#,##0")
 
-                ' Today is compared as yyyyMMdd text with its dashes removed. The rules run in
-                ' order and the later ones win, so a discharge today or in the future overrides
-                ' the admission-today color.
-                If w3R.Ibymd = Replace(Today, "-", "") Then .Rows(x).BackColor = Color.FromArgb(135, 214, 153)
-                If w3R.Teymd = Replace(Today, "-", "") Then .Rows(x).BackColor = Color.FromArgb(223, 202, 145)
-                If w3R.Teymd <> "" And w3R.Teymd > Replace(Today, "-", "") Then .Rows(x).BackColor = Color.FromArgb(252, 232, 184)
+                ' Today is compared as yyyyMMdd text. The rules run in order and the later ones
+                ' win, so a discharge today or in the future overrides the admission-today color.
+                If w3R.Ibymd = Format(Today, "yyyyMMdd") Then .Rows(x).BackColor = Color.FromArgb(135, 214, 153)
+                If w3R.Teymd = Format(Today, "yyyyMMdd") Then .Rows(x).BackColor = Color.FromArgb(223, 202, 145)
+                If w3R.Teymd <> "" And w3R.Teymd > Format(Today, "yyyyMMdd") Then .Rows(x).BackColor = Color.FromArgb(252, 232, 184)
                 Select Case Trim$(w3R.careCheck)
                     Case "2"
                         .Cells(x, 0, x, .ColumnCount - 1).ForeColor = Color.Red

@@ -274,9 +274,8 @@ Partial Public Class frmCareMain
         cmbVender.Items.Add("9999 | 미등록")
 
         Dim Query As String = " SELECT vender_auto, vender_nm FROM vender"
-        ' The comparison is on text. It relies on Today's string form becoming digits only once
-        ' the dashes are removed.
-        Query += " WHERE vender_endymd >= '" & Replace(Today, "-", "") & "' AND vender_dc = '0' "
+        ' The comparison is on yyyyMMdd text.
+        Query += " WHERE vender_endymd >= '" & Format(Today, "yyyyMMdd") & "' AND vender_dc = '0' "
         If mUsrR.Part <> "9" Then Query += " AND vender_auto = '" & EscapeSqlValue(mUsrR.Bu) & "' "
 
         Dim DtTable As DataTable = My_SELECT(myCon, Query, "care")

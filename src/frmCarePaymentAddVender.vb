@@ -345,7 +345,7 @@ Public Class frmCarePaymentAddVender
 
         Dim seekText As String = ""
 
-        strSql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Replace(Today, "-", "") & "' AND vender_dc = '0' "
+        strSql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Format(Today, "yyyyMMdd") & "' AND vender_dc = '0' "
         If PUsrR.Part <> "9" Then
             strSql &= " AND vender_auto ='" & SqlStr(PUsrR.Bu) & "' "
         End If

@@ -327,7 +327,7 @@ Public Class frmCarePaymentCareList
         ' in LoadVenNM.
         cmbVender.Items.Add("9999 | 미등록")
 
-        sql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Replace(Today, "-", "") & "' AND vender_dc = '0' "
+        sql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Format(Today, "yyyyMMdd") & "' AND vender_dc = '0' "
         If mUsrR.Part <> "9" Then
 
             sql = sql & " AND vender_auto = '" & mUsrR.Bu & "' "

@@ -217,7 +217,7 @@ Partial Public Class frmCarePaymentList
         cmbVender.Items.Add("9999 | 미등록")
 
         ' Only vendors that are not deleted and whose end date has not passed are offered.
-        strSql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Replace(Today, "-", "") & "' AND vender_dc = '0' "
+        strSql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" & Format(Today, "yyyyMMdd") & "' AND vender_dc = '0' "
         If mUsrR.Part <> "9" Then
             strSql &= " AND vender_auto = '" & EscapeSqlValue(mUsrR.Bu) & "' "
         End If

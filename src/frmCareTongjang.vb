@@ -357,7 +357,7 @@ Public Class frmCareTongjang
 
         cmbVender.Items.Add("9999 | 미등록")
 
-        tSql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" + Replace(Today, "-", "") + "' AND vender_dc = '0' "
+        tSql = " SELECT vender_auto, vender_nm FROM vender WHERE vender_endymd >= '" + Format(Today, "yyyyMMdd") + "' AND vender_dc = '0' "
 
         If mUsrR.Part <> "9" Then
             tSql += " AND vender_auto = '" + SqlText(mUsrR.Bu) + "' "
