@@ -125,7 +125,8 @@ Public Class BatchTests
         Exec("REPLACE vender SET vender_auto = '0021', vender_nm = '서울지점', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
         StartTests.AddMember("clerk9", "Care!2345")
         Dim before = PdfCount()
-        Dim added As String = "", saved As String = "", excel As Boolean
+        Dim added As String = "", saved As String = "", excel As Boolean, bill As DataTable = Nothing
+        Dim start = Format(Val(Ibymd) + 9, "0000-00-00")
         Assert.True(StartProgram(Login("clerk9", "Care!2345"),
             Upon(Of frmCareMain)(Sub(f) f.btnInitial.PerformClick()),
             Upon(Of frmCareBatchInitial)(Sub(b)
@@ -136,13 +137,23 @@ Public Class BatchTests
                                              Raise(b.sprList, "CellDoubleClick", Click(row))
                                              Dim n = Enumerable.Range(0, s.RowCount).First(Function(r) s.Cells(r, s.Columns("차트번호").Index).Text = "B9000002")
                                              added = s.Cells(n, s.Columns("시작일자").Index).Text & "/" & s.Cells(n, s.Columns("종료일자").Index).Text
-                                             For Each c In {"간병비", "기저귀"}
-                                                 s.Cells(n, s.Columns(c).Index).Value = If(c = "간병비", "300,000", "20,000")
-                                                 Raise(b.sprInitial, "Change", New ChangeEventArgs(s, n, s.Columns(c).Index))
-                                             Next
+                                             Dim typeIn = Sub(c As String, v As String)
+                                                            n = Enumerable.Range(0, s.RowCount).First(Function(r) s.Cells(r, s.Columns("차트번호").Index).Text = "B9000002")
+                                                            s.Cells(n, s.Columns(c).Index).Value = v
+                                                            Raise(b.sprInitial, "Change", New ChangeEventArgs(s, n, s.Columns(c).Index))
+                                                        End Sub
+                                             typeIn("간병비", "300,000") : typeIn("기저귀", "20,000")
+                                             ' Entering the vendor box before 저장 keeps the typed row.
+                                             Harness.Invoke(b.cmbVender, "OnEnter", EventArgs.Empty)
                                              b.btnSave.PerformClick()
                                              n = Enumerable.Range(0, s.RowCount).First(Function(r) s.Cells(r, s.Columns("차트번호").Index).Text = "B9000002")
                                              saved = s.Cells(n, s.Columns("간병비미납금액").Index).Text & "/" & s.Cells(n, s.Columns("거래처명").Index).Text
+                                             bill = Sql("SELECT * FROM snbatch WHERE snb_chart = 'B9000002'")
+                                             ' A later start with no care amount, then more 위생소모품: the row stays unpaid.
+                                             typeIn("간병비", "") : typeIn("시작일자", start)
+                                             b.btnSave.PerformClick()
+                                             typeIn("기저귀", "30,000")
+                                             b.btnSave.PerformClick()
                                              Answers.Enqueue(DialogResult.Yes)
                                              b.btnPrint.PerformClick()
                                              b.btnExcel.PerformClick()
@@ -156,13 +167,14 @@ Public Class BatchTests
             Upon(Of frmCareMain)(Sub(f) f.Close())))
         Assert.Equal(Format(Val(Ibymd), "0000-00-00") & "/" & Format(Today, "yyyy-MM-dd"), added)
         Assert.Equal("300,000/서울지점", saved)
-        Dim bill = Sql("SELECT * FROM snbatch WHERE snb_chart = 'B9000002'")
         Assert.Equal(1, bill.Rows.Count)
         With bill.Rows(0)
             Assert.Equal({"1", "0021", Ibymd, Format(Today, "yyyyMMdd")}, {CStr(.Item("snb_initial")), CStr(.Item("snb_vender")), CStr(.Item("snb_fymd")), CStr(.Item("snb_lymd"))})
             Assert.Equal(itAuto, CLng(.Item("snb_itauto")))
             Assert.Equal({300000.0, 20000.0, 320000.0}, {CDbl(.Item("snb_carerest")), CDbl(.Item("snb_daiperrest")), CDbl(.Item("snb_caretotal"))})
         End With
+        Dim edited = Sql("SELECT snb_carecheck, snb_daiperrest, snb_ilsu, snb_ym FROM snbatch WHERE snb_chart = 'B9000002'").Rows(0)
+        Assert.Equal("0/30000/" & (DateDiff("d", CDate(start), Today) + 1) & "/" & Ym, String.Join("/", edited.ItemArray))
         Assert.Contains("출력하시겠습니까?", Messages)
         Assert.True(excel)
         WaitForPdf(before)

@@ -46,8 +46,10 @@ Public Class ImportTests
         Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "환자별거래처.xlsx")
         IO.File.Delete(xlsx)
         Dim listed As Integer
-        ' ADMIN (Part "") is offered no vendors to choose: a Part "9" member registers them.
+        ' ADMIN (Part "") is offered no vendors to choose: a Part "9" member of 강북지점 registers them.
         StartTests.AddMember("vend9", "Care!2345")
+        Exec("REPLACE vender SET vender_auto = '0030', vender_nm = '강북지점', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
+        Exec("UPDATE member SET user_bu = '0030' WHERE user_id = 'vend9'")
         Assert.True(StartProgram(Login("vend9", "Care!2345"),
             Upon(Of frmCareMain)(Sub(f) f.btnPaymnetVender.PerformClick()),
             Upon(Of frmCarePaymentAddVender)(Sub(v)
@@ -57,6 +59,8 @@ Public Class ImportTests
                                                  listed = v.sprList.Sheets(0).RowCount
                                                  Click(v.sprList, RowOf(v.sprList.Sheets(0), "M9000001"), 0)
                                                  v.cmbVender.SelectedItem = "0031 | 강남지점"
+                                                 ' Entering the search box before 저장 keeps the chosen vendor.
+                                                 Harness.Invoke(v.cmbVenderSearch, "OnEnter", EventArgs.Empty)
                                                  v.btnSave.PerformClick()
                                                  ' The same patient, now billed for this month, is refused.
                                                  v.cmbVenderSearch.SelectedItem = "0031 | 강남지점"

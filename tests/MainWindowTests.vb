@@ -162,7 +162,7 @@ Public Class MainWindowTests
         Seed()
         Exec("INSERT INTO br (br_code, br_myung, br_username, br_toyak) VALUES ('0000001', '국민은행', '요양원', '123-456-789')")
         Dim before = PdfCount()
-        Dim printDialog As String = ""
+        Dim printDialog As String = "", items As String() = Nothing
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
             Upon(Of frmCareMain)(Sub(f)
                                      f.btnPrtSet.PerformClick()
@@ -174,7 +174,10 @@ Public Class MainWindowTests
                                      f.cmbBank.SelectedIndex = 0
                                      f.txtPerson.Text = "박보호"
                                      f.txtBankKumak.Text = "50,000"
+                                     ' The other bill, ticked with nothing to pay, adds no receipt line.
+                                     f.sprBatch.Sheets(0).Cells(0, 0).Value = True
                                      f.btnSunapPrt.PerformClick()
+                                     items = Field(f, "_printRecordCare").Kind
                                      f.Close()
                                  End Sub),
             New UiStep With {.Matches = Function(w) w.Text = "Print",
@@ -188,6 +191,7 @@ Public Class MainWindowTests
                                          d.btnSave.PerformClick()
                                      End Sub)))
         Assert.NotEqual("", printDialog)
+        Assert.Equal({"위생소모품"}, items)
         Assert.Equal(50000.0, CDbl(Sql("SELECT cs_intongjang FROM caresunap").Rows(0)(0)))
         Assert.Equal("1,50000,박보호", String.Join(",", Sql("SELECT tj_gubun, tj_inkumak, tj_inname FROM tongjangcare").Rows(0).ItemArray))
         Assert.Equal("300000,0", String.Join(",", Sql("SELECT snb_carerest, snb_daiperrest FROM snbatch WHERE snb_fymd = '" & Ib8 & "' AND snb_chart = '00009001'").Rows(0).ItemArray))

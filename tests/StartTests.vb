@@ -42,7 +42,7 @@ Public Class StartTests
         Assert.False(StartProgram(steps.ToArray()))
         Assert.Contains(Messages, Function(m) m.Contains("5회이상 발생하여"))
         Assert.Equal("1", Sql("SELECT user_lock FROM member WHERE user_id = 'nurse1'").Rows(0)(0))
-        Assert.Equal(5, Sql("SELECT * FROM loginlog WHERE ll_status = '1'").Rows.Count)
+        Assert.Equal(5, Sql("SELECT * FROM loginlog WHERE ll_status = '1' AND ll_user = 'nurse1'").Rows.Count)
 
         AddMember("nurse1", "Care!2345")
         Dim title As String = ""
@@ -64,11 +64,16 @@ Public Class StartTests
                                   End Sub),
             Upon(Of frmCarePassChange)(Sub(f)
                                            f.txtOldPassword.Text = "Care!2345"
-                                           f.txtNewPassword.Text = "New!23456"
-                                           f.txtRePassword.Text = "New!23456"
-                                           f.btnChange.PerformClick()
+                                           ' A confirmation that differs in case, then a password of letters and digits only, are refused.
+                                           For Each typed In {"New!23456/new!23456", "newpass12/newpass12", "New!23456/New!23456"}
+                                               f.txtNewPassword.Text = typed.Split("/"c)(0)
+                                               f.txtRePassword.Text = typed.Split("/"c)(1)
+                                               f.btnChange.PerformClick()
+                                           Next
                                        End Sub),
             Upon(Of frmCareLogin)(Sub(f) f.btnCancel.PerformClick())))
+        Assert.Contains(Messages, Function(m) m.Contains("서로 다릅니다"))
+        Assert.Contains(Messages, Function(m) m.Contains("3가지 이상"))
         Assert.Contains(Messages, Function(m) m.Contains("비밀번호가 변경되었습니다"))
         Assert.Equal(modCareLogin.passwordEncryption("SHA256", "New!23456"),
                      Sql("SELECT user_pass FROM member WHERE user_id = 'nurse2'").Rows(0)(0))
