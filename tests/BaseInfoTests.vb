@@ -1,6 +1,6 @@
 Imports FarPoint.Win.Spread
 
-' Issue 9: 기초 (patients' agreements, initial unpaid amounts, vendors) and 일괄계산.
+' 기초 (patients' agreements, initial unpaid amounts, vendors) and 일괄계산.
 <Collection("program")>
 Public Class BaseInfoTests
     ' A host patient admitted on ibymd (still in hospital), insured from the admission, in room 0101.

@@ -1,4 +1,4 @@
-' Issue 9, items 2 and 3: 일괄계산 (frmCareBatchCalculate, frmCareBatchReset) and
+' 일괄계산 (frmCareBatchCalculate, frmCareBatchReset) and
 ' 환자별초기미납금액등록 (frmCareBatchInitial).
 Imports FarPoint.Win.Spread
 
@@ -15,7 +15,7 @@ Public Class BatchTests
         Return String.Join(",", Enumerable.Range(0, sheet.RowCount).Select(Function(r) CStr(sheet.Cells(r, 0).Value) & "/" & sheet.Cells(r, sheet.Columns(column).Index).Text))
     End Function
 
-    ' Job 2: 조회 lists the month's bill made from the agreement, 일괄계산 saves it, the right-click
+    ' 조회 lists the month's bill made from the agreement, 일괄계산 saves it, the right-click
     ' menu edits it (계산내역수정), shows the patient's history, ticks rows and cancels the bill.
     <Fact>
     Public Sub BatchCalculateListsSavesEditsAndCancels()
@@ -75,7 +75,7 @@ Public Class BatchTests
         End With
         Assert.Equal("A,U,D", String.Join(",", Sql("SELECT sbl_type FROM snbatchlog WHERE snb_chart = 'B9000001' ORDER BY sbl_auto").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)))))
     End Sub
-    ' Job 2 for an agreement closing on the 9th, saved on 기초 ▸ 환자별 기본정보 (마감 2 특정일자, 09
+    ' 조회 and 일괄계산 for an agreement closing on the 9th, saved on 기초 ▸ 환자별 기본정보 (마감 2 특정일자, 09
     ' 일): the month calculated is listed again by 조회.
     <Fact>
     Public Sub BatchCalculatedMonthClosingOnTheNinthIsListedAgain()
@@ -116,7 +116,7 @@ Public Class BatchTests
         Assert.Equal(term, listed.Replace("True", "").Replace("False", ""))
         Assert.Equal(term, relisted.Replace("True", "").Replace("False", ""))
     End Sub
-    ' Job 3: 기초 ▸ 환자별초기미납금액등록 adds an admission (double-click), takes the amounts typed in
+    ' 기초 ▸ 환자별초기미납금액등록 adds an admission (double-click), takes the amounts typed in
     ' the grid under the chosen vendor, saves them as an initial bill, then prints and exports.
     ' Vendors are offered to part-9 staff (the built-in ADMIN has no vendor part).
     <Fact>

@@ -1,4 +1,4 @@
-' Issue 9, items 4-6: 엑셀일괄입력, 환자별 거래처 등록 and the chart boxes' patient search.
+' 엑셀일괄입력, 환자별 거래처 등록 and the chart boxes' patient search.
 Imports FarPoint.Win.Spread
 
 <Collection("program")>

@@ -1,4 +1,4 @@
-' Issue 10: the lists under 기타 and the vendor and user screens under 관리, opened from the main window.
+' The lists under 기타 and the vendor and user screens under 관리, opened from the main window.
 Imports System.Drawing
 Imports FarPoint.Win.Spread
 

@@ -1,4 +1,4 @@
-' Issue 8, items 6-10: the main window's 일괄계산, 수납내역, 환자내역, 통장내역, 관리 and 서식 menus.
+' The main window's 일괄계산, 수납내역, 환자내역, 통장내역, 관리 and 서식 menus.
 Imports FarPoint.Win.Spread
 
 <Collection("program")>

@@ -1,4 +1,4 @@
-' Issue 8, items 1-5: the main window's patient list, payment, receipt, deposits and vendor change.
+' The main window's patient list, payment, receipt, deposits and vendor change.
 Imports FarPoint.Win.Spread
 
 <Collection("program")>
@@ -71,7 +71,7 @@ Public Class MainWindowTests
         Harness.Invoke(box, "OnLeave", EventArgs.Empty)
     End Sub
 
-    ' Job 1: sections, sheets, vendor options, a patient's header and bills, header sort and search.
+    ' Sections, sheets, vendor options, a patient's header and bills, header sort and search.
     <Fact>
     Public Sub PatientListSectionsSheetsAndHeader()
         Seed()
@@ -120,7 +120,7 @@ Public Class MainWindowTests
         Assert.Equal("김철수", sortedFirst)
         Assert.Equal("00009001", found)
     End Sub
-    ' Job 2: amounts typed in the 간병비 box spread over the ticked bills (bottom first) and, with
+    ' Amounts typed in the 간병비 box spread over the ticked bills (bottom first) and, with
     ' 선납금액사용 ticked, the deposit is drawn; more than the unpaid total is refused. The box
     ' cleared takes its spread off every bill, also the one that still owes 위생소모품.
     <Fact>
@@ -155,7 +155,7 @@ Public Class MainWindowTests
         Assert.Equal("0,1", String.Join(",", Sql("SELECT snbm_depositrest, (SELECT COUNT(*) FROM snbatchmoney WHERE snbm_section = '1') FROM snbatchmoney WHERE snbm_section = '0'").Rows(0).ItemArray))
     End Sub
 
-    ' Job 3: an amount entered per bill (double-click, frmCareSunapAdd), paid by bank transfer, and
+    ' An amount entered per bill (double-click, frmCareSunapAdd), paid by bank transfer, and
     ' 출력 prints the receipt on the default printer.
     <Fact>
     Public Sub PerBillPaymentByTransferPrintsReceipt()
@@ -246,7 +246,7 @@ Public Class MainWindowTests
         Assert.Contains("기타", pages(1))
     End Sub
 
-    ' Job 4: 선납금추가 (cash and card), the 선납금액 box and its list, then 선납금환불.
+    ' 선납금추가 (cash and card), the 선납금액 box and its list, then 선납금환불.
     <Fact>
     Public Sub DepositAddListAndRefund()
         Seed()
@@ -281,7 +281,7 @@ Public Class MainWindowTests
         Assert.Equal(1, Sql("SELECT * FROM sbmoney WHERE sm_snbmauto = (SELECT snbm_auto FROM snbatchmoney WHERE snbm_section = '1')").Rows.Count)
     End Sub
 
-    ' Job 5: right-click a bill ▸ 거래처변환 moves it to another vendor. Vendors are offered to
+    ' Right-click a bill ▸ 거래처변환 moves it to another vendor. Vendors are offered to
     ' part-9 staff (the built-in ADMIN has no vendor part and is offered 미등록 only).
     <Fact>
     Public Sub BillVendorChange()

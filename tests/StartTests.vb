@@ -1,4 +1,4 @@
-' Issue 7: from the start to the main window.
+' From the start to the main window.
 <Collection("program")>
 Public Class StartTests
     Public Shared Sub AddMember(id As String, password As String)
