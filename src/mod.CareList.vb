@@ -1623,9 +1623,8 @@ Module modCareList
         '=================================================================================================
 
         With FpSpread.Sheets(nSheet)
-            ' Shrink-to-fit is applied to the printed sheet.
-            ' The change stays on the cells after printing, and an existing text
-            ' cell type may be shared with other cells.
+            ' Shrink-to-fit is applied to the printed sheet. The change stays on the cells after
+            ' printing, and an existing text cell type may be shared with other cells.
             For Row As Integer = 0 To .RowCount - 1
                 For Col As Integer = 0 To .ColumnCount - 1
                     If TypeOf (.Cells(Row, Col).CellType) Is TextCellType Then
