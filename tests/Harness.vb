@@ -132,6 +132,10 @@ Public Module Harness
     ' window fits it. After the time limit every open window is closed.
     Public Sub Drive(action As Action, ParamArray steps() As UiStep)
         Dim n As Integer = 0
+        ' The windows open when each step still running was taken, innermost on top. A window among
+        ' them waits until that step returns: under Mono, a main window closed while the loop of a
+        ' dialog just closed still runs leaves Application.Run waiting with no window.
+        Dim running As New Stack(Of List(Of Form))
         Messages.Clear()
         Dim clock = Stopwatch.StartNew()
         Dim t As New Timer With {.Interval = 60}
@@ -149,15 +153,18 @@ Public Module Harness
                 If clock.Elapsed.TotalSeconds > 60 Then
                     Messages.Add("TIMEOUT at step " & n)
                     For Each f In forms : f.Close() : Next
-                ElseIf n < steps.Length AndAlso forms.Count > 0 AndAlso steps(n).Matches(forms.Last()) Then
+                ElseIf n < steps.Length AndAlso forms.Count > 0 AndAlso Not (running.Count > 0 AndAlso running.Peek().Contains(forms.Last())) AndAlso steps(n).Matches(forms.Last()) Then
                     n += 1
                     ' Posted, so that a window the step opens doesn't hold up this timer.
                     Dim s = steps(n - 1), top = forms.Last()
+                    running.Push(Application.OpenForms.Cast(Of Form)().ToList())
                     top.BeginInvoke(Sub()
                                         Try
                                             s.Act(top)
                                         Catch ex As Exception
                                             Messages.Add("STEP " & n & " FAILED: " & ex.ToString())
+                                        Finally
+                                            running.Pop()
                                         End Try
                                     End Sub)
                 End If
