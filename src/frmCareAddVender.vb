@@ -115,7 +115,7 @@ Public Class frmCareAddVender
 
     Private Sub sprVender_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprVender.CellDoubleClick
 
-        If e.ColumnHeader = True Then e.Cancel = True
+        If e.ColumnHeader = True Then e.Cancel = True : Exit Sub
 
         Call VenderClear()
         Call VenderObjClear()

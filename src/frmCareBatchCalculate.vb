@@ -279,7 +279,7 @@ Public Class frmCareBatchCalculate
 
         dt = My_SELECT(myCon, query, "care")
         If dt.Rows.Count > 0 Then
-            snbInfoChamgo = dt.Rows(0)("sinfo_chamgo")
+            snbInfoChamgo = dt.Rows(0)("sinfo_chamgo") & ""
         Else
             snbInfoChamgo = ""
         End If

@@ -1074,7 +1074,7 @@ Public Class frmCareChart
                         계산내역삭제.Visible = False
                         보증선납금삭제.Visible = False
                         수납내역삭제.Visible = True
-                        비고내역수정.Visible = True
+                        비고내역수정.Visible = TypeOf .Cells(.ActiveRowIndex, 0).Tag Is snblRecord
                         ctms.Show(System.Windows.Forms.Cursor.Position)
                     End If
 
@@ -1123,8 +1123,8 @@ Public Class frmCareChart
                           WHERE snbm_auto = {1};
                          UPDATE snbatchmoney SET 
                           snbm_depositrest = snbm_depositrest + {2}
-                         ,snbm_check = CASE WHEN snbm_depositkumak = snbm_depositrest + {3} THEN '0' ELSE '1' END
-                          WHERE snbm_auto = {4};", SqlEscape(pUsrR.ID), snbmR.Auto, snbmR.depositKumak, snbmR.depositKumak, snbmR.snbmAuto)
+                         ,snbm_check = CASE WHEN snbm_depositkumak = snbm_depositrest THEN '0' ELSE '1' END
+                          WHERE snbm_auto = {3};", SqlEscape(pUsrR.ID), snbmR.Auto, snbmR.depositKumak, snbmR.snbmAuto)
                 My_EXECUTE(myCon, sql, "care")
 
             End If
@@ -1178,6 +1178,10 @@ Public Class frmCareChart
     End Sub
 
     Private Sub 보증선납금삭제_Click(sender As Object, e As EventArgs) Handles 보증선납금삭제.Click
+        If Not UserLevelChk("delete") Then
+            LevelMsg()
+            Exit Sub
+        End If
         Dim snbmR As New snbmRecord
         With sprList.Sheets(1)
             '수납데이터 선택

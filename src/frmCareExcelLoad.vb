@@ -593,7 +593,11 @@ Public Class frmCareExcelLoad
 
             Dim myFiles() As String = e.Data.GetData(DataFormats.FileDrop)
             ' Only the first dropped file is loaded.
-            Call LoadExcelFile(Strings.Trim(myFiles(0) & ""))
+            Try
+                Call LoadExcelFile(Strings.Trim(myFiles(0) & ""))
+            Catch ex As Exception
+                Call Msg(ex.Message, MessageBoxButtons.OK, 1, "")
+            End Try
         End If
     End Sub
 
@@ -627,10 +631,12 @@ Public Class frmCareExcelLoad
     End Sub
 
     ''' <summary>
-    ''' The list is requeried every time the combo gets focus.
+    ''' The list is requeried every time the combo gets focus, keeping the chosen vendor.
     ''' </summary>
     Private Sub cmbVender_Enter(sender As Object, e As EventArgs) Handles cmbVender.Enter
+        Dim venSel As Object = cmbVender.SelectedItem
         Call LoadVenCombo()
+        If venSel IsNot Nothing AndAlso cmbVender.Items.Contains(venSel) Then cmbVender.SelectedItem = venSel
     End Sub
 
     Private Sub sprExcel_DragOver(sender As Object, e As DragEventArgs) Handles sprExcel.DragOver

@@ -379,7 +379,9 @@ Partial Public Class frmCareInformation
 
     Private Sub cmbVender_Enter(sender As Object, e As EventArgs) Handles cmbVender.Enter
 
+        Dim venSel As Object = cmbVender.SelectedItem
         Call SetVender()
+        If venSel IsNot Nothing AndAlso cmbVender.Items.Contains(venSel) Then cmbVender.SelectedItem = venSel
 
     End Sub
 

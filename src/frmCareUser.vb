@@ -139,7 +139,7 @@ Public Class frmCareUser
     Private Sub sprUserList1_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles sprUserList1.CellDoubleClick
         If FormLoadChk = False Then Exit Sub
         If e.ColumnHeader Then
-            e.Cancel = True
+            e.Cancel = True : Exit Sub
         End If
         If e.Row >= 0 Then
             Dim tmpspr As FpSpread = CType(sender, FpSpread)

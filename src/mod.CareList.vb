@@ -1832,13 +1832,14 @@ Module modCareList
 
     ''' <summary>
     ''' Saves the batch with REPLACE INTO, so an existing row with the same key is replaced as a
-    ''' whole, then writes an "A" log entry. snbR is changed by reference: its amounts become net of
-    ''' discount, its last-date fields are reset, and Auto is filled in when it was 0.
+    ''' whole, then writes an "A" log entry. snbR is changed by reference: a new record's (Auto 0)
+    ''' amounts become net of discount, its last-date fields are reset, and Auto is filled in when
+    ''' it was 0.
     ''' </summary>
     Friend Sub snbTableAdd(ByRef snbR As snbRecord, cUsrR As userRecord)
 
         '할인금액 / 상한 처리 및 요양급여 잔액반영
-        dcKumakCaculateCare(snbR)
+        If snbR.Auto = 0 Then dcKumakCaculateCare(snbR)
 
         ' A record flagged Initial "1" is always saved as already calculated.
         If Trim(snbR.Initial) = "1" Then

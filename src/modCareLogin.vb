@@ -368,8 +368,6 @@ Module modCareLogin
             Passwd_Confirm = True
         ElseIf userPasswordCheck("MD5", User, Passwd) Then
             Passwd_Confirm = True
-        ElseIf userPasswordCheck("", User, Passwd) Then
-            Passwd_Confirm = True
         Else
             Passwd_Confirm = False
         End If

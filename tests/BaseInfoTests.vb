@@ -44,7 +44,8 @@ Public Class BaseInfoTests
         Dim ibymd = Format(Today.AddDays(-10), "yyyyMMdd")
         AddAdmission(9101, "91010001", "김간병", ibymd)
         Dim suname = "", segments = 0
-        Assert.True(StartProgram(Login("ADMIN", SitePassword),
+        StartTests.AddMember("clerk9", "Care!2345")
+        Assert.True(StartProgram(Login("clerk9", "Care!2345"),
             Upon(Of frmCareMain)(Sub(f) f.btnPatientBase.PerformClick()),
             Loaded(Of frmCareInformation)(
                 Sub(g)
@@ -57,6 +58,8 @@ Public Class BaseInfoTests
                     g.cmbVender.SelectedIndex = -1 : g.cmbVender.Text = ""
                     g.btnSave.PerformClick()
                     g.cmbVender.SelectedItem = "9999 | 미등록"
+                    ' Entering the vendor box again keeps the chosen vendor.
+                    Harness.Invoke(g.cmbVender, "OnEnter", EventArgs.Empty)
                     Answers.Enqueue(DialogResult.Yes)
                     g.cmbSnDay.Text = "05 일"
                     With g.sprBohoja.Sheets(0)

@@ -84,7 +84,7 @@ Public Class BatchTests
             Exec("DELETE FROM " & t & " = 'B9000003'")
         Next
         AddHostPatient("B9000003", "구일환자", Ibymd)
-        Dim listed As String = "", relisted As String = ""
+        Dim listed As String = "", relisted As String = "", calculated As Object = Nothing
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
             Upon(Of frmCareMain)(Sub(f) f.btnPatientBase.PerformClick()),
             New UiStep With {.Matches = Function(w) TypeOf w Is frmCareInformation AndAlso CBool(Field(w, "FormLoadChk")),
@@ -92,7 +92,7 @@ Public Class BatchTests
                                         Dim g = DirectCast(w, frmCareInformation), s = g.sprList.Sheets(0)
                                         Dim row = Enumerable.Range(0, s.RowCount).First(Function(r) CStr(s.Cells(r, 0).Value) = "B9000003")
                                         Raise(g.sprList, "CellDoubleClick", New CellClickEventArgs(s, row, 0, 0, 0, MouseButtons.Left, False, False))
-                                        g.txtCareKumak.Text = "1500000" : g.txtCareDayKumak.Text = "50000"
+                                        g.txtCareKumak.Text = "1500000" : g.txtCareDayKumak.Text = "50000" : g.txtDcCare.Text = "10"
                                         g.cmbVender.SelectedItem = "9999 | 미등록"
                                         g.cmbCalMethod.SelectedItem = "2 특정일자"
                                         g.cmbCalDay.Text = "09 일"
@@ -109,12 +109,19 @@ Public Class BatchTests
                                                b.btnCalculate.PerformClick()
                                                b.btnSearch.PerformClick()
                                                relisted = Rows(b.sprList.Sheets(0), "시작일자") & "-" & Rows(b.sprList.Sheets(0), "종료일자")
+                                               calculated = Sql("SELECT snb_carekumak, snb_dccarekumak, snb_carerest FROM snbatch WHERE snb_chart = 'B9000003'").Rows(0).ItemArray
+                                               ' 재계산 of the ticked bill saves it again as it stands: its discount isn't taken twice.
+                                               b.sprList.Sheets(0).Cells(0, 0).Value = True
+                                               b.chkReCalculate.Checked = True
+                                               b.btnCalculate.PerformClick()
                                                b.Close()
                                            End Sub),
             Upon(Of frmCareMain)(Sub(f) f.Close())))
         Dim term = "/" & Format(Today.AddMonths(-1), "yyyy-MM") & "-10-/" & Format(Today, "yyyy-MM") & "-09"
         Assert.Equal(term, listed.Replace("True", "").Replace("False", ""))
         Assert.Equal(term, relisted.Replace("True", "").Replace("False", ""))
+        Assert.Equal(10 * CDbl(calculated(1)), CDbl(calculated(0)) + CDbl(calculated(1)))
+        Assert.Equal(calculated, Sql("SELECT snb_carekumak, snb_dccarekumak, snb_carerest FROM snbatch WHERE snb_chart = 'B9000003'").Rows(0).ItemArray)
     End Sub
     ' 기초 ▸ 환자별초기미납금액등록 adds an admission (double-click), takes the amounts typed in
     ' the grid under the chosen vendor, saves them as an initial bill, then prints and exports.

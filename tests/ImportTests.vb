@@ -16,7 +16,9 @@ Public Class ImportTests
         Dim itAuto = AddHostPatient(chart, name, Ibymd)
         Exec("INSERT INTO snbaseinfo (sinfo_itauto, sinfo_chart, sinfo_ibymd, sinfo_ymd, sinfo_lastymd, sinfo_vender, sinfo_kind, sinfo_calday, sinfo_snday, sinfo_carekumak, sinfo_caredaykumak, sinfo_chamgo) " &
              "VALUES (" & itAuto & ", '" & chart & "', '" & Ibymd & "', '" & Ibymd & "', '99991231', '9999', '1', '31', '31', 1500000, 50000, '')")
-        Exec("REPLACE vender SET vender_auto = '0031', vender_nm = '강남지점', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
+        For Each v In {"0030', vender_nm = '강북지점", "0031', vender_nm = '강남지점"}
+            Exec("REPLACE vender SET vender_auto = '" & v & "', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
+        Next
         Return itAuto
     End Function
 
@@ -48,7 +50,6 @@ Public Class ImportTests
         Dim listed As Integer
         ' ADMIN (Part "") is offered no vendors to choose: a Part "9" member of 강북지점 registers them.
         StartTests.AddMember("vend9", "Care!2345")
-        Exec("REPLACE vender SET vender_auto = '0030', vender_nm = '강북지점', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
         Exec("UPDATE member SET user_bu = '0030' WHERE user_id = 'vend9'")
         Assert.True(StartProgram(Login("vend9", "Care!2345"),
             Upon(Of frmCareMain)(Sub(f) f.btnPaymnetVender.PerformClick()),
@@ -93,6 +94,8 @@ Public Class ImportTests
         Dim good = IO.Path.Combine(IO.Path.GetTempPath(), "환자별정보.csv")
         IO.File.WriteAllLines(good, {"차트,입원일,마감,수납일,,,,,,간병비", "M9000002," & Ibymd & ",1,10,,,,,,900000"}, Text.Encoding.UTF8)
         Dim bad = IO.Path.Combine(IO.Path.GetTempPath(), "없는차트.csv")
+        Dim notSheet = IO.Path.Combine(IO.Path.GetTempPath(), "메모.xlsx")
+        IO.File.WriteAllText(notSheet, "메모")
         IO.File.WriteAllLines(bad, {"차트,입원일,마감,수납일,,,,,,간병비", "M9999999," & Ibymd & ",1,10,,,,,,900000"}, Text.Encoding.UTF8)
         StartTests.AddMember("clerk9", "Care!2345")
         Dim rows As Integer
@@ -119,7 +122,11 @@ Public Class ImportTests
             Upon(Of frmCareExcelLoad)(Sub(x)
                                           rows = x.sprExcel.Sheets(0).RowCount
                                           map(x)
+                                          ' Entering the vendor box again keeps the chosen vendor.
+                                          Harness.Invoke(x.cmbVender, "OnEnter", EventArgs.Empty)
                                           x.btnSave.PerformClick()
+                                          ' A dropped file that is no spreadsheet is reported.
+                                          Raise(x.sprExcel, "DragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {notSheet}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
                                           ' A file dropped on the grid with a chart the host doesn't know.
                                           Raise(x.sprExcel, "DragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {bad}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
                                           map(x)
@@ -128,6 +135,7 @@ Public Class ImportTests
                                       End Sub),
             Upon(Of frmCareMain)(Sub(f) f.Close())))
         Assert.Equal(2, rows)
+        Assert.Contains("Your stream was neither an OLE2 stream, nor an OOXML stream.", Messages)
         Assert.Contains("환자정보가 저장되었습니다.", Messages)
         Assert.Contains("2줄 차트번호:M9999999는(은) 인적사항이 존재하지 않습니다.!!", Messages)
         Dim info = Sql("SELECT * FROM snbaseinfo WHERE sinfo_chart = 'M9000002'")

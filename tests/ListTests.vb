@@ -62,6 +62,9 @@ Public Class ListTests
         FromMain(Function(m) m.btnVender,
             Upon(Of frmCareAddVender)(Sub(f)
                                           Assert.True(f.CompanyInfoPanel.Enabled)
+                                          ' A double-click on a column header loads no row.
+                                          Raise(f.sprVender, "CellDoubleClick", New CellClickEventArgs(Nothing, 0, 0, 0, 0, MouseButtons.Left, True, False))
+                                          Assert.True(f.txtCode.Enabled)
                                           For Each code In {"0000", "9999", "12"}
                                               f.txtCode.Text = code
                                               Raise(f.txtCode, "Leave", EventArgs.Empty)
@@ -150,6 +153,9 @@ Public Class ListTests
                                      Dim sh = f.sprUserList1.ActiveSheet
                                      Dim row = Enumerable.Range(0, sh.RowCount).First(Function(r) sh.Cells(r, 0).Text = "clerk1")
                                      Assert.Equal("서울지점", sh.Cells(row, sh.Columns("거래처명").Index).Text)
+                                     ' A double-click on a column header loads no user.
+                                     Raise(f.sprUserList1, "CellDoubleClick", New CellClickEventArgs(Nothing, 0, 0, 0, 0, MouseButtons.Left, True, False))
+                                     Assert.True(f.txtUser.Enabled)
                                      Raise(f.sprUserList1, "CellDoubleClick", Click(row))
                                      f.txtName.Text = "직원하나" : f.dtpJungji.Text = "2030-12-31"
                                      f.btnSave.PerformClick()

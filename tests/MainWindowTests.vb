@@ -250,7 +250,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub DepositAddListAndRefund()
         Seed()
-        Dim added As String = "", listed As Integer, refunded As String = ""
+        Dim added As String = "", listed As Integer, refunded As String = "", stored As String = "", remarkOffered As Boolean = True
         Answers.Clear()
         Assert.True(StartProgram(Login("ADMIN", SitePassword),
             Upon(Of frmCareMain)(Sub(f)
@@ -264,19 +264,42 @@ Public Class MainWindowTests
                                      Answers.Enqueue(DialogResult.Yes)
                                      f.btnPSunapDel.PerformClick()
                                      refunded = f.txtAdvanceKumak.Text
-                                     f.Close()
+                                     stored = String.Join(",", Sql("SELECT snbm_depositkumak, snbm_depositrest, snbm_etc1, snbm_etc2 FROM snbatchmoney WHERE snbm_section = '0' AND snbm_kind = '2'").Rows(0).ItemArray)
+                                     f.환자내역.PerformClick()
                                  End Sub),
             Upon(Of frmCareSeonnap)(Sub(d)
                                         d.txtCashKumak.Text = "100,000"
                                         d.txtCard.Text = "50,000"
                                         d.btnAdd.PerformClick()
-                                    End Sub)))
+                                    End Sub),
+            Upon(Of frmCareChart)(Sub(c)
+                                      ' 환자내역: the deposit's refund row offers no 비고내역수정, and deleting it
+                                      ' restores the deposit; a user without delete rights can't delete the deposit.
+                                      c.sprList.ActiveSheetIndex = 1
+                                      c.sprList.Sheets(1).SetActiveCell(0, 0)
+                                      Raise(c.sprList, "CellClick", Click(0, 0))
+                                      c.sprYongsu.Sheets(0).SetActiveCell(0, 0)
+                                      Raise(c.sprYongsu, "CellClick", Click(0, 0, MouseButtons.Right))
+                                      c.ctms.Close()
+                                      remarkOffered = c.비고내역수정.Available
+                                      Answers.Enqueue(DialogResult.Yes)
+                                      c.수납내역삭제.PerformClick()
+                                      Rights.Etc2 = "F"
+                                      c.sprList.ActiveSheetIndex = 1
+                                      c.sprList.Sheets(1).SetActiveCell(0, 0)
+                                      c.보증선납금삭제.PerformClick()
+                                      c.Close()
+                                  End Sub),
+            Upon(Of frmCareMain)(Sub(f) f.Close())))
         Assert.Equal("150,000", added)
         Assert.True(listed >= 1)
         Assert.Contains("선납금액을 전부 환불하시겠습니까?", Messages)
         Assert.Equal("0", refunded)
-        Assert.Equal("150000,0,100000,50000", String.Join(",", Sql("SELECT snbm_depositkumak, snbm_depositrest, snbm_etc1, snbm_etc2 FROM snbatchmoney WHERE snbm_section = '0' AND snbm_kind = '2'").Rows(0).ItemArray))
+        Assert.Equal("150000,0,100000,50000", stored)
         Assert.Equal("150000", String.Join(",", Sql("SELECT snbm_depositkumak FROM snbatchmoney WHERE snbm_section = '1' AND snbm_kind = '3'").Rows(0).ItemArray))
+        Assert.False(remarkOffered)
+        Assert.Equal("150000,0,0", String.Join(",", Sql("SELECT snbm_depositrest, snbm_check, snbm_dc FROM snbatchmoney WHERE snbm_section = '0' AND snbm_kind = '2'").Rows(0).ItemArray))
+        Assert.Contains("사용할 수 있는 권한이 없습니다. 관리자에게 문의하세요.", Messages)
         ' (sbmoney takes the care database's default character set, so the memo itself isn't compared.)
         Assert.Equal(1, Sql("SELECT * FROM sbmoney WHERE sm_snbmauto = (SELECT snbm_auto FROM snbatchmoney WHERE snbm_section = '1')").Rows.Count)
     End Sub
