@@ -16,8 +16,8 @@ Public Class ImportTests
         Dim itAuto = AddHostPatient(chart, name, Ibymd)
         Exec("INSERT INTO snbaseinfo (sinfo_itauto, sinfo_chart, sinfo_ibymd, sinfo_ymd, sinfo_lastymd, sinfo_vender, sinfo_kind, sinfo_calday, sinfo_snday, sinfo_carekumak, sinfo_caredaykumak, sinfo_chamgo) " &
              "VALUES (" & itAuto & ", '" & chart & "', '" & Ibymd & "', '" & Ibymd & "', '99991231', '9999', '1', '31', '31', 1500000, 50000, '')")
-        For Each v In {"0030', vender_nm = '강북지점", "0031', vender_nm = '강남지점"}
-            Exec("REPLACE vender SET vender_auto = '" & v & "', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
+        For Each v In {("0030", "강북지점"), ("0031", "강남지점")}
+            Exec("REPLACE vender SET vender_auto = '" & v.Item1 & "', vender_nm = '" & v.Item2 & "', vender_nm2 = '', vender_saup = '', vender_ceo = '', vender_tel = '', vender_fax = '', vender_email = '', vender_upcode = '', vender_uptae = '', vender_upjong = '', vender_startymd = '20200101', vender_endymd = '99991231', vender_address = ''")
         Next
         Return itAuto
     End Function
